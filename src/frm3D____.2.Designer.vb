@@ -1,0 +1,57 @@
+Partial Class frm3D形状入力
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox4_6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox4_5 As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4_1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox4_4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox4_3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox4_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4_4 As System.Windows.Forms.Label
+    Friend WithEvents Label4_3 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents TextBox4_1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4_1 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox4_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox5_4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label5_10 As System.Windows.Forms.Label
+    Friend WithEvents Label5_9 As System.Windows.Forms.Label
+    Friend WithEvents Label5_8 As System.Windows.Forms.Label
+    Friend WithEvents TextBox5_10 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5_9 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5_8 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox5_3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button5_1 As System.Windows.Forms.Button
+    Friend WithEvents Panel5_1 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox5_2 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox5_7 As System.Windows.Forms.TextBox
+    Friend WithEvents Label5_7 As System.Windows.Forms.Label
+    Friend WithEvents TextBox5_6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5_5 As System.Windows.Forms.TextBox
+    Friend WithEvents Label5_6 As System.Windows.Forms.Label
+    Friend WithEvents Label5_5 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5_1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox5_4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5_3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label5_4 As System.Windows.Forms.Label
+    Friend WithEvents Label5_3 As System.Windows.Forms.Label
+    Friend WithEvents Label5_2 As System.Windows.Forms.Label
+    Friend WithEvents TextBox5_1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label5_1 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox5_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label6_1 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox6_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox6_5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label6_9 As System.Windows.Forms.Label
+    Friend WithEvents TextBox6_7 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox6_4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button6_6 As System.Windows.Forms.Button
+    Friend WithEvents Panel6_1 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox6_3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox6_6 As System.Windows.Forms.TextBox
+    Friend WithEvents Label6_8 As System.Windows.Forms.Label
+    Friend WithEvents TextBox6_5 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,6 @@
+Imports System.Windows.Forms
+
+Partial Class frmTab杭条件
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmTab杭条件
+    Inherits System.Windows.Forms.Form
+
+End Class
