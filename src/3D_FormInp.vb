@@ -96,9 +96,6 @@ Partial Public Class frm3D形状入力
     Private dollyEnd As Vector2
     Private dollyDelta As Vector2
 
-    Private OrthoRight As Double
-    Private OrthoBottom As Double
-    Private OrthoFar As Double
 
 
 #End Region
@@ -163,7 +160,6 @@ Partial Public Class frm3D形状入力
     Private Vbo_OutLineLayerStIdx As Integer()
     Private Vbo_OutLineLayerCount As Integer()
 
-    Private DummyModelData As 三次元形状
 
     ''' <summary>
     ''' PointF stores singles, so coordinates placed here lose the precision of the Double bounds.

@@ -24,7 +24,6 @@ Partial Public Class frm3D形状入力
 
 #Region "形状設定"
     'ダミーモデルデータ
-    Private DummyModelData As 三次元形状
 
     'ブロック選択番号
 #End Region

@@ -1026,7 +1026,7 @@ Public Class AsPltParts
         ' Only the three corners of the front face are candidates. The closest one within gosa of
         ' the hit point is returned as an index into face_p, and the result is 1.
         For i = 0 To 2
-            DP = Vector3d.Distance(Item(iii).face_p(PolyIdx * 3 + i), PickedItem(ppp).CrossPoint)
+            DP = (Item(iii).face_p(PolyIdx * 3 + i) - PickedItem(ppp).CrossPoint).Length
             If DP < gosa AndAlso DP < MinDP Then
                 ItemIdx = iii
                 PntIdx = PolyIdx * 3 + i

@@ -436,7 +436,7 @@ Partial Public Class frm3D形状入力
         Dim pointOne As New Vector3d(objx, objy, objz)
 
         Dim length As Double
-        length = Vector3d.Distance(pointZero, pointOne)
+        length = (pointZero - pointOne).Length
 
         'Action
         If MouseState = 11 Or MouseState = 15 Or MouseState = 0 Then

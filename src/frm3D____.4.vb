@@ -90,7 +90,7 @@ Partial Public Class frm3D形状入力
         '描画順序を算出してソートを実行する
         For Idx As Integer = 0 To PltParts.Layer.Count - 1
             ' This assumes SetViewOrder has already built one entry per current layer.
-            ViewOrderList(Idx).DT = OpenTK.Vector3d.Distance(cameraPos, ViewOrderList(Idx).Gp)
+            ViewOrderList(Idx).DT = (cameraPos - ViewOrderList(Idx).Gp).Length
         Next Idx
 
         ' Descending distance, so the farthest layer is drawn first.

@@ -549,7 +549,7 @@ Partial Public Class frm3D形状入力
             ' returns.
             GL.Enable(EnableCap.LineSmooth)
             GL.Enable(EnableCap.Blend)
-            GL.BlendFunc(BlendingFactor.SrcAlpha, BlendingFactor.OneMinusSrcAlpha)
+            GL.BlendFunc(BlendingFactorSrc.SrcAlpha, BlendingFactorDest.OneMinusSrcAlpha)
             GL.Hint(HintTarget.LineSmoothHint, HintMode.Nicest)
             GL.LineWidth(1.0)
             GL.Color3(0.0, 0.0, 1.0)

@@ -445,7 +445,7 @@ Partial Public Class frm3D形状入力
     End Sub
 
     'グリッドの値が変更されている場合（クリックされたあと）
-    Private Sub AeC_GRID1_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles AeC_GRIDXY.CellValueChanged
+    Private Sub AeC_GRID1_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GardeNia_GRIDXY.CellValueChanged
         Dim AeC_GRID1 As AEC_GRID = sender
         If e.ColumnIndex >= 0 And e.RowIndex >= 0 Then
             ' GridSetSw suppresses the rebuild while the grid is filled from code.

@@ -55,7 +55,7 @@ Partial Public Class frm3D形状入力
 
         'アルファブレンド
         GL.Enable(EnableCap.Blend)
-        GL.BlendFunc(BlendingFactor.SrcAlpha, BlendingFactor.OneMinusSrcAlpha)
+        GL.BlendFunc(BlendingFactorSrc.SrcAlpha, BlendingFactorDest.OneMinusSrcAlpha)
     End Sub
 
     Private Sub GlControl1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles GlControl1.Paint
@@ -249,7 +249,7 @@ Partial Public Class frm3D形状入力
 
             ' For example, points (0,0,0) and (3,4,0) give L=5.000000, placed at the midpoint
             ' (1.5,2,0).
-            Dim DispLen As Double = Vector3d.Distance(SelectP1, PltParts.Item(SelPntIdxParts).face_p(SelPntIdx))
+            Dim DispLen As Double = (SelectP1 - PltParts.Item(SelPntIdxParts).face_p(SelPntIdx)).Length
             Msg = "L=" + Format(DispLen, "0.000000")
             WPnt = (SelectP1 + PltParts.Item(SelPntIdxParts).face_p(SelPntIdx)) * 0.5
             OpenTK_DrawStringTexture(Msg, StringFntSz, LenTextureID, WPnt, 1)

@@ -191,7 +191,7 @@ Partial Public Class frm3D形状入力
             TextBox6_6.Text = data.任意ブロック形状情報(BNo).ブロック配置基準_Z.ToString("0.000")
             TextBox6_7.Text = data.任意ブロック形状情報(BNo).形状設定_延長.ToString("0.000")
 
-            MakeAndSetGrid任意XY_三次元形状(AeC_GRIDXY, data.任意ブロック形状情報(BNo).形状設定_構成点)
+            MakeAndSetGrid任意XY_三次元形状(GardeNia_GRIDXY, data.任意ブロック形状情報(BNo).形状設定_構成点)
             Panel6_1.BackColor = System.Drawing.ColorTranslator.FromHtml(data.任意ブロック形状情報(BNo).色設定)
 
             ' ReDim sets the upper bound, so the array holds one more slot than there are points.
@@ -233,7 +233,7 @@ Partial Public Class frm3D形状入力
                   {
                       New 三次元形状任意ブロック形状設定_構成点()
                   }
-            MakeAndSetGrid任意XY_三次元形状(AeC_GRIDXY, TASK.ToArray)
+            MakeAndSetGrid任意XY_三次元形状(GardeNia_GRIDXY, TASK.ToArray)
             Panel6_1.BackColor = System.Drawing.Color.LightGray
 
             ReDim DispPnt(0)
@@ -339,13 +339,13 @@ Partial Public Class frm3D形状入力
             data.任意ブロック形状情報(BNo).形状設定_延長 = CDbl(TextBox6_7.Text)
 
             'データ抽出しリストに追加
-            Dim rowcount = AeC_GRIDXY.AEC_RowCount - 1
+            Dim rowcount = GardeNia_GRIDXY.AEC_RowCount - 1
             Dim uniqueBlocks = New List(Of 三次元形状任意ブロック形状設定_構成点)()
 
             For k = 0 To rowcount
                 Dim pt As New 三次元形状任意ブロック形状設定_構成点
-                pt.X = CDbl(AeC_GRIDXY.Rows(k).Cells(0).Value)
-                pt.Y = CDbl(AeC_GRIDXY.Rows(k).Cells(1).Value)
+                pt.X = CDbl(GardeNia_GRIDXY.Rows(k).Cells(0).Value)
+                pt.Y = CDbl(GardeNia_GRIDXY.Rows(k).Cells(1).Value)
 
                 ' Points are compared exactly and the first occurrence is kept. For example,
                 ' (0,0),(1,0),(0,0) gives two points.
@@ -553,7 +553,7 @@ Partial Public Class frm3D形状入力
 
         ' 背景色とテキスト色を決定
         Dim isDisabled As Boolean = False
-        For Each tab In specialTabs
+        For Each tab As TabPage In specialTabs
             If tabPage Is tab Then
                 isDisabled = TabColorDisabled
                 Exit For
