@@ -209,17 +209,17 @@ Public Class frm杭浮力用水位
                     mojiretsu = (j - 6) / 2
                     ' Pattern codes are 0 for 海側, 1 for 陸側 and 3 for 入力→. Any other code leaves
                     ' the cell unchanged.
-                    If Kento(I).DLPtn.Item(7 + mojiretsu) = 0 Then
+                    If Kento(I).DLPtn(7 + mojiretsu) = 0 Then
                         Grid.Rows(I).Cells(j).Value = "海側"
-                    ElseIf Kento(I).DLPtn.Item(7 + mojiretsu) = 1 Then
+                    ElseIf Kento(I).DLPtn(7 + mojiretsu) = 1 Then
                         Grid.Rows(I).Cells(j).Value = "陸側"
-                    ElseIf Kento(I).DLPtn.Item(7 + mojiretsu) = 3 Then
+                    ElseIf Kento(I).DLPtn(7 + mojiretsu) = 3 Then
                         Grid.Rows(I).Cells(j).Value = "入力→"
                     End If
                 ElseIf j >= 7 And j Mod 2 = 1 Then
                     Dim mojiretsu As Integer
                     mojiretsu = (j - 7) / 2
-                    Grid.Rows(I).Cells(j).Value = Format(Kento(I).DL.Item(7 + mojiretsu), "0.000")
+                    Grid.Rows(I).Cells(j).Value = Format(Kento(I).DL(7 + mojiretsu), "0.000")
                 End If
             Next j
         Next I
@@ -250,23 +250,23 @@ Public Class frm杭浮力用水位
                     ' With CKSw = 1 a level is stored only if it still matches the stored value
                     ' within 0.001, and with CKSw = 0 every level is stored. Val turns blank or
                     ' non-numeric text into 0, and "1.5m" into 1.5.
-                    If Math.Abs(Val(Grid.Rows(I).Cells(j).EditedFormattedValue) - Kento(I).DL.Item(7 + mojiretsu)) < 0.001 Or CKSw = 0 Then
-                        Kento(I).DL.Item(mojiretsu + 7) = Marume.funMarume(Val(Grid.Rows(I).Cells(j).EditedFormattedValue), 0.001, 0)
+                    If Math.Abs(Val(Grid.Rows(I).Cells(j).EditedFormattedValue) - Kento(I).DL(7 + mojiretsu)) < 0.001 Or CKSw = 0 Then
+                        Kento(I).DL(mojiretsu + 7) = Marume.funMarume(Val(Grid.Rows(I).Cells(j).EditedFormattedValue), 0.001, 0)
                     End If
                 ElseIf j >= 6 And j Mod 2 = 0 Then
 
                     mojiretsu = (j - 6) / 2
                     If Grid.Rows(I).Cells(j).Value = "海側" Then
-                        If Kento(I).DLPtn.Item(7 + mojiretsu) = 0 Or CKSw = 0 Then
-                            Kento(I).DLPtn.Item(7 + mojiretsu) = 0
+                        If Kento(I).DLPtn(7 + mojiretsu) = 0 Or CKSw = 0 Then
+                            Kento(I).DLPtn(7 + mojiretsu) = 0
                         End If
                     ElseIf Grid.Rows(I).Cells(j).Value = "陸側" Then
-                        If Kento(I).DLPtn.Item(7 + mojiretsu) = 1 Or CKSw = 0 Then
-                            Kento(I).DLPtn.Item(7 + mojiretsu) = 1
+                        If Kento(I).DLPtn(7 + mojiretsu) = 1 Or CKSw = 0 Then
+                            Kento(I).DLPtn(7 + mojiretsu) = 1
                         End If
                     ElseIf Grid.Rows(I).Cells(j).Value = "入力→" Then
-                        If Kento(I).DLPtn.Item(7 + mojiretsu) = 3 Or CKSw = 0 Then
-                            Kento(I).DLPtn.Item(7 + mojiretsu) = 3
+                        If Kento(I).DLPtn(7 + mojiretsu) = 3 Or CKSw = 0 Then
+                            Kento(I).DLPtn(7 + mojiretsu) = 3
                         End If
                     End If
                 End If

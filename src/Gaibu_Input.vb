@@ -10,7 +10,7 @@ Module Gaibu_Input
         Dim Leng As Integer
 
         ' A missing file only shows a warning and leaves the existing catalogue data unchanged.
-        If IO.File.Exists(FileName) = False Then
+        If System.IO.File.Exists(FileName) = False Then
             MsgBox("鋼管杭のカタログ値ファイル" & vbCrLf & _
                    "[" & FileName & "]" & vbCrLf & _
                    "の読み込みに失敗しました" & vbCrLf & _
@@ -86,7 +86,7 @@ Module Gaibu_Input
         Dim ns As Integer
         Dim PP As Integer = 0
 
-        If IO.File.Exists(FileName) = False Then
+        If System.IO.File.Exists(FileName) = False Then
             MsgBox("H鋼のカタログ値ファイル" & vbCrLf & _
                    "[" & FileName & "]" & vbCrLf & _
                    "の読み込みに失敗しました" & vbCrLf & _

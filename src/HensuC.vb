@@ -12,6 +12,59 @@ Module HensuC
 
     Public Const GGG As Double = 9.81
 
+    Public Const CKENTO_SU As Integer = KNTMAX '検討ケース数
+    Public Const KETA1 As Double = 0.1 'funMarume の丸め単位
+    Public Const KETA2 As Double = 0.01
+    Public Const KETA3 As Double = 0.001
+
+    Public Const ZERO As Integer = 0
+    Public Const ONE As Integer = 1
+    Public Const TWO As Integer = 2
+    Public Const THREE As Integer = 3
+    Public Const [ON] As Integer = 1
+    Public Const OFF As Integer = 0
+
+    'Block_Para.TJ の添字
+    Public Enum TTypeBBSw
+        sk = 0   '飽和
+        ss = 1   '湿潤
+        ss_M = 2 '水中
+    End Enum
+
+    'Block_Para.Type
+    Public Enum TTypeSelNo
+        RC = 0
+        Sand = 1
+        陸閘 = 2
+        NC = 3
+    End Enum
+
+    'frmMain.Disp_杭寸法Message の番号
+    Public Enum SetMsg As Short
+        上杭の種類を指定 = 0
+        継手杭の種類を指定
+        杭間隔
+        杭長
+        杭頭部計算で使用する埋め込み長
+        杭の傾斜角
+        入力値OR_カタログ値
+        杭外径
+        上杭厚さ
+        上杭厚さA
+        継手杭厚さ
+        継手杭厚さA
+        上部工下端から継手位置までの長さ
+        継手位置の許容応力度
+        H形鋼の高
+        H形鋼の幅
+        H形鋼のウェブ幅
+        H形鋼のフランジ幅
+        H形鋼設置方向
+        杭間隔1
+        縦断方向杭間隔比
+        矢板長
+    End Enum
+
     ''' <summary>
     ''' Only ini creates the arrays. set_sindo indexes them, so ini must run on the target first,
     ''' and Copy needs a source whose arrays exist.

@@ -66,8 +66,8 @@ Module Kyo構造体
 
     ''' <summary>
     ''' Members without a value number on from the previous one, so the trailing comments hold only
-    ''' while nothing is inserted above them. Values 23 to 38 have no name; Elt合計 is 40, so an array
-    ''' indexed by this enum needs 41 slots.
+    ''' while nothing is inserted above them. 23 to 38 are the loads only the gravity-type result
+    ''' display draws; Elt合計 is 40, so an array indexed by this enum needs 41 slots.
     ''' </summary>
     Enum enm外力
         Elt自重         '	0
@@ -93,6 +93,22 @@ Module Kyo構造体
         Elt他BV2		' 20
         Elt他BV3		' 21
         Elt他杭B		' 22
+        Elt増分主働     ' 23
+        Eltkp           ' 24
+        Elt慣性力躯体   ' 25
+        Elt慣性力増分躯体 ' 26
+        Elt地下水       ' 27
+        Elt踏面載荷     ' 28
+        Elt押え盛土     ' 29
+        Elt主働側土圧   ' 30
+        Elt受働側土圧   ' 31
+        Elt鉛直力例     ' 32
+        Elt常時の浮き   ' 33
+        EltVW主         ' 34
+        EltVW間詰め上   ' 35
+        Elt分担力1      ' 36
+        Elt分担力3      ' 37
+        Elt間詰め上     ' 38
 
         Elt津波 = 39
 

@@ -419,7 +419,7 @@ Module Mdl矢板
                     & 0 & 0 & ".csv"
         Dim iFileNo As Integer = FreeFile()
         Dim c As String = ","
-        Using sw As New IO.StreamWriter(fn, False _
+        Using sw As New System.IO.StreamWriter(fn, False _
                                         , System.Text.Encoding.GetEncoding("Shift-JIS"))
             sw.Write(zz0 & c)
             sw.Write(t1 & c)

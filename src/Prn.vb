@@ -33,7 +33,7 @@ Module PrnCSチャン
             FileOpen(FNumPdt, Kyo_PATH & "\ECaseCS" & KNo & ".pdt", OpenMode.Output)
             PrintLine(FNumPdt, "杭の算定[" & Kento(KNo).Name & "]")
             ' The header line takes the project file name without its extension.
-            PrintLine(FNumPdt, CalTool.DateTimeforPrn2(IO.Path.GetFileNameWithoutExtension(Hensu.Kyo_FILE)))
+            PrintLine(FNumPdt, CalTool.DateTimeforPrn2(System.IO.Path.GetFileNameWithoutExtension(Hensu.Kyo_FILE)))
             Call PrnKui.Prn杭の算定New(FNumPdt, KNo, Fnum_Start)
             For Rno = 0 To 1
 
@@ -464,7 +464,7 @@ NXTKno:
             ' Same file name as the pile routine; output mode overwrites any earlier file.
             FileOpen(FNumPdt, Kyo_PATH & "\ECaseCS" & KNo & ".pdt", OpenMode.Output)
             PrintLine(FNumPdt, "矢板の算定[" & Kento(KNo).Name & "]")
-            PrintLine(FNumPdt, CalTool.DateTimeforPrn2(IO.Path.GetFileNameWithoutExtension(Hensu.Kyo_FILE)))
+            PrintLine(FNumPdt, CalTool.DateTimeforPrn2(System.IO.Path.GetFileNameWithoutExtension(Hensu.Kyo_FILE)))
             ' Header block for the sheet pile; Fnum_Start starts at 1 as in the pile version.
             Call Prn矢板の算定(FNumPdt, KNo, Fnum_Start)
             For Rno = 0 To 1
@@ -868,7 +868,7 @@ NXTKno:
             Jou = Kento(KNo).Jou
             FileOpen(FNumPdt, Kyo_PATH & "\ECaseCN" & KNo & ".pdt", OpenMode.Output)
             PrintLine(FNumPdt, "杭の算定[" & Kento(KNo).Name & "]")
-            PrintLine(FNumPdt, CalTool.DateTimeforPrn2(IO.Path.GetFileNameWithoutExtension(Hensu.Kyo_FILE)))
+            PrintLine(FNumPdt, CalTool.DateTimeforPrn2(System.IO.Path.GetFileNameWithoutExtension(Hensu.Kyo_FILE)))
             Call PrnKui.Prn杭の算定New(FNumPdt, KNo, Fnum_Start)
             Dim Rno As Integer
             For Rno = 0 To 1
@@ -1629,7 +1629,7 @@ NXTKno:
         ' Output mode truncates, so the file always holds only the current run.
         FileOpen(FNumPdt, Kyo_PATH & "\FNeire.pdt", OpenMode.Output)
         PrintLine(FNumPdt, "根入れ部の検討")
-        PrintLine(FNumPdt, CalTool.DateTimeforPrn2(IO.Path.GetFileNameWithoutExtension(Hensu.Kyo_FILE)))
+        PrintLine(FNumPdt, CalTool.DateTimeforPrn2(System.IO.Path.GetFileNameWithoutExtension(Hensu.Kyo_FILE)))
         PrintLine(FNumPdt, "$M1 根入れ長の検討")
         PrintLine(FNumPdt, "$1  L1.pfm")
         PrintLine(FNumPdt, "$0  L1.pfm")
@@ -1967,7 +1967,7 @@ NXTKno:
             ' Same ECaseCN file names as the pile routine; the last one run overwrites.
             FileOpen(FNumPdt, Kyo_PATH & "\ECaseCN" & KNo & ".pdt", OpenMode.Output)
             PrintLine(FNumPdt, "矢板の算定[" & Kento(KNo).Name & "]")
-            PrintLine(FNumPdt, CalTool.DateTimeforPrn2(IO.Path.GetFileNameWithoutExtension(Hensu.Kyo_FILE)))
+            PrintLine(FNumPdt, CalTool.DateTimeforPrn2(System.IO.Path.GetFileNameWithoutExtension(Hensu.Kyo_FILE)))
             ' The sheet-pile header replaces the pile header. No stress sketch is printed in the
             ' stress pass.
             Call Prn矢板の算定(FNumPdt, KNo, Fnum_Start)

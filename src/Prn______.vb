@@ -30,7 +30,7 @@ Module Prn変位フレーム
                     FileOpen(FNum, Kyo_PATH & "\" & "ECaseCN" & CStr(PNum) & ".pdt", OpenMode.Output)
 
                     PrintLine(FNum, "杭の算定[" & Kento(PNum).Name & "]") '2011-01-25
-                    PrintLine(FNum, DateTimeforPrn2(IO.Path.GetFileNameWithoutExtension(Kyo_FILE))) '2010-09-08ADD
+                    PrintLine(FNum, DateTimeforPrn2(System.IO.Path.GetFileNameWithoutExtension(Kyo_FILE))) '2010-09-08ADD
 
                     ' The case body starts with the pile calculation output. The model figure and
                     ' node list follow only for the frame model (CalPtn 1).
@@ -935,7 +935,7 @@ Module Prn変位フレーム
                     FileOpen(FNum, Kyo_PATH & "\" & "ECaseCN" & CStr(PNum) & ".pdt", OpenMode.Output)
 
                     PrintLine(FNum, "杭の算定[" & Kento(PNum).Name & "]") '2011-01-25
-                    PrintLine(FNum, DateTimeforPrn2(IO.Path.GetFileNameWithoutExtension(Kyo_FILE))) '2010-09-08ADD
+                    PrintLine(FNum, DateTimeforPrn2(System.IO.Path.GetFileNameWithoutExtension(Kyo_FILE))) '2010-09-08ADD
 
                     Call Prn矢板の算定(FNum, PNum, Npdt規定)
                     If Kui.CalPtn = 1 Then

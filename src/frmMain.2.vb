@@ -215,7 +215,7 @@ Partial Public Class frmMain
             p = FreeFile()
             ' This relies on the ChDir above, because the existence check uses the full path.
             FileOpen(p, "YAITA_F.DAT", OpenMode.Input)
-            Input(p, Yaita.CatalogSw)
+            Microsoft.VisualBasic.Input(p, Yaita.CatalogSw)
             FileClose(p)
         End If
 
@@ -307,9 +307,9 @@ Partial Public Class frmMain
         ' The second recent entry is tested. If its text is not an existing file, data defaults to
         ' the DATA folder under Kyo_PATH.
         If File.Exists(RecentFile(1).Text) Then
-            Kyo_DATA_PATH = Path.GetDirectoryName(RecentFile(1).Text)
+            Kyo_DATA_PATH = Path.GetDirectoryName(RecentFile(1).Text) & "\"
         Else
-            Kyo_DATA_PATH = Kyo_PATH & "\DATA"
+            Kyo_DATA_PATH = Kyo_PATH & "\DATA\"
         End If
 
         ''''<10.7>''''
