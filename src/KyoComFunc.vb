@@ -79,6 +79,14 @@ Module KyoComFunc
     End Function
 
     ''' <summary>
+    ''' Stands for VB ChDrive: where paths have no drive letter (Mono on Linux) there is no drive to
+    ''' change, and VB's ChDrive would throw.
+    ''' </summary>
+    Public Sub ChDrive(ByVal Drive As String)
+        If System.IO.Path.VolumeSeparatorChar = ":"c Then VB.FileSystem.ChDrive(Drive)
+    End Sub
+
+    ''' <summary>
     ''' Returns the first active case (Sw not 0) among 0 to 9 whose Jou matches, or -1 if none does.
     ''' </summary>
     Function Get_Jou(JouNo As Integer) As Integer

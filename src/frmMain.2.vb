@@ -133,6 +133,11 @@ Partial Public Class frmMain
         Make_Grid_断面力算出位置(frmTab杭条件.GardeNia_GRID断面力算出位置5)
         Make_Grid_断面力算出位置(frmTab杭条件.GardeNia_GRID断面力算出位置6)
         Make_Grid_杭頭部(frmTab杭条件.GardeNia_GRID杭頭部)
+        AddHandler frmTab杭条件.AeC_GRID杭頭部.CellEnter, AddressOf AeC_GRID杭頭部_CellEnter
+        For Each Rdo As RadioButton In New RadioButton() {frmTab支持力.Radio中堀工法H24_0, frmTab支持力.Radio中堀工法H24_1, frmTab支持力.Radio中堀工法H24_2, frmTab支持力.Radio中堀工法H24_3, frmTab支持力.Radio中堀工法H24_4, frmTab支持力.Radio中堀工法H24_5}
+            AddHandler Rdo.CheckedChanged, AddressOf Radio中堀工法H24CheckedChanged
+        Next
+        AddHandler frmTab矢板条件.TxtYaitaChou.GotFocus, AddressOf TxtTxtYaitaChou_GotFocus
 
         ''''' <9.3> ''''
         HaName(0) = "波圧式－重複波"
@@ -311,6 +316,7 @@ Partial Public Class frmMain
         Else
             Kyo_DATA_PATH = Kyo_PATH & "\DATA"
         End If
+        Directory.CreateDirectory(Path.Combine(Kyo_PATH, "DATA"))
 
         ''''<10.7>''''
         zx_min = frmTab壁体構成.PicMain.ClientRectangle.Left

@@ -109,7 +109,7 @@ Partial Public Class frmMain
         If Not My.Computer.FileSystem.FileExists(Kyo_PATH & "\" & FileName) Then
             ErrMsg &= "「" & FileName & "」" & vbCrLf
         End If
-        FileName = "ViewGARDENIA2007.exe"
+        FileName = "ViewAEC2007.exe"
         If Not My.Computer.FileSystem.FileExists(Kyo_PATH & "\" & FileName) Then
             ErrMsg &= "「" & FileName & "」" & vbCrLf
         End If
