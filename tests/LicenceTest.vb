@@ -10,6 +10,16 @@ Public Class LicenceTest
         Application.DoEvents()
     End Sub
 
+    <Test, Order(0)>
+    Public Sub StartShowsTheMainWindowWithTheSevenInputTabs()
+        Dim F = WindowsApplication1.My.MyProject.Forms
+        For Each Tc As TabControl In {F.frmTab検討ケース.TabControl検討ケース, F.frmTab壁体構成.TabControl壁体, F.frmTab水位.TabControl水位, F.frmTab外力諸元.TabControl外力, F.frmTab杭条件.TabControl杭条件, F.frmTab矢板条件.TabControl矢板条件, F.frmTab支持力.TabControl支持}
+            Assert.AreSame(Frm, Tc.Parent)
+        Next
+        Assert.IsTrue(Frm.Visible)
+        Assert.IsTrue(System.IO.Directory.Exists(System.IO.Path.Combine(Kyo_PATH, "DATA")))
+    End Sub
+
     <Test, Order(1)>
     Public Sub RefusedWebLicenceStartsUnlicensedWithSavingRestricted()
         Assert.AreEqual(2, NetMode)
