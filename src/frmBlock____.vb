@@ -22,7 +22,8 @@ Public Class frmBlock任意形状
         If BlkPushNo = 0 Then
             blk_sw = 0
             WrkBno = SelBlkNo
-            Blk(WrkBno).ini()
+            ' 壁体構成画面で構成点を選択した時は、その点を使う
+            If Blk(WrkBno).NP = 0 Then Blk(WrkBno).ini()
             'No設定
             Blk(WrkBno).Bno = SearchBNo()
         Else
