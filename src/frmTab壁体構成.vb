@@ -155,7 +155,7 @@ Public Class frmTab壁体構成
 
     Private Function GridStep() As Double
         For Each s As Double In {0.5, 1.0, 2.0, 5.0, 10.0, 20.0, 50.0}
-            If s * z_scl >= 12 Then Return s
+            If s * z_scl >= 30 Then Return s
         Next
         Return 100.0
     End Function
