@@ -23,10 +23,6 @@ Module Hensu
     Public g_VerCheckFlag As Boolean
     Public DebugSw As Integer
     Public CaseNoG As Integer
-    Public SelBlkNo As Integer
-    Public BlkPushNo As Integer        '0:ブロック追加 以外:変更
-    Public BlkXmin As Double
-    Public BlkXmax As Double
     Public OldRadio土質杭列数No As Integer
     Public OldRadio土質状態No As Integer
     Public 震度帳票PrnSw As Integer

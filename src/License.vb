@@ -14,8 +14,6 @@ Module License
     Public g_Avoid As Boolean
     Public LMDate As String = ""                'ライセンス有効期限
     Public TDDate As String = ""                '本日(ライセンスサーバー)
-    Public g_VerCheckFlag As Boolean            '起動時に最新バージョンをチェック
-    Public AUTO_SW As Boolean                   '自動バージョンアップによる終了
 
     Private Const LicKey As String = "Software\GARDENIA Applications\GARDENIALicense2"
     Private Const NetKeyFile As String = "NetKey.DAT"
