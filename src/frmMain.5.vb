@@ -77,22 +77,32 @@ Partial Public Class frmMain
         If Doa.SouN(0) = 0 Then
             WindowsApplication1.frmTab外力諸元.Label119.Text = "Φ"
             WindowsApplication1.frmTab外力諸元.Label212.Text = ""
-            WindowsApplication1.frmTab外力諸元.LblΦ下R.Text = ""
+            WindowsApplication1.frmTab外力諸元.LblΦ下U.Text = ""
         Else
             WindowsApplication1.frmTab外力諸元.Label119.Text = "Φ上"
             WindowsApplication1.frmTab外力諸元.Label212.Text = "Φ下"
-            WindowsApplication1.frmTab外力諸元.LblΦ下R.Text = Format(Doa.Φ2(0), "0.0")
+            WindowsApplication1.frmTab外力諸元.LblΦ下U.Text = Format(Doa.Φ2(0), "0.0")
         End If
         If Doa.SouN(1) = 0 Then
             WindowsApplication1.frmTab外力諸元.Label148.Text = "Φ"
             WindowsApplication1.frmTab外力諸元.Label210.Text = ""
-            WindowsApplication1.frmTab外力諸元.LblΦ下U.Text = ""
+            WindowsApplication1.frmTab外力諸元.LblΦ下R.Text = ""
         Else
             WindowsApplication1.frmTab外力諸元.Label148.Text = "Φ上"
             WindowsApplication1.frmTab外力諸元.Label210.Text = "Φ下"
-            WindowsApplication1.frmTab外力諸元.LblΦ下U.Text = Format(Doa.Φ2(1), "0.0")
+            WindowsApplication1.frmTab外力諸元.LblΦ下R.Text = Format(Doa.Φ2(1), "0.0")
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' The three 他外力 partial-factor buttons of the 外力諸元 pages open the same H19 dialog as
+    ''' Btn部分係数詳細重力H19. Called once, when this window adopts TabControl外力.
+    ''' </summary>
+    Friend Sub Join外力諸元(ByVal Tab As frmTab外力諸元)
+        AddHandler Tab.Btn他外力部分係数H19集中.Click, AddressOf Btn他外力部分係数ダイアログ表示_Click
+        AddHandler Tab.Btn他外力部分係数H19分布H.Click, AddressOf Btn他外力部分係数ダイアログ表示_Click
+        AddHandler Tab.Btn他外力部分係数H19分布V.Click, AddressOf Btn他外力部分係数ダイアログ表示_Click
     End Sub
 
 #End Region
