@@ -3,7 +3,7 @@
 set -e
 cd "$(dirname "$0")/.."
 dotnet build tests/Tests.vbproj -nologo -v q -c Debug
-export MONO_IOMAP=all
+export MONO_IOMAP=all LC_ALL=ja_JP.SJIS
 set +e
 xvfb-run -a mono ~/.nuget/packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe \
   tests/bin/Debug/net48/WindowsApplication1.Tests.dll --noresult --labels=Before "$@" | tee tests/bin/console.log
