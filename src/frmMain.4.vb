@@ -15,7 +15,7 @@ Partial Public Class frmMain
         ' aCtl and aGD hold six slots each, and cChk holds five. Each group below fills only the
         ' slots its loop uses.
         Dim aCtl(5) As TextBox
-        Dim aGD(5) As AEC_CLASS28.AEC_GRID
+        Dim aGD(5) As AEC_GRID
         Dim cChk(4) As CheckBox
         TxtGName.Text = Jo.GName
         ' The name is shown both in the main text box and on the wall-composition tab.
@@ -662,7 +662,7 @@ Partial Public Class frmMain
         frmTab杭条件.txtDenboRitu.Text = Format(Kui.DenboRitu, "0.00")
 
 
-        Dim aGDfusyoku(5) As AEC_CLASS28.AEC_GRID
+        Dim aGDfusyoku(5) As AEC_GRID
         aGDfusyoku(0) = frmTab杭条件.AeC_GRID腐食1
         aGDfusyoku(1) = frmTab杭条件.AeC_GRID腐食2
         aGDfusyoku(2) = frmTab杭条件.AeC_GRID腐食3

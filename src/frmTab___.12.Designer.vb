@@ -443,36 +443,36 @@ Partial Class frmTab杭条件
         Me.Pic杭頭部.Size = New System.Drawing.Size(253, 324)
         Me.Pic杭頭部.TabIndex = 1
         Me.Pic杭頭部.TabStop = False
-        Me.GardeNia_GRID杭頭部.GARDENIA_Cell_Col_Flg = True
-        Me.GardeNia_GRID杭頭部.GARDENIA_Cell_EditFlg = True
-        Me.GardeNia_GRID杭頭部.GARDENIA_Cell_MAX_Value = 0
-        Me.GardeNia_GRID杭頭部.GARDENIA_Cell_MIN_Value = 0
-        Me.GardeNia_GRID杭頭部.GARDENIA_Cell_TxtEditFlg = True
-        Me.GardeNia_GRID杭頭部.GARDENIA_CellBackColorNotEdit = System.Drawing.Color.LightGray
-        Me.GardeNia_GRID杭頭部.GARDENIA_CellColorCheckOn = System.Drawing.Color.LightGreen
-        Me.GardeNia_GRID杭頭部.GARDENIA_CellForeColorNotEdit = System.Drawing.Color.Black
-        Me.GardeNia_GRID杭頭部.GARDENIA_CellPst_ReadOnlyFlg = False
-        Me.GardeNia_GRID杭頭部.GARDENIA_EnterFlg = False
-        Me.GardeNia_GRID杭頭部.GARDENIA_GridName = ""
-        Me.GardeNia_GRID杭頭部.GARDENIA_Gyo_CFlg = False
-        Me.GardeNia_GRID杭頭部.GARDENIA_Gyo_Nmax = 0
-        Me.GardeNia_GRID杭頭部.GARDENIA_HelpMsgCtl = Nothing
-        Me.GardeNia_GRID杭頭部.GARDENIA_HelpMsgFlag = False
-        Me.GardeNia_GRID杭頭部.Gardenia_Img_Click_Flg = True
-        Me.GardeNia_GRID杭頭部.GARDENIA_Img_Enb_Change = 0
-        Me.GardeNia_GRID杭頭部.GARDENIA_KeyCmdDelFlg = False
-        Me.GardeNia_GRID杭頭部.GARDENIA_LeaveEv_Flg = 0
-        Me.GardeNia_GRID杭頭部.GARDENIA_LineMenuFlag = False
-        Me.GardeNia_GRID杭頭部.GARDENIA_LineNoFlag = False
-        Me.GardeNia_GRID杭頭部.GARDENIA_ReadOnly_Flg = False
-        Me.GardeNia_GRID杭頭部.GARDENIA_RowCount = 0
-        Me.GardeNia_GRID杭頭部.GARDENIA_SelectCellColor_Flg = False
-        Me.GardeNia_GRID杭頭部.GARDENIA_Txt_Enb_Change = 0
-        Me.GardeNia_GRID杭頭部.AllowUserToAddRows = False
-        Me.GardeNia_GRID杭頭部.AllowUserToDeleteRows = False
-        Me.GardeNia_GRID杭頭部.AllowUserToResizeColumns = False
-        Me.GardeNia_GRID杭頭部.AllowUserToResizeRows = False
-        Me.GardeNia_GRID杭頭部.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
+        Me.AeC_GRID杭頭部.GARDENIA_Cell_Col_Flg = True
+        Me.AeC_GRID杭頭部.GARDENIA_Cell_EditFlg = True
+        Me.AeC_GRID杭頭部.GARDENIA_Cell_MAX_Value = 0
+        Me.AeC_GRID杭頭部.GARDENIA_Cell_MIN_Value = 0
+        Me.AeC_GRID杭頭部.GARDENIA_Cell_TxtEditFlg = True
+        Me.AeC_GRID杭頭部.GARDENIA_CellBackColorNotEdit = System.Drawing.Color.LightGray
+        Me.AeC_GRID杭頭部.GARDENIA_CellColorCheckOn = System.Drawing.Color.LightGreen
+        Me.AeC_GRID杭頭部.GARDENIA_CellForeColorNotEdit = System.Drawing.Color.Black
+        Me.AeC_GRID杭頭部.GARDENIA_CellPst_ReadOnlyFlg = False
+        Me.AeC_GRID杭頭部.GARDENIA_EnterFlg = False
+        Me.AeC_GRID杭頭部.GARDENIA_GridName = ""
+        Me.AeC_GRID杭頭部.GARDENIA_Gyo_CFlg = False
+        Me.AeC_GRID杭頭部.GARDENIA_Gyo_Nmax = 0
+        Me.AeC_GRID杭頭部.GARDENIA_HelpMsgCtl = Nothing
+        Me.AeC_GRID杭頭部.GARDENIA_HelpMsgFlag = False
+        Me.AeC_GRID杭頭部.Gardenia_Img_Click_Flg = True
+        Me.AeC_GRID杭頭部.GARDENIA_Img_Enb_Change = 0
+        Me.AeC_GRID杭頭部.GARDENIA_KeyCmdDelFlg = False
+        Me.AeC_GRID杭頭部.GARDENIA_LeaveEv_Flg = 0
+        Me.AeC_GRID杭頭部.GARDENIA_LineMenuFlag = False
+        Me.AeC_GRID杭頭部.GARDENIA_LineNoFlag = False
+        Me.AeC_GRID杭頭部.GARDENIA_ReadOnly_Flg = False
+        Me.AeC_GRID杭頭部.GARDENIA_RowCount = 0
+        Me.AeC_GRID杭頭部.GARDENIA_SelectCellColor_Flg = False
+        Me.AeC_GRID杭頭部.GARDENIA_Txt_Enb_Change = 0
+        Me.AeC_GRID杭頭部.AllowUserToAddRows = False
+        Me.AeC_GRID杭頭部.AllowUserToDeleteRows = False
+        Me.AeC_GRID杭頭部.AllowUserToResizeColumns = False
+        Me.AeC_GRID杭頭部.AllowUserToResizeRows = False
+        Me.AeC_GRID杭頭部.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
         DataGridViewCellStyle16.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle16.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle16.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
@@ -480,8 +480,8 @@ Partial Class frmTab杭条件
         DataGridViewCellStyle16.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle16.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle16.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.GardeNia_GRID杭頭部.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle16
-        Me.GardeNia_GRID杭頭部.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.AeC_GRID杭頭部.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle16
+        Me.AeC_GRID杭頭部.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         DataGridViewCellStyle17.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle17.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle17.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
@@ -489,10 +489,10 @@ Partial Class frmTab杭条件
         DataGridViewCellStyle17.SelectionBackColor = System.Drawing.Color.Navy
         DataGridViewCellStyle17.SelectionForeColor = System.Drawing.Color.White
         DataGridViewCellStyle17.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.GardeNia_GRID杭頭部.DefaultCellStyle = DataGridViewCellStyle17
-        Me.GardeNia_GRID杭頭部.Location = New System.Drawing.Point(554, 190)
-        Me.GardeNia_GRID杭頭部.Margin = New System.Windows.Forms.Padding(4)
-        Me.GardeNia_GRID杭頭部.Name = "GardeNia_GRID杭頭部"
+        Me.AeC_GRID杭頭部.DefaultCellStyle = DataGridViewCellStyle17
+        Me.AeC_GRID杭頭部.Location = New System.Drawing.Point(554, 190)
+        Me.AeC_GRID杭頭部.Margin = New System.Windows.Forms.Padding(4)
+        Me.AeC_GRID杭頭部.Name = "AeC_GRID杭頭部"
         DataGridViewCellStyle18.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle18.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle18.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
@@ -500,13 +500,13 @@ Partial Class frmTab杭条件
         DataGridViewCellStyle18.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle18.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle18.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.GardeNia_GRID杭頭部.RowHeadersDefaultCellStyle = DataGridViewCellStyle18
-        Me.GardeNia_GRID杭頭部.RowHeadersWidth = 62
-        Me.GardeNia_GRID杭頭部.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.GardeNia_GRID杭頭部.RowTemplate.Height = 18
-        Me.GardeNia_GRID杭頭部.ShowCellToolTips = False
-        Me.GardeNia_GRID杭頭部.Size = New System.Drawing.Size(441, 302)
-        Me.GardeNia_GRID杭頭部.TabIndex = 12
+        Me.AeC_GRID杭頭部.RowHeadersDefaultCellStyle = DataGridViewCellStyle18
+        Me.AeC_GRID杭頭部.RowHeadersWidth = 62
+        Me.AeC_GRID杭頭部.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.AeC_GRID杭頭部.RowTemplate.Height = 18
+        Me.AeC_GRID杭頭部.ShowCellToolTips = False
+        Me.AeC_GRID杭頭部.Size = New System.Drawing.Size(441, 302)
+        Me.AeC_GRID杭頭部.TabIndex = 12
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1827, 1271)
@@ -641,22 +641,22 @@ Partial Class frmTab杭条件
         Me.Group腐食範囲.ResumeLayout(False)
         Me.Pnl腐食6.ResumeLayout(False)
         Me.Pnl腐食6.PerformLayout()
-        CType(Me.GardeNia_GRID腐食6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID腐食6, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Pnl腐食5.ResumeLayout(False)
         Me.Pnl腐食5.PerformLayout()
-        CType(Me.GardeNia_GRID腐食5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID腐食5, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Pnl腐食4.ResumeLayout(False)
         Me.Pnl腐食4.PerformLayout()
-        CType(Me.GardeNia_GRID腐食4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID腐食4, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Pnl腐食3.ResumeLayout(False)
         Me.Pnl腐食3.PerformLayout()
-        CType(Me.GardeNia_GRID腐食3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID腐食3, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Pnl腐食2.ResumeLayout(False)
         Me.Pnl腐食2.PerformLayout()
-        CType(Me.GardeNia_GRID腐食2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID腐食2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Pnl腐食範囲1.ResumeLayout(False)
         Me.Pnl腐食範囲1.PerformLayout()
-        CType(Me.GardeNia_GRID腐食1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID腐食1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TabPage土質条件.ResumeLayout(False)
         Me.GroupBox65.ResumeLayout(False)
         Me.GroupBox65.PerformLayout()
@@ -666,7 +666,7 @@ Partial Class frmTab杭条件
         Me.GroupBox58.PerformLayout()
         Me.Group杭の支持機構.ResumeLayout(False)
         Me.Group杭の支持機構.PerformLayout()
-        CType(Me.GardeNia_GRID土層, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID土層, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel22.ResumeLayout(False)
         Me.Gpb_gm0603.ResumeLayout(False)
         Me.Gpb_gm0603.PerformLayout()
@@ -686,7 +686,7 @@ Partial Class frmTab杭条件
         Me.Pnl断面力算出位置6.ResumeLayout(False)
         Me.Panel97.ResumeLayout(False)
         Me.Panel97.PerformLayout()
-        CType(Me.GardeNia_GRID断面力算出位置6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID断面力算出位置6, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel98.ResumeLayout(False)
         Me.Panel98.PerformLayout()
         Me.Panel134.ResumeLayout(False)
@@ -694,7 +694,7 @@ Partial Class frmTab杭条件
         Me.Pnl断面力算出位置5.ResumeLayout(False)
         Me.Panel137.ResumeLayout(False)
         Me.Panel137.PerformLayout()
-        CType(Me.GardeNia_GRID断面力算出位置5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID断面力算出位置5, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel138.ResumeLayout(False)
         Me.Panel138.PerformLayout()
         Me.Panel139.ResumeLayout(False)
@@ -702,7 +702,7 @@ Partial Class frmTab杭条件
         Me.Pnl断面力算出位置4.ResumeLayout(False)
         Me.Panel141.ResumeLayout(False)
         Me.Panel141.PerformLayout()
-        CType(Me.GardeNia_GRID断面力算出位置4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID断面力算出位置4, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel142.ResumeLayout(False)
         Me.Panel142.PerformLayout()
         Me.Panel143.ResumeLayout(False)
@@ -710,7 +710,7 @@ Partial Class frmTab杭条件
         Me.Pnl断面力算出位置3.ResumeLayout(False)
         Me.Panel29.ResumeLayout(False)
         Me.Panel29.PerformLayout()
-        CType(Me.GardeNia_GRID断面力算出位置3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID断面力算出位置3, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel30.ResumeLayout(False)
         Me.Panel30.PerformLayout()
         Me.Panel32.ResumeLayout(False)
@@ -718,7 +718,7 @@ Partial Class frmTab杭条件
         Me.Pnl断面力算出位置2.ResumeLayout(False)
         Me.Panel24.ResumeLayout(False)
         Me.Panel24.PerformLayout()
-        CType(Me.GardeNia_GRID断面力算出位置2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID断面力算出位置2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel25.ResumeLayout(False)
         Me.Panel25.PerformLayout()
         Me.Panel26.ResumeLayout(False)
@@ -726,7 +726,7 @@ Partial Class frmTab杭条件
         Me.Pnl断面力算出位置1.ResumeLayout(False)
         Me.Panel20.ResumeLayout(False)
         Me.Panel20.PerformLayout()
-        CType(Me.GardeNia_GRID断面力算出位置1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID断面力算出位置1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel断面算出位置Y.ResumeLayout(False)
         Me.Panel断面算出位置Y.PerformLayout()
         Me.Panel断面算出位置No.ResumeLayout(False)
@@ -800,7 +800,7 @@ Partial Class frmTab杭条件
         Me.Panel杭頭部行幅.PerformLayout()
         Me.Panel62.ResumeLayout(False)
         CType(Me.Pic杭頭部, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GardeNia_GRID杭頭部, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AeC_GRID杭頭部, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub

@@ -269,23 +269,23 @@ Partial Class frmTab杭条件
     Friend WithEvents txtDenboNen As System.Windows.Forms.TextBox
     Friend WithEvents Group腐食範囲 As System.Windows.Forms.GroupBox
     Friend WithEvents Pnl腐食6 As System.Windows.Forms.Panel
-    Friend WithEvents GardeNia_GRID腐食6 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID腐食6 As WindowsApplication1.AEC_GRID
     Friend WithEvents Label511 As System.Windows.Forms.Label
     Friend WithEvents Pnl腐食5 As System.Windows.Forms.Panel
-    Friend WithEvents GardeNia_GRID腐食5 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID腐食5 As WindowsApplication1.AEC_GRID
     Friend WithEvents Label512 As System.Windows.Forms.Label
     Friend WithEvents Pnl腐食4 As System.Windows.Forms.Panel
-    Friend WithEvents GardeNia_GRID腐食4 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID腐食4 As WindowsApplication1.AEC_GRID
     Friend WithEvents Label513 As System.Windows.Forms.Label
     Friend WithEvents Pnl腐食3 As System.Windows.Forms.Panel
-    Friend WithEvents GardeNia_GRID腐食3 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID腐食3 As WindowsApplication1.AEC_GRID
     Friend WithEvents Label316 As System.Windows.Forms.Label
     Friend WithEvents Pnl腐食2 As System.Windows.Forms.Panel
-    Friend WithEvents GardeNia_GRID腐食2 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID腐食2 As WindowsApplication1.AEC_GRID
     Friend WithEvents Label323 As System.Windows.Forms.Label
     Friend WithEvents Pnl腐食範囲1 As System.Windows.Forms.Panel
     Friend WithEvents Label660 As System.Windows.Forms.Label
-    Friend WithEvents GardeNia_GRID腐食1 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID腐食1 As WindowsApplication1.AEC_GRID
     Friend WithEvents Label325 As System.Windows.Forms.Label
     Friend WithEvents TabPage土質条件 As System.Windows.Forms.TabPage
     Friend WithEvents GroupBox65 As System.Windows.Forms.GroupBox
@@ -315,7 +315,6 @@ Partial Class frmTab杭条件
     Friend WithEvents RadioDositu2 As System.Windows.Forms.RadioButton
     Friend WithEvents Label314 As System.Windows.Forms.Label
     Friend WithEvents RadioDositu3 As System.Windows.Forms.RadioButton
-    Friend WithEvents GardeNia_GRID土層 As WindowsApplication1.GARDENIA_GRID
     Friend WithEvents Panel22 As System.Windows.Forms.Panel
     Friend WithEvents RadioDosituJo2 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioDosituJo1 As System.Windows.Forms.RadioButton
@@ -371,7 +370,7 @@ Partial Class frmTab杭条件
     Friend WithEvents Pnl断面力算出位置6 As System.Windows.Forms.Panel
     Friend WithEvents Panel97 As System.Windows.Forms.Panel
     Friend WithEvents Label514 As System.Windows.Forms.Label
-    Friend WithEvents GardeNia_GRID断面力算出位置6 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID断面力算出位置6 As WindowsApplication1.AEC_GRID
     Friend WithEvents Panel98 As System.Windows.Forms.Panel
     Friend WithEvents Label516 As System.Windows.Forms.Label
     Friend WithEvents Panel134 As System.Windows.Forms.Panel
@@ -379,7 +378,7 @@ Partial Class frmTab杭条件
     Friend WithEvents Pnl断面力算出位置5 As System.Windows.Forms.Panel
     Friend WithEvents Panel137 As System.Windows.Forms.Panel
     Friend WithEvents Label518 As System.Windows.Forms.Label
-    Friend WithEvents GardeNia_GRID断面力算出位置5 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID断面力算出位置5 As WindowsApplication1.AEC_GRID
     Friend WithEvents Panel138 As System.Windows.Forms.Panel
     Friend WithEvents Label520 As System.Windows.Forms.Label
     Friend WithEvents Panel139 As System.Windows.Forms.Panel
@@ -387,7 +386,7 @@ Partial Class frmTab杭条件
     Friend WithEvents Pnl断面力算出位置4 As System.Windows.Forms.Panel
     Friend WithEvents Panel141 As System.Windows.Forms.Panel
     Friend WithEvents Label522 As System.Windows.Forms.Label
-    Friend WithEvents GardeNia_GRID断面力算出位置4 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID断面力算出位置4 As WindowsApplication1.AEC_GRID
     Friend WithEvents Panel142 As System.Windows.Forms.Panel
     Friend WithEvents Label524 As System.Windows.Forms.Label
     Friend WithEvents Panel143 As System.Windows.Forms.Panel
@@ -396,7 +395,7 @@ Partial Class frmTab杭条件
     Friend WithEvents Pnl断面力算出位置3 As System.Windows.Forms.Panel
     Friend WithEvents Panel29 As System.Windows.Forms.Panel
     Friend WithEvents Label394 As System.Windows.Forms.Label
-    Friend WithEvents GardeNia_GRID断面力算出位置3 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID断面力算出位置3 As WindowsApplication1.AEC_GRID
     Friend WithEvents Panel30 As System.Windows.Forms.Panel
     Friend WithEvents Label396 As System.Windows.Forms.Label
     Friend WithEvents Panel32 As System.Windows.Forms.Panel
@@ -404,7 +403,7 @@ Partial Class frmTab杭条件
     Friend WithEvents Pnl断面力算出位置2 As System.Windows.Forms.Panel
     Friend WithEvents Panel24 As System.Windows.Forms.Panel
     Friend WithEvents Label386 As System.Windows.Forms.Label
-    Friend WithEvents GardeNia_GRID断面力算出位置2 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID断面力算出位置2 As WindowsApplication1.AEC_GRID
     Friend WithEvents Panel25 As System.Windows.Forms.Panel
     Friend WithEvents Label392 As System.Windows.Forms.Label
     Friend WithEvents Panel26 As System.Windows.Forms.Panel
@@ -412,7 +411,7 @@ Partial Class frmTab杭条件
     Friend WithEvents Pnl断面力算出位置1 As System.Windows.Forms.Panel
     Friend WithEvents Panel20 As System.Windows.Forms.Panel
     Friend WithEvents Label390 As System.Windows.Forms.Label
-    Friend WithEvents GardeNia_GRID断面力算出位置1 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID断面力算出位置1 As WindowsApplication1.AEC_GRID
     Friend WithEvents Panel断面算出位置Y As System.Windows.Forms.Panel
     Friend WithEvents Label389 As System.Windows.Forms.Label
     Friend WithEvents Panel断面算出位置No As System.Windows.Forms.Panel
@@ -529,7 +528,7 @@ Partial Class frmTab杭条件
     Friend WithEvents Panel62 As System.Windows.Forms.Panel
     Friend WithEvents Label462 As System.Windows.Forms.Label
     Friend WithEvents Pic杭頭部 As System.Windows.Forms.PictureBox
-    Friend WithEvents GardeNia_GRID杭頭部 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID杭頭部 As WindowsApplication1.AEC_GRID
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents Radioｼﾞｬｲﾛﾌﾟﾚｽ工法qd4500 As System.Windows.Forms.RadioButton
     Friend WithEvents Label1 As System.Windows.Forms.Label

@@ -36,7 +36,7 @@ Partial Class frm結果表示統一版
     Friend WithEvents Label134 As System.Windows.Forms.Label
     Friend WithEvents Panel109 As System.Windows.Forms.Panel
     Friend WithEvents Label142 As System.Windows.Forms.Label
-    Friend WithEvents GardeNia_GRID重全1 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID重全1 As WindowsApplication1.AEC_GRID
     Friend WithEvents Panel重支持力 As System.Windows.Forms.Panel
     Friend WithEvents Panel43 As System.Windows.Forms.Panel
     Friend WithEvents Panel44 As System.Windows.Forms.Panel
@@ -74,7 +74,7 @@ Partial Class frm結果表示統一版
     Friend WithEvents Label141 As System.Windows.Forms.Label
     Friend WithEvents Panel67 As System.Windows.Forms.Panel
     Friend WithEvents Label86 As System.Windows.Forms.Label
-    Friend WithEvents GardeNia_GRID重全2 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID重全2 As WindowsApplication1.AEC_GRID
     Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents TabPage共荷重図 As System.Windows.Forms.TabPage
     Friend WithEvents Panel拡大等コマンド As System.Windows.Forms.Panel

@@ -51,7 +51,7 @@ Partial Class frm結果表示統一版
     Friend WithEvents Label100 As System.Windows.Forms.Label
     Friend WithEvents Panel105 As System.Windows.Forms.Panel
     Friend WithEvents Label101 As System.Windows.Forms.Label
-    Friend WithEvents GardeNia_GRID負の周面摩擦結果 As WindowsApplication1.GARDENIA_GRID
+    Friend WithEvents AeC_GRID負の周面摩擦結果 As WindowsApplication1.AEC_GRID
     Friend WithEvents Panel113 As System.Windows.Forms.Panel
     Friend WithEvents Panel114 As System.Windows.Forms.Panel
     Friend WithEvents Label104 As System.Windows.Forms.Label
