@@ -89,6 +89,5 @@ Partial Public Class frmMain
         Grid.StandardTab = True
         Grid.CurrentCell = Grid(0, 0)
         Grid.CurrentCell.Selected = False
-        ' セルに入ると説明図を行に合わせて替える
     End Sub
 End Class
