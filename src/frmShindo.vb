@@ -84,7 +84,7 @@ Public Class frmShindo
         i += 1 : Lbl_gm(i) = Lbl_gm08 : i += 1 : Lbl_gm(i) = Lbl_gm09
         i += 1 : Lbl_gm(i) = Lbl_gm10 : i += 1 : Lbl_gm(i) = Lbl_gm11 : i += 1
 
-        Draw_SGraph.gzh.Init() : Draw_SGraph.gln.Init()
+        Draw_SGraph.gzh.ini() : Draw_SGraph.gln.ini()
     End Sub
 
     '↓OK
@@ -1052,7 +1052,6 @@ NEXT_FUSEKI_END:
 
         SetFrmData()
         Call Enabled_Frm(SindoSansyutu.Cal_Fp, SindoSansyutu.Cal_Sp)
-        Call Set_Cmb_Data(Cmb_gm)
 
         LblD.Text = "堤体幅D(m)"
         If frmMain.ChkBlk(0) = 0 Then LblD.Text = "堤体幅D(m) 参考値[" & Format(Hensu.TeimenB, "0.000") & "m]"
@@ -1100,7 +1099,7 @@ NEXT_FUSEKI_END:
         End If
         ' KysCnt equals the number of combo rows and sizes every per-case loop.
         SindoSansyutu.KysCnt = cnt
-
+        Call Set_Cmb_Data(Cmb_gm)
 
     End Sub
 
@@ -1203,6 +1202,7 @@ NEXT_FUSEKI_END:
                 Pic_bm.DrawLine(Pens.Yellow, Mse_xa, Mse_ya, Mse_xa, Mse_yb) : Pic_bm.DrawLine(Pens.Yellow, Mse_xa, Mse_yb, Mse_xb, Mse_yb)
                 Pic_bm.DrawLine(Pens.Yellow, Mse_xb, Mse_yb, Mse_xb, Mse_ya) : Pic_bm.DrawLine(Pens.Yellow, Mse_xb, Mse_ya, Mse_xa, Mse_ya)
             End If
+            e.Graphics.DrawImage(Pic_gm.Image, 0, 0)
 
         End If
     End Sub

@@ -23,10 +23,13 @@ Module mdl設計震度グラフ
         Public np As Integer
         Public x() As Double
         Public y() As Double
+        Public Tim() As Double
+        Public Gal() As Double
         Public Sub ini()
             np = 0
             ReDim x(1024)
             ReDim y(1024)
+            ReDim Tim(1024) : ReDim Gal(1024)
             For i As Integer = 0 To 1024 - 1
                 x(i) = 0
                 y(i) = 0
