@@ -28,7 +28,7 @@ Partial Public Class frm3D形状入力
     Friend WithEvents Label6_5 As System.Windows.Forms.Label
     Friend WithEvents Label6_4 As System.Windows.Forms.Label
     Friend WithEvents Label6_3 As System.Windows.Forms.Label
-    Friend WithEvents GardeNia_GRIDXY As GARDENIA_GRID
+    Friend WithEvents GardeNia_GRIDXY As AEC_GRID
     Friend WithEvents Button6_2 As System.Windows.Forms.Button
     Friend WithEvents Button6_1 As System.Windows.Forms.Button
     Friend WithEvents ComboBox6_1 As System.Windows.Forms.ComboBox

@@ -163,7 +163,7 @@ Partial Class frm3D形状入力
         Me.Button6_1 = New System.Windows.Forms.Button()
         Me.ComboBox6_1 = New System.Windows.Forms.ComboBox()
         Me.GroupBox6_5 = New System.Windows.Forms.GroupBox()
-        Me.GardeNia_GRIDXY = New WindowsApplication1.GARDENIA_GRID()
+        Me.GardeNia_GRIDXY = New WindowsApplication1.AEC_GRID()
         Me.Label6_9 = New System.Windows.Forms.Label()
         Me.TextBox6_7 = New System.Windows.Forms.TextBox()
         Me.GroupBox6_4 = New System.Windows.Forms.GroupBox()
