@@ -38,7 +38,7 @@ Partial Module IO
         If WFlg <> 1 Then Syokika()
 
         'ファイル読込み開始
-        FileOpen(FileNum, DataFileName, OpenMode.Input)
+        FileOpen(FileNum, VB入力File(DataFileName), OpenMode.Input)
 
         ' The first number selects the layout; the second is checked only in editor mode.
         Input(FileNum, DFileVerRead)
