@@ -1,0 +1,4 @@
+Module Pil_Create
+    Sub Main()
+    End Sub
+End Module

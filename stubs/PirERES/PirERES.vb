@@ -1,0 +1,4 @@
+Module PirERES
+    Sub Main()
+    End Sub
+End Module

@@ -1,0 +1,4 @@
+Module kyohcal
+    Sub Main()
+    End Sub
+End Module
