@@ -2,15 +2,12 @@
 ' control that hosts an OpenTK 2.0 GraphicsContext, for the two views of the 3D shape form
 ' (frm3D形状入力). It has the members the form uses: MakeCurrent, SwapBuffers, AspectRatio,
 ' VSync, Context and the standard Control events (Load, Paint, Resize, mouse).
-Imports OpenTK.Graphics
-Imports OpenTK.Platform
-
 Namespace Global.OpenTK
     Public Class GLControl
         Inherits System.Windows.Forms.UserControl
 
-        Private ctx As GraphicsContext
-        Private wi As IWindowInfo
+        Private ctx As Graphics.GraphicsContext
+        Private wi As Platform.IWindowInfo
         Private vs As Boolean = True
 
         Public Sub New()
@@ -18,7 +15,7 @@ Namespace Global.OpenTK
             DoubleBuffered = False
         End Sub
 
-        Public ReadOnly Property Context As IGraphicsContext
+        Public ReadOnly Property Context As Graphics.IGraphicsContext
             Get
                 Return ctx
             End Get
@@ -46,11 +43,11 @@ Namespace Global.OpenTK
             Dim x11 As Type = Type.GetType("System.Windows.Forms.XplatUIX11, System.Windows.Forms")
             If x11 IsNot Nothing AndAlso Environment.OSVersion.Platform = PlatformID.Unix Then
                 Dim f = Function(n As String) x11.GetField(n, Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(Nothing)
-                wi = Utilities.CreateX11WindowInfo(CType(f("DisplayHandle"), IntPtr), CInt(f("ScreenNo")), Handle, CType(f("RootWindow"), IntPtr), IntPtr.Zero)
+                wi = Platform.Utilities.CreateX11WindowInfo(CType(f("DisplayHandle"), IntPtr), CInt(f("ScreenNo")), Handle, CType(f("RootWindow"), IntPtr), IntPtr.Zero)
             Else
-                wi = Utilities.CreateWindowsWindowInfo(Handle)
+                wi = Platform.Utilities.CreateWindowsWindowInfo(Handle)
             End If
-            ctx = New GraphicsContext(GraphicsMode.Default, wi)
+            ctx = New Graphics.GraphicsContext(Graphics.GraphicsMode.Default, wi)
             ctx.MakeCurrent(wi)
             ctx.LoadAll()
             ctx.SwapInterval = If(vs, 1, 0)

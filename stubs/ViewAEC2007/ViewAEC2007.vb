@@ -11,7 +11,10 @@ Module ViewAEC2007
         For Each f As String In Directory.GetFiles(dir).OrderBy(Function(s) s)
             If Path.GetExtension(f).ToUpper() = ".PDT" Then lst.Items.Add(Path.GetFileName(f))
         Next
-        AddHandler lst.SelectedIndexChanged, Sub() txt.Text = ReadText(Path.Combine(dir, CStr(lst.SelectedItem)))
+        AddHandler lst.SelectedIndexChanged, Sub()
+                                                 txt.Text = ReadText(Path.Combine(dir, CStr(lst.SelectedItem)))
+                                                 txt.Select(0, 0)
+                                             End Sub
         frm.Controls.Add(txt)
         frm.Controls.Add(lst)
         If lst.Items.Count > 0 Then lst.SelectedIndex = 0
