@@ -91,9 +91,9 @@ Partial Public Class frmMain
     Private Sub TabPage支持層_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton支持.MouseDown, 支持層ToolStripMenuItem.MouseDown
         Dim img As Image
         If Me.RadioSasituDo.Checked Then
-            img = Image.FromFile(Kyo_PATH & "\Material\mng支持力砂質土.png")
+            img = Image.FromFile(Kyo_PATH & "/Material/mng支持力砂質土.png")
         Else
-            img = Image.FromFile(Kyo_PATH & "\Material\mng支持力粘土層.png")
+            img = Image.FromFile(Kyo_PATH & "/Material/mng支持力粘土層.png")
         End If
         frmTab支持力.Pic重力式支持力.BackgroundImage = img
         frmTab支持力.Pic重力式支持力.BackgroundImageLayout = ImageLayout.Center

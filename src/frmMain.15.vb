@@ -248,15 +248,15 @@ Partial Public Class frmMain
             If Sdr.Name = Radio1列.Name Then
                 ' Image.FromFile throws if the file is missing under Kyo_PATH\Material. It keeps
                 ' the file open while the image is in use.
-                Dim img As Image = Image.FromFile(Kyo_PATH & "\Material\mng寸法列1.png")
+                Dim img As Image = Image.FromFile(Kyo_PATH & "/Material/mng寸法列1.png")
                 frmTab杭条件.Pic杭寸法.BackgroundImage = img
                 frmTab杭条件.Pic杭寸法.BackgroundImageLayout = ImageLayout.Center
             ElseIf Sdr.Name = Radio2列.Name Then
-                Dim img As Image = Image.FromFile(Kyo_PATH & "\Material\mng寸法列2.png")
+                Dim img As Image = Image.FromFile(Kyo_PATH & "/Material/mng寸法列2.png")
                 frmTab杭条件.Pic杭寸法.BackgroundImage = img
                 frmTab杭条件.Pic杭寸法.BackgroundImageLayout = ImageLayout.Center
             Else
-                Dim img As Image = Image.FromFile(Kyo_PATH & "\Material\mng寸法列3.png")
+                Dim img As Image = Image.FromFile(Kyo_PATH & "/Material/mng寸法列3.png")
                 frmTab杭条件.Pic杭寸法.BackgroundImage = img
                 frmTab杭条件.Pic杭寸法.BackgroundImageLayout = ImageLayout.Center
             End If

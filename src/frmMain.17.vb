@@ -54,17 +54,17 @@ Partial Public Class frmMain
         ' picture, including a header row index of -1. A new image is loaded from the Material
         ' folder on every cell entry.
         If 10 <= e.RowIndex And e.RowIndex <= 12 Then
-            Dim tmyImageRD As System.Drawing.Image = System.Drawing.Image.FromFile(Kyo_PATH & "\Material\" & "mng杭頭部部分.png")
+            Dim tmyImageRD As System.Drawing.Image = System.Drawing.Image.FromFile(Kyo_PATH & "/Material/" & "mng杭頭部部分.png")
 
             frmTab杭条件.Pic杭頭部.BackgroundImage = tmyImageRD
             frmTab杭条件.Pic杭頭部.BackgroundImageLayout = ImageLayout.Center
         ElseIf 3 <= e.RowIndex And e.RowIndex <= 4 Then
-            Dim tmyImageRD As System.Drawing.Image = System.Drawing.Image.FromFile(Kyo_PATH & "\Material\" & "mng杭頭部安全.png")
+            Dim tmyImageRD As System.Drawing.Image = System.Drawing.Image.FromFile(Kyo_PATH & "/Material/" & "mng杭頭部安全.png")
 
             frmTab杭条件.Pic杭頭部.BackgroundImage = tmyImageRD
             frmTab杭条件.Pic杭頭部.BackgroundImageLayout = ImageLayout.Center
         Else
-            Dim tmyImageRD As System.Drawing.Image = System.Drawing.Image.FromFile(Kyo_PATH & "\Material\" & "mng杭頭部共通.png")
+            Dim tmyImageRD As System.Drawing.Image = System.Drawing.Image.FromFile(Kyo_PATH & "/Material/" & "mng杭頭部共通.png")
 
             frmTab杭条件.Pic杭頭部.BackgroundImage = tmyImageRD
             frmTab杭条件.Pic杭頭部.BackgroundImageLayout = ImageLayout.Center

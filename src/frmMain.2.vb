@@ -94,15 +94,15 @@ Partial Public Class frmMain
 
         '*** ボタンイメージ ***
         ReDim GcImg(2, 2)
-        GcImg(0, 0) = New Bitmap(Kyo_PATH & "\Material\G_BAR.GIF")
-        GcImg(0, 1) = New Bitmap(Kyo_PATH & "\Material\G_ON.GIF")
-        GcImg(0, 2) = New Bitmap(Kyo_PATH & "\Material\G_OFF.GIF")
-        GcImg(1, 0) = New Bitmap(Kyo_PATH & "\Material\G_UMI.GIF")
-        GcImg(1, 1) = New Bitmap(Kyo_PATH & "\Material\G_RIKU.GIF")
-        GcImg(1, 2) = New Bitmap(Kyo_PATH & "\Material\G_BAR.GIF")
-        GcImg(2, 0) = New Bitmap(Kyo_PATH & "\Material\G_常時.GIF")
-        GcImg(2, 1) = New Bitmap(Kyo_PATH & "\Material\G_地震時.GIF")
-        GcImg(2, 2) = New Bitmap(Kyo_PATH & "\Material\G_BAR.GIF")
+        GcImg(0, 0) = New Bitmap(Kyo_PATH & "/Material/G_BAR.GIF")
+        GcImg(0, 1) = New Bitmap(Kyo_PATH & "/Material/G_ON.GIF")
+        GcImg(0, 2) = New Bitmap(Kyo_PATH & "/Material/G_OFF.GIF")
+        GcImg(1, 0) = New Bitmap(Kyo_PATH & "/Material/G_UMI.GIF")
+        GcImg(1, 1) = New Bitmap(Kyo_PATH & "/Material/G_RIKU.GIF")
+        GcImg(1, 2) = New Bitmap(Kyo_PATH & "/Material/G_BAR.GIF")
+        GcImg(2, 0) = New Bitmap(Kyo_PATH & "/Material/G_常時.GIF")
+        GcImg(2, 1) = New Bitmap(Kyo_PATH & "/Material/G_地震時.GIF")
+        GcImg(2, 2) = New Bitmap(Kyo_PATH & "/Material/G_BAR.GIF")
 
         frmTab検討ケース.Make_Grid_検討ケース(frmTab検討ケース.GardeNia_GRD検討ケース組合せ)
         frmTab水位.Make_Grid_水位(frmTab水位.GardeNia_GRID水位, 0, 0)
@@ -345,15 +345,15 @@ Partial Public Class frmMain
         If File.Exists(Kyo_PATH & "\A_KEKKA.CAL") Then Kill(Kyo_PATH & "\A_KEKKA.CAL")
 
         ' *** 背景画像の設定 ***
-        Dim generatedImage As Image = Image.FromFile(Kyo_PATH & "\Material\mng支持力砂質土.png")
+        Dim generatedImage As Image = Image.FromFile(Kyo_PATH & "/Material/mng支持力砂質土.png")
         frmTab支持力.Pic重力式支持力.BackgroundImage = generatedImage
         frmTab支持力.Pic重力式支持力.BackgroundImageLayout = ImageLayout.Center
 
-        generatedImage = Image.FromFile(Kyo_PATH & "\Material\mng静水圧通常.png")
+        generatedImage = Image.FromFile(Kyo_PATH & "/Material/mng静水圧通常.png")
         frmTab外力諸元.Pic静水圧形状1.BackgroundImage = generatedImage
         frmTab外力諸元.Pic静水圧形状1.BackgroundImageLayout = ImageLayout.Center
 
-        generatedImage = Image.FromFile(Kyo_PATH & "\Material\mng杭頭部共通.png")
+        generatedImage = Image.FromFile(Kyo_PATH & "/Material/mng杭頭部共通.png")
         frmTab杭条件.Pic杭頭部.BackgroundImage = generatedImage
         frmTab杭条件.Pic杭頭部.BackgroundImageLayout = ImageLayout.Center
 

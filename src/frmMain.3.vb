@@ -134,7 +134,7 @@ Partial Public Class frmMain
                 Dim Wim基礎 As Image
                 ' Image.FromFile throws if the file is missing under Kyo_PATH; nothing here
                 ' catches it.
-                Wim基礎 = Image.FromFile(Kyo_PATH & "\Material\mng基礎重力式.png")
+                Wim基礎 = Image.FromFile(Kyo_PATH & "/Material/mng基礎重力式.png")
 
                 Pic基礎形状.BackgroundImage = Wim基礎
                 Pic基礎形状.BackgroundImageLayout = ImageLayout.Center
@@ -156,7 +156,7 @@ Partial Public Class frmMain
             ElseIf WRadio.Name = Radio杭式.Name Then
 
                 Dim Wim基礎 As Image
-                Wim基礎 = Image.FromFile(Kyo_PATH & "\Material\mng基礎杭式.png")
+                Wim基礎 = Image.FromFile(Kyo_PATH & "/Material/mng基礎杭式.png")
 
                 Pic基礎形状.BackgroundImage = Wim基礎
                 Pic基礎形状.BackgroundImageLayout = ImageLayout.Center
@@ -176,7 +176,7 @@ Partial Public Class frmMain
             ElseIf WRadio.Name = Radio矢板式.Name Then
 
                 Dim Wim基礎 As Image
-                Wim基礎 = Image.FromFile(Kyo_PATH & "\Material\mng基礎杭式.png")
+                Wim基礎 = Image.FromFile(Kyo_PATH & "/Material/mng基礎杭式.png")
 
                 Pic基礎形状.BackgroundImage = Wim基礎
                 Pic基礎形状.BackgroundImageLayout = ImageLayout.Center

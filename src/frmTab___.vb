@@ -85,7 +85,7 @@ Partial Public Class frmTab杭条件
         ' This is the only field on the tab that swaps the diagram. The other handlers change just
         ' the help message. Image.FromFile throws if the file is missing and keeps the file open
         ' while the image is in use.
-        Dim img As Image = System.Drawing.Image.FromFile(Hensu.Kyo_PATH + "\Material\mng杭縦断方向間隔.png")
+        Dim img As Image = System.Drawing.Image.FromFile(Hensu.Kyo_PATH + "/Material/mng杭縦断方向間隔.png")
         Me.Pic杭寸法.BackgroundImage = img
         Me.Pic杭寸法.BackgroundImageLayout = ImageLayout.Center
     End Sub
@@ -96,15 +96,15 @@ Partial Public Class frmTab杭条件
     ''' </summary>
     Private Sub TxtJyudanKankaku_LostFocus(sender As Object, e As System.EventArgs) Handles TxtJyudanKankaku.LostFocus
         If frmMain.Radio1列.Checked = True Then
-            Dim img As Image = System.Drawing.Image.FromFile(Hensu.Kyo_PATH + "\Material\mng寸法列1.png")
+            Dim img As Image = System.Drawing.Image.FromFile(Hensu.Kyo_PATH + "/Material/mng寸法列1.png")
             Me.Pic杭寸法.BackgroundImage = img
             Me.Pic杭寸法.BackgroundImageLayout = ImageLayout.Center
         ElseIf frmMain.Radio2列.Checked = True Then
-            Dim img As Image = System.Drawing.Image.FromFile(Hensu.Kyo_PATH + "\Material\mng寸法列2.png")
+            Dim img As Image = System.Drawing.Image.FromFile(Hensu.Kyo_PATH + "/Material/mng寸法列2.png")
             Me.Pic杭寸法.BackgroundImage = img
             Me.Pic杭寸法.BackgroundImageLayout = ImageLayout.Center
         Else
-            Dim img As Image = System.Drawing.Image.FromFile(Hensu.Kyo_PATH + "\Material\mng寸法列3.png")
+            Dim img As Image = System.Drawing.Image.FromFile(Hensu.Kyo_PATH + "/Material/mng寸法列3.png")
             Me.Pic杭寸法.BackgroundImage = img
             Me.Pic杭寸法.BackgroundImageLayout = ImageLayout.Center
         End If
