@@ -34,9 +34,6 @@ Partial Module IO
         DatTitle = ""
         FileNum = FreeFile()
 
-        'ワーク変数初期化
-        If WFlg <> 1 Then Syokika()
-
         'ファイル読込み開始
         FileOpen(FileNum, VB入力File(DataFileName), OpenMode.Input)
 
@@ -62,6 +59,8 @@ Partial Module IO
                 Read_DFile = -1
                 Exit Function
             End If
+            'ワーク変数初期化 (a refused file leaves the data as it was)
+            Syokika()
         Else                  'データエディタでは古すぎるか新しすぎる場合中止
             ' The editor check uses the second version number. Values of -3 or lower are refused
             ' without a message.

@@ -230,17 +230,7 @@ Partial Module IO
     Public Sub GetRecentFile()
 
         Dim sDefault As String
-
-        ' If RecentFile has never been saved, there will be no default value. Set the return
-        sDefault = GetSetting(ThisApp, ThisKey, "RecentFile1", "")
-        ' With no saved history, the menu is left untouched.
-        If sDefault = vbNullString Then Exit Sub
-
-        ' If RecentFile exists, read contents of entire key and save to temp arrays.
-        Dim allsettings As Object
-
         Dim i As Integer
-        allsettings = GetAllSettings(ThisApp, ThisKey)
 
         ' First truncate recent file list by deleting items
         ' from previous list.
@@ -249,17 +239,28 @@ Partial Module IO
             RecentFile(i + 1).Visible = False
         Next
 
+        ' If RecentFile has never been saved, there will be no default value. Set the return
+        sDefault = GetSetting(ThisApp, ThisKey, "RecentFile1", "")
+        ' With no saved history, the menu stays empty.
+        If sDefault = vbNullString Then Exit Sub
+
+        ' If RecentFile exists, read contents of entire key and save to temp arrays.
+        Dim allsettings As Object
+
+        allsettings = GetAllSettings(ThisApp, ThisKey)
+
         ' Finally, write information into recent file list.
         Dim max As Integer
         ' GetAllSettings returns a two-column array of key and value, and this is the last row
-        ' index. Each row i fills menu slot i+1.
+        ' index. Each row fills the menu slot its key names (RecentFile1 is slot 1): the rows need
+        ' not come in key order (Mono's registry gives them in hash order).
         max = UBound(allsettings)
         For i = 0 To max
 
             ' Set Menu Item Text.
-            RecentFile(i + 1).Text = CStr(allsettings(i, 1))
+            RecentFile(CInt(Mid(allsettings(i, 0), 11))).Text = CStr(allsettings(i, 1))
             ' Make Item Visible.
-            RecentFile(i + 1).Visible = True
+            RecentFile(CInt(Mid(allsettings(i, 0), 11))).Visible = True
 
         Next
 
@@ -387,11 +388,11 @@ Partial Module IO
             FPath = "" : FName = "" : Exit Sub
         End If
 
-        ' If no backslash is found, Strp ends at 0. FPath is then "" and FName is the whole
+        ' If no separator is found, Strp ends at 0. FPath is then "" and FName is the whole
         ' string. For example, "C:\a\b.kyo" gives "C:\a\" (with the trailing backslash) and
-        ' "b.kyo".
+        ' "b.kyo"; the dialogs of Mono give "/a/b.kyo", split the same way at "/".
         For Strp = Len(FullPathStr) To 1 Step -1
-            If Mid(FullPathStr, Strp, 1) = "\" Then Exit For
+            If Mid(FullPathStr, Strp, 1) = "\" Or Mid(FullPathStr, Strp, 1) = "/" Then Exit For
         Next
 
         FPath = Mid(FullPathStr, 1, Strp)

@@ -35,12 +35,11 @@ Partial Module IO
             Buff = FileName
         End If
 
-        ' Runs before the read, so Kyo_DATA_PATH and Kyo_FILE already name the chosen file at this
-        ' point.
-        GetFilePath(Buff, Kyo_DATA_PATH, Kyo_FILE)
         If Read_DFile(Buff, 0) <> 0 Then
             Open_DFile = 1 : Exit Function
         End If
+        ' Only a file that was read becomes the current file that 上書き保存 writes to.
+        GetFilePath(Buff, Kyo_DATA_PATH, Kyo_FILE)
         XmlTool.ReadXML(Buff, modelData)
         UpdateFileMenu(Buff)
         Dim I As Integer = 0

@@ -486,21 +486,22 @@ SkipExit:
         zy_min = frmTab壁体構成.PicMain.ClientRectangle.Top
         zy_max = frmTab壁体構成.PicMain.ClientRectangle.Height
         Call Syokika()
+        XmlTool.InitModelData()
         ' The combination file, if present, is loaded after Syokika so its cases are not reset
         ' again.
         If File.Exists(Kyo_PATH + "\組合せ.ini") = True Then
             Call Open_検討ケースFile(0, Hensu.Kyo_PATH + "\組合せ.ini")
         End If
 
-        ' The working copy DataFileA.kyo in Kyo_PATH is rewritten to match the data just reset.
-        ' Both writes use the same path.
-        Write_DFile_Stream(Kyo_PATH + "/DataFileA.kyo", 0)
-        XmlTool.WriteXML(Kyo_PATH + "/DataFileA.kyo", modelData)
-
         frmTab壁体構成.Mk_Dan_xyminmax(0)
         frmTab壁体構成.Mk_Dan_scl()
         Call SetValue()
         ToolStrip2ClickAction(TabControl設計)
+
+        ' The working copy DataFileA.kyo in Kyo_PATH is rewritten to match the data just reset,
+        ' once the drawing and the pages have set theirs (as after 開く).
+        Write_DFile_Stream(Kyo_PATH + "/DataFileA.kyo", 0)
+        XmlTool.WriteXML(Kyo_PATH + "/DataFileA.kyo", modelData)
         frmTab外力諸元.LblIitamax.Text = "----"
         frmTab外力諸元.LblFrCal.Text = "----"
 
