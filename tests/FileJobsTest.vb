@@ -19,15 +19,16 @@ Public Class FileJobsTest
 
     <OneTimeTearDown>
     Public Sub Finish()
+        System.IO.Directory.Delete(Dir, True)
         If GetSetting(IO.ThisApp, IO.ThisKey, "RecentFile1", "") <> "" Then DeleteSetting(IO.ThisApp, IO.ThisKey)
         If 元の履歴 IsNot Nothing Then
             For i As Integer = 0 To UBound(元の履歴) : SaveSetting(IO.ThisApp, IO.ThisKey, 元の履歴(i, 0), 元の履歴(i, 1)) : Next
         End If
     End Sub
 
-    Private Sub ハンドラ(ByVal Name As String, Optional ByVal Sender As Object = Nothing)
-        GetType(frmMain).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, {Sender, EventArgs.Empty})
-    End Sub
+    Private Function ハンドラ(ByVal Name As String, Optional ByVal Sender As Object = Nothing) As Object
+        Return GetType(frmMain).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, {Sender, EventArgs.Empty})
+    End Function
 
     ' Answers the modal windows that come up while Action runs: a file dialog gets FileName and
     ' its OK, a message box is closed. Their titles are kept in Shown.
@@ -127,7 +128,7 @@ Public Class FileJobsTest
         Kento(2).Sw = 1 : Kento(2).Name = "津波時（最大）" : Jo.GName = "名前付き保存"
         Frm.SetValue()
         Dim Shown As New List(Of String)
-        Assert.AreEqual(True, 応答(Function() IO.SaveAs_DFile(), Shown, "保存先.kyo"))
+        応答(Function() ハンドラ("名前を付けて保存AToolStripMenuItem_Click"), Shown, "保存先.kyo")
         Dim F As String = System.IO.Path.Combine(Dir, "保存先.kyo")
         Assert.AreEqual("名前を付けて保存", Shown.Single())
         Assert.AreEqual(WindowsApplication1.My.MyProject.Application.Info.Title & " Ver." & SystemVer & " - 保存先", Frm.Text)
@@ -137,8 +138,9 @@ Public Class FileJobsTest
         ハンドラ("新規作成NToolStripMenuItem_Click")
         Assert.AreEqual("", Kento(2).Name)
         Shown.Clear()
-        Assert.AreEqual(0, 応答(Function() IO.Open_DFile(0, ""), Shown, "保存先.kyo"))
+        応答(Function() ハンドラ("開くOToolStripMenuItem_Click"), Shown, "保存先.kyo")
         Assert.AreEqual("開く", Shown.Single())
+        Assert.IsTrue(Frm.ToolStripButton壁体.Checked)
         Assert.AreEqual("津波時（最大）", Kento(2).Name) : Assert.AreEqual("名前付き保存", Jo.GName)
         Assert.AreEqual(WindowsApplication1.My.MyProject.Application.Info.Title & " Ver." & SystemVer & " - 保存先", Frm.Text)
         Assert.AreEqual(Dir & "/", Kyo_DATA_PATH) : Assert.AreEqual("保存先.kyo", Kyo_FILE)
@@ -147,7 +149,7 @@ Public Class FileJobsTest
         CollectionAssert.IsEmpty(Shown)
 
         Kento(2).Name = "上書き" : Frm.SetValue()
-        Assert.AreEqual(-1, IO.File_Save())
+        ハンドラ("上書き保存SToolStripMenuItem_Click")
         Syokika()
         Assert.AreEqual(0, IO.Read_DFile(F))
         Assert.AreEqual("上書き", Kento(2).Name)
@@ -166,7 +168,7 @@ Public Class FileJobsTest
         Assert.AreEqual(Gone, Frm.MenuItem_RecentFile02.Text)
 
         Dim Shown As New List(Of String)
-        応答(Function() ハンドラ2("MenuItem_RecentFile01_Click", Frm.MenuItem_RecentFile02), Shown)
+        応答(Function() ハンドラ("MenuItem_RecentFile01_Click", Frm.MenuItem_RecentFile02), Shown)
         CollectionAssert.AreEqual({"読み込みエラー"}, Shown)
         Assert.AreEqual(A, GetSetting(IO.ThisApp, IO.ThisKey, "RecentFile1", ""))
         Assert.AreEqual("", GetSetting(IO.ThisApp, IO.ThisKey, "RecentFile2", ""))
@@ -175,18 +177,14 @@ Public Class FileJobsTest
 
         ハンドラ("MenuItem_RecentFile01_Click", Frm.MenuItem_RecentFile02)
         Assert.AreEqual("最近のケース", Kento(3).Name)
+        Assert.IsTrue(Frm.ToolStripButton壁体.Checked)
         Assert.AreEqual(WindowsApplication1.My.MyProject.Application.Info.Title & " Ver." & SystemVer & " - 最近Ａ", Frm.Text)
 
         System.IO.File.Delete(A)
         Shown.Clear()
-        応答(Function() ハンドラ2("MenuItem_RecentFile01_Click", Frm.MenuItem_RecentFile02), Shown)
+        応答(Function() ハンドラ("MenuItem_RecentFile01_Click", Frm.MenuItem_RecentFile02), Shown)
         Assert.AreEqual(1, Shown.Count)
         Assert.AreEqual("", GetSetting(IO.ThisApp, IO.ThisKey, "RecentFile1", ""))
         Assert.IsFalse(Frm.MenuItem_RecentFile02.Available)
     End Sub
-
-    Private Function ハンドラ2(ByVal Name As String, ByVal Sender As Object) As Object
-        ハンドラ(Name, Sender)
-        Return Nothing
-    End Function
 End Class
