@@ -252,6 +252,8 @@ Public Class frm杭浮力用水位
                     ' non-numeric text into 0, and "1.5m" into 1.5.
                     If Math.Abs(Val(Grid.Rows(I).Cells(j).EditedFormattedValue) - Kento(I).DL(7 + mojiretsu)) < 0.001 Or CKSw = 0 Then
                         Kento(I).DL(mojiretsu + 7) = Marume.funMarume(Val(Grid.Rows(I).Cells(j).EditedFormattedValue), 0.001, 0)
+                    Else
+                        Get_Grid_水位_杭浮力 = 1
                     End If
                 ElseIf j >= 6 And j Mod 2 = 0 Then
 
@@ -259,14 +261,20 @@ Public Class frm杭浮力用水位
                     If Grid.Rows(I).Cells(j).Value = "海側" Then
                         If Kento(I).DLPtn(7 + mojiretsu) = 0 Or CKSw = 0 Then
                             Kento(I).DLPtn(7 + mojiretsu) = 0
+                        Else
+                            Get_Grid_水位_杭浮力 = 1
                         End If
                     ElseIf Grid.Rows(I).Cells(j).Value = "陸側" Then
                         If Kento(I).DLPtn(7 + mojiretsu) = 1 Or CKSw = 0 Then
                             Kento(I).DLPtn(7 + mojiretsu) = 1
+                        Else
+                            Get_Grid_水位_杭浮力 = 1
                         End If
                     ElseIf Grid.Rows(I).Cells(j).Value = "入力→" Then
                         If Kento(I).DLPtn(7 + mojiretsu) = 3 Or CKSw = 0 Then
                             Kento(I).DLPtn(7 + mojiretsu) = 3
+                        Else
+                            Get_Grid_水位_杭浮力 = 1
                         End If
                     End If
                 End If

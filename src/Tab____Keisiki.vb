@@ -145,5 +145,17 @@ Partial Public Class frmTab杭条件
         sender.SelectAll()
     End Sub
 
-
+    '　テキストボックスがフォーカスを失った時に、SetValue と同じ桁数で丸めた文字列にする
+    Private Sub TextBox0_Leave(sender As Object, e As EventArgs) Handles txtDenboNen.Leave, txtTaiyoNen.Leave
+        sender.Text = Format(Val(sender.Text), "0")
+    End Sub
+    Private Sub TextBox00_Leave(sender As Object, e As EventArgs) Handles TxtH鋼高さ1.Leave, TxtH鋼高さ2.Leave, TxtH鋼高さ3.Leave, TxtH鋼高さ4.Leave, TxtH鋼高さ5.Leave, TxtH鋼高さ6.Leave, TxtH鋼幅1.Leave, TxtH鋼幅2.Leave, TxtH鋼幅3.Leave, TxtH鋼幅4.Leave, TxtH鋼幅5.Leave, TxtH鋼幅6.Leave, TxtH鋼ウェブ1.Leave, TxtH鋼ウェブ2.Leave, TxtH鋼ウェブ3.Leave, TxtH鋼ウェブ4.Leave, TxtH鋼ウェブ5.Leave, TxtH鋼ウェブ6.Leave, TxtH鋼フランジ1.Leave, TxtH鋼フランジ2.Leave, TxtH鋼フランジ3.Leave, TxtH鋼フランジ4.Leave, TxtH鋼フランジ5.Leave, TxtH鋼フランジ6.Leave, Txt外径直接1.Leave, Txt外径直接2.Leave, Txt外径直接3.Leave, Txt外径直接4.Leave, Txt外径直接5.Leave, Txt外径直接6.Leave, Txt杭厚直接本1.Leave, Txt杭厚直接本2.Leave, Txt杭厚直接本3.Leave, Txt杭厚直接本4.Leave, Txt杭厚直接本5.Leave, Txt杭厚直接本6.Leave, Txt杭厚直接継1.Leave, Txt杭厚直接継2.Leave, Txt杭厚直接継3.Leave, Txt杭厚直接継4.Leave, Txt杭厚直接継5.Leave, Txt杭厚直接継6.Leave, Txt杭のヤング係数1.Leave, Txt杭のヤング係数2.Leave, Txt杭のヤング係数3.Leave, Txt杭のヤング係数4.Leave, Txt杭のヤング係数5.Leave, Txt杭のヤング係数6.Leave, Txt継手位置応力低減率1.Leave, Txt継手位置応力低減率2.Leave, Txt継手位置応力低減率3.Leave, Txt継手位置応力低減率4.Leave, Txt継手位置応力低減率5.Leave, Txt継手位置応力低減率6.Leave, Txt埋込長1.Leave, Txt埋込長2.Leave, Txt埋込長3.Leave, Txt埋込長4.Leave, Txt埋込長5.Leave, Txt埋込長6.Leave, TxtQPitch.Leave, TxtX.Leave, txtAlfa40.Leave, txtAlfa41.Leave, txtAlfa42.Leave, txtAlfa50.Leave, txtAlfa51.Leave, txtAlfa52.Leave, txtKsInput0.Leave, txtKcInput0.Leave, txtKcInput1.Leave
+        sender.Text = Format(Val(sender.Text), "0.0")
+    End Sub
+    Private Sub TextBox000_Leave(sender As Object, e As EventArgs) Handles TxtNeireX_Neire.Leave, TxtNeireX_Tugite.Leave, Txt杭頭部材料系数コンクリート.Leave, Txt杭頭部構造物係数0.Leave, Txt杭頭部構造物係数1.Leave, Txt杭頭部構造物係数2.Leave, Txt杭頭部部材係数0.Leave, Txt杭頭部部材係数1.Leave, Txt杭頭部部材係数2.Leave, Txt杭頭部部材係数3.Leave, txtDenboRitu.Leave, txtKsInput1.Leave
+        sender.Text = Format(Val(sender.Text), "0.00")
+    End Sub
+    Private Sub TextBox0000_Leave(sender As Object, e As EventArgs) Handles TxtCo基準高.Leave, TxtJyudanKankaku.Leave, TxtJyudanKuiHon2.Leave, TxtJyudanKuiHon3.Leave, TxtJyudanKuiHon4.Leave, TxtJyudanKuiHon5.Leave, TxtJyudanKuiHon6.Leave, Txt傾斜角1.Leave, Txt傾斜角2.Leave, Txt傾斜角3.Leave, Txt傾斜角4.Leave, Txt傾斜角5.Leave, Txt傾斜角6.Leave, Txt杭の単重1.Leave, Txt杭の単重2.Leave, Txt杭の単重3.Leave, Txt杭の単重4.Leave, Txt杭の単重5.Leave, Txt杭の単重6.Leave, Txt杭長1.Leave, Txt杭長2.Leave, Txt杭長3.Leave, Txt杭長4.Leave, Txt杭長5.Leave, Txt杭長6.Leave, Txt杭間隔1.Leave, Txt杭間隔2.Leave, Txt杭間隔3.Leave, Txt杭間隔4.Leave, Txt杭間隔5.Leave, Txt杭間隔6.Leave, Txt継手位置1.Leave, Txt継手位置2.Leave, Txt継手位置3.Leave, Txt継手位置4.Leave, Txt継手位置5.Leave, Txt継手位置6.Leave
+        sender.Text = Format(Val(sender.Text), "0.000")
+    End Sub
 End Class

@@ -130,7 +130,7 @@ Partial Public Class frmMain
         Next i
 
     End Sub
-    Private Sub 打設工法RadioButton_Action()
+    Friend Sub 打設工法RadioButton_Action()
         Dim 杭打設工法 As String
 
         ' This foundation and sheet-pile combination shows no method name, but it still takes the
@@ -260,7 +260,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub 中堀工法H24コントール制御(ByVal TagNo As Integer)
+    Friend Sub 中堀工法H24コントール制御(ByVal TagNo As Integer)
         ' When the support switch for foundation pattern 1 or 2 is 0, the panels are left as they
         ' are.
         If (Jo.KisoPtn = 1 And Jo.SijiSw(Jo.KisoPtn) = 0) Then

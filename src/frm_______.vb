@@ -66,8 +66,7 @@ Partial Public Class frm杭諸元直接入力
 
         For ti As Integer = 0 To Grid.Rows.Count - 1
             Grid.Rows(ti).HeaderCell.Value = ""
-            ' Only the data columns are cleared. The last column is left untouched.
-            For tj As Integer = 0 To Grid.Columns.Count - 2
+            For tj As Integer = 0 To Grid.Columns.Count - 1
                 Grid.Rows(ti).Cells(tj).Value = ""
             Next
         Next
