@@ -88,7 +88,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub TabPage支持層_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton支持.MouseDown, 支持層ToolStripMenuItem.MouseDown
+    Friend Sub TabPage支持層_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton支持.MouseDown, 支持層ToolStripMenuItem.MouseDown
         Dim img As Image
         If Me.RadioSasituDo.Checked Then
             img = Image.FromFile(Kyo_PATH & "/Material/mng支持力砂質土.png")
