@@ -56,12 +56,8 @@ Partial Module IO
 
 
         Dim msg As String
-        ' Tsub is indexed by the column number Sn, so the divergence message below only works for
-        ' column indexes 0 to 2.
-        Dim Tsub(2) As String
-        Tsub(0) = "[１列目]"
-        Tsub(1) = "[２列目]"
-        Tsub(2) = "[３列目]"
+        ' Tsub is indexed by the column number Sn (0 to 5) in the divergence message below.
+        Dim Tsub() As String = {"[１列目]", "[２列目]", "[３列目]", "[４列目]", "[５列目]", "[６列目]"}
         Dim TsubF(1) As String
         ' TsubF is indexed by fno, so fno 0 is the before-corrosion state and fno 1 the
         ' after-corrosion state. TsubH is indexed by kbk: 0 is the characteristic value and 1 the

@@ -64,9 +64,9 @@ Partial Public Class frmMain
         ' or deleted in whatever folder happens to be current.
         ChDrive(Kyo_PATH)                   '-- 99-08-04
         ChDir(Kyo_PATH)                   '-- 99-08-04
-        myFile1 = "AA_Sindo.PDT"          '-- 99-08-04
+        myFile1 = "AA_SINDO.pdt"          '-- 99-08-04
         myFile2 = "AA_Sindo.BAK"          '-- 99-08-04
-        ' AA_Sindo.PDT is kept only when Jo.SindoSw = 1 and 震度帳票PrnSw = 1. It is parked as .BAK,
+        ' AA_SINDO.pdt is kept only when Jo.SindoSw = 1 and 震度帳票PrnSw = 1. It is parked as .BAK,
         ' the wildcard Kill clears every other .PDT, and then it is renamed back.
         If Jo.SindoSw = 1 And 震度帳票PrnSw = 1 Then
             If Dir(myFile1) <> "" Then
@@ -78,14 +78,15 @@ Partial Public Class frmMain
                 My.Computer.FileSystem.RenameFile(myFile1, myFile2) '-- 99-08-04
             End If
         End If
-        ' The old result CSV files are deleted as well, so Read_PilResult cannot pick up output
-        ' from an earlier run.
-        If Dir("*.PDT") <> "" Then Kill("*.PDT") '-- 99-08-04
+        ' The old solver result and CSV files are deleted as well, so neither the existence checks
+        ' after frmCalNow nor Read_PilResult can pick up output from an earlier run.
+        If Dir("*.pdt") <> "" Then Kill("*.pdt") '-- 99-08-04
         If Jo.SindoSw = 1 And 震度帳票PrnSw = 1 Then
             If Dir(myFile2) <> "" Then      '-- 99-08-04
                 My.Computer.FileSystem.RenameFile(myFile2, myFile1) '-- 99-08-04
             End If
         End If
+        If Dir("A_KEKKA.CAL") <> "" Then Kill("A_KEKKA.CAL")
         If Dir("A_MSVResult*.csv") <> "" Then Kill("A_MSVResult*.csv")
         If Dir("A_PilResult*.csv") <> "" Then Kill("A_PilResult*.csv")
 
@@ -541,7 +542,7 @@ skip矢板スライド:
         ChDir(Kyo_PATH)                   '-- 99-08-04
 
         ' Dir looks in the current folder, which is why ChDir runs first.
-        If Dir("*.PDT") = "" Then               '-- 99-08-04
+        If Dir("*.pdt") = "" Then               '-- 99-08-04
             MsgBox("表示する帳票がありません", MsgBoxStyle.Information, "確認")
             Exit Sub                        '-- 99-08-04
         End If                            '-- 99-08-04

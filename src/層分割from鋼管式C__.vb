@@ -106,9 +106,9 @@ Module 層分割from鋼管式C__
                 With S(f)
                     .Lv上限(m) = Lvs(m)
                     .Lv下限(m) = Lvs(m + 1)
-                    .SouUe(m) = funMarume((Top - Lvs(m)) / cs, 0.001, 0)
-                    .l(m) = funMarume((Lvs(m) - Lvs(m + 1)) / cs, 0.001, 0)
-                    .lz(m) = .l(m)
+                    .SouUe(m) = funMarume(Top - Lvs(m), 0.001, 0)          '杭頭からの深さ(鉛直)
+                    .lz(m) = funMarume(Lvs(m) - Lvs(m + 1), 0.001, 0)      '層厚(鉛直)
+                    .l(m) = funMarume(.lz(m) / cs, 0.001, 0)               '層厚(杭軸方向)
                     If TugiDL < 999 AndAlso zm < TugiDL Then .TugiTeFlg(m) = 1
                     If zm < Gl Then
                         .DosouFlg(m) = 1
