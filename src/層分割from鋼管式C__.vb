@@ -50,6 +50,7 @@ Module 層分割from鋼管式C__
 
     Private Function 層分割(ByVal R As Integer, ByVal Jou As Integer, ByVal Ptn As Integer) As Integer
         Dim D As DosituPara = Dositu_Cal(R, Jou)
+        If D.ns < 1 Then Return -1     '土質なし(SetDositu_Cal で表示済み)
         Dim Fs As FusyokuPara = Fusyoku_Cal(R)
         Dim cs As Double = Math.Cos(KyohekiCal1.Radians(Kui.fnlKeisyakaku(R)))
         Dim Top As Double = KP(0).PA.Y
