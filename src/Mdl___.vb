@@ -1,4 +1,4 @@
-Module Mdl解析図
+Partial Module Mdl解析図
     Dim msz0% = 70, msz1% = 60
     ''' <summary>
     ''' This is the full-scale diagram offset in plot units, written at the end of mkp_zmn_frm_line.
