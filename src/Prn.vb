@@ -437,6 +437,8 @@ Nxt_Rno:
 NXTKno:
         Next
 
+        ' 根入れ長の検討(FNeire.pdt)は各ケースが入れた Xbetak(0) を読む
+        Call Prn根入れ長の検討CS()
         ' Always returns 0; callers get no error status from here.
         Prn検討ケース毎の算定CS = 0
     End Function
@@ -826,6 +828,7 @@ Nxt_Rno:
 NXTKno:
         Next
 
+        Call Prn根入れ長の検討CS()
         Prn検討ケース毎の算定CS_矢板 = 0
     End Function
 

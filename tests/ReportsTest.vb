@@ -83,6 +83,18 @@ Public Class ReportsTest
     End Sub
 
     <Test>
+    Public Sub EmbedmentSummaryFollowsTheCaseReports()
+        PileCases(1)
+        KuiDanmenCal(0, 0, 0).CS(0).len = 6.0 : KuiDanmenCal(0, 0, 1).CS(0).len = 10.0
+        KuiDanmenCal(0, 0, 1).NeireL(0) = 8.0
+        Call PrnCSチャン.Prn検討ケース毎の算定CS()
+
+        Dim L() As String = Lines("FNeire.pdt")
+        Assert.AreEqual("根入れ部の検討", L(0))
+        CollectionAssert.IsSubsetOf({"00  ケース1", "01  8.000", "02  10.000", "03  OUT"}, L)
+    End Sub
+
+    <Test>
     Public Sub JointRowsGoIntoTheSpecTableWithTheLowerSection()
         PileCases(1)
         Kui.KuiPtn2(0) = 1 : Kui.Tugiteiti(0) = 14.0 : Kui.K_Atusa2Value(0) = 0.009
