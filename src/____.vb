@@ -34,7 +34,7 @@ Partial Public Class frm結果表示重力式
     ''' <summary>
     ''' Fits the range x_min to y_max to the picture and sets z_scl.
     ''' </summary>
-    Private Sub Mk_Dan_scl_Kekka()  '倍率等作成
+    Friend Shared Sub Mk_Dan_scl_Kekka(ByVal zx_min As Integer, ByVal zx_max As Integer, ByVal zy_min As Integer, ByVal zy_max As Integer, ByRef x_min As Double, ByRef x_max As Double, ByRef y_min As Double, ByRef y_max As Double, ByRef z_scl As Double, ByRef x_mid As Double, ByRef y_mid As Double)  '倍率等作成
         Dim muki_x, muki_y As Integer
         Dim kyori_x, kyori_y As Double
         Dim t_z_scl_x, t_z_scl_y, t_x_mid, t_y_mid As Double
@@ -74,7 +74,7 @@ Partial Public Class frm結果表示重力式
 
     End Sub
 
-    Sub GzToKz_Kekka(ByVal Gx As Integer, ByVal Gy As Integer, ByRef kx As Double, ByRef ky As Double) 'グリッド座標に図面座標をセッティング(kx,kyはもとの座標データ)
+    Friend Shared Sub GzToKz_Kekka(ByVal Gx As Integer, ByVal Gy As Integer, ByRef kx As Double, ByRef ky As Double, ByVal zx_min As Integer, ByVal zy_min As Integer, ByVal x_min As Double, ByVal y_max As Double, ByVal z_scl As Double) 'グリッド座標に図面座標をセッティング(kx,kyはもとの座標データ)
         kx = (CDbl(Gx) - zx_min) / z_scl + x_min
         ' Y is flipped because pixel rows grow downward while drawing Y grows upward, so the top
         ' pixel row zy_min maps to y_max. With z_scl 8, x_min 0 and zx_min 0, pixel column 400
@@ -502,7 +502,7 @@ Partial Public Class frm結果表示重力式
     ''' <summary>
     ''' Zooms one step while keeping the point under the cursor in place.
     ''' </summary>
-    Sub Set_Dan_scl2(ByVal SclSw As Integer, ByVal kx As Double, ByVal ky As Double) 'マウスポジションを中心に拡大縮小
+    Friend Shared Sub Set_Dan_scl2(ByVal SclSw As Integer, ByVal kx As Double, ByVal ky As Double, ByVal zx_min As Integer, ByVal zx_max As Integer, ByVal zy_min As Integer, ByVal zy_max As Integer, ByRef z_scl As Double, ByRef x_min As Double, ByRef x_max As Double, ByRef y_min As Double, ByRef y_max As Double, ByRef x_mid As Double, ByRef y_mid As Double) 'マウスポジションを中心に拡大縮小
         '画面座標ピクセルを求める（スケール計算は戻るコットン）
         Dim muki_x As Integer = zx_max - zx_min '間口を求める
         Dim muki_y As Integer = zy_max - zy_min '高さを求める

@@ -4,17 +4,16 @@ Option Explicit On
 Partial Public Class frmBishop出力
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents AecGRID_Bishop As AEC_GRID
 
     ''' <summary>
     ''' This is wired through Handles MyBase.Load, so the method name plays no part in when it runs.
     ''' </summary>
     Private Sub frmSDWデータ出力_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' The grid layout is built before Set_Grid_Bishop fills it with the result values. Both
-        ' are shared routines on frm結果表示重力式.
-        Call frm結果表示重力式.Make_Grid_Bishop(Me.AecGRID_Bishop, 1)
-        Call frm結果表示重力式.Set_Grid_Bishop(Me.AecGRID_Bishop)
+        ' The grid layout is built before Set_Grid_Bishop fills it with the result values. The
+        ' layout routine is frm結果表示重力式's, the fill is frm結果表示統一版's (Shared).
+        Call frm結果表示重力式.Make_Grid_Bishop(Me.GardeniaGRID_Bishop, 1)
+        Call frm結果表示統一版.Set_Grid_Bishop(Me.GardeniaGRID_Bishop)
 
         ' The base level comes from Hensu and is only displayed, in the same three-decimal format.
         Me.LblTeimenLv.Text = Format(Hensu.TeimenLv, "0.000")

@@ -94,7 +94,7 @@ Partial Class frmBishop出力
         Me.Label46 = New System.Windows.Forms.Label()
         Me.Panel5 = New System.Windows.Forms.Panel()
         Me.Label22 = New System.Windows.Forms.Label()
-        Me.GardeniaGRID_Bishop = New WindowsApplication1.GARDENIA_GRID()
+        Me.GardeniaGRID_Bishop = New WindowsApplication1.AEC_GRID()
         Me.Label25 = New System.Windows.Forms.Label()
         Me.Label27 = New System.Windows.Forms.Label()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()

@@ -40,7 +40,7 @@ Partial Public Class frmBishop出力
     Friend WithEvents Label46 As System.Windows.Forms.Label
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
     Friend WithEvents Label22 As System.Windows.Forms.Label
-    Friend WithEvents GardeniaGRID_Bishop As GARDENIA_GRID
+    Friend WithEvents GardeniaGRID_Bishop As AEC_GRID
     Friend WithEvents LblTeimenLv As System.Windows.Forms.Label
     Friend WithEvents Label25 As System.Windows.Forms.Label
     Friend WithEvents Label27 As System.Windows.Forms.Label

@@ -4,7 +4,7 @@ Partial Public Class frm結果表示杭式
     Friend WithEvents PanelMmax1_2 As System.Windows.Forms.Panel
 
     '呼び出し
-    Private Sub frm結果表示杭_Load(sender As Object, e As EventArgs)
+    Private Sub frm結果表示杭_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         'メインの検討している杭種別を探す
         For i As Integer = 0 To 9

@@ -321,28 +321,28 @@ Partial Public Class frm結果表示杭式
         End If
         ' Each grid is rebuilt before it is filled, because Make_ resets the row count and sizes
         ' that Set_ writes into.
-        Make_Grid_応力度(GardeNia_GRID応力度結果, NowCs)
-        Set_Grid_応力度(GardeNia_GRID応力度結果, NowCs)
-        Make_Grid_根入れ(GardeNia_GRID根入れ結果)
-        Set_Grid_根入れ(GardeNia_GRID根入れ結果, NowCs)
+        Make_Grid_応力度(AeC_GRID応力度結果, NowCs)
+        Set_Grid_応力度(AeC_GRID応力度結果, NowCs)
+        Make_Grid_根入れ(AeC_GRID根入れ結果)
+        Set_Grid_根入れ(AeC_GRID根入れ結果, NowCs)
 
         '限界状態設計法Ｍｍａｘ時
         If (Kui.TugiMmax2Sw = 1) And ((Kui.CalPtn = 0) Or ((Kui.CalPtn = 0) And (Kui.仮想固定点法Sw = 0))) Then  '通常仮想固定点法を使用した場合表示しない
-            Make_Grid_Mmax1_2(GardeNia_GRIDMmax1_2結果)
-            Set_Grid_Mmax1_2(GardeNia_GRIDMmax1_2結果, NowCs)
+            Make_Grid_Mmax1_2(AeC_GRIDMmax1_2結果)
+            Set_Grid_Mmax1_2(AeC_GRIDMmax1_2結果, NowCs)
         End If
 
         ' This grid is refreshed only when bearing capacity is checked for the current foundation
         ' pattern.
         If Jo.SijiSw(Jo.KisoPtn) = 1 Then
-            Make_Grid_支持力(GardeNia_GRID杭基礎支持力結果)
-            Set_Grid_支持力(GardeNia_GRID杭基礎支持力結果, NowCs)
+            Make_Grid_支持力(AeC_GRID杭基礎支持力結果)
+            Set_Grid_支持力(AeC_GRID杭基礎支持力結果, NowCs)
         End If
 
         ' Pile-head results exist only for foundation pattern 1 with KT_RootSw set.
         If Jo.KisoPtn = 1 And Kui.KT_RootSw = 1 Then
-            Make_Grid_杭頭部(GardeNia_GRID杭頭部結果)
-            Set_Grid_杭頭部(GardeNia_GRID杭頭部結果, NowCs)
+            Make_Grid_杭頭部(AeC_GRID杭頭部結果)
+            Set_Grid_杭頭部(AeC_GRID杭頭部結果, NowCs)
         End If
 
         SetCaseLabel(NowCs)

@@ -4,9 +4,9 @@ Partial Public Class frm結果表示重力式
     Inherits System.Windows.Forms.Form
 
     'Plkの部分寸法
-    Sub Draw_ETCBV(ByVal Cs_ As Integer, ByVal J_ As Integer, ByVal K_ As Integer, ByRef graph As System.Drawing.Graphics, _
+    Shared Sub Draw_ETCBV(ByVal Cs_ As Integer, ByVal J_ As Integer, ByVal K_ As Integer, ByRef graph As System.Drawing.Graphics, _
                                  ByVal Xmin As Double, ByVal Xmax As Double, ByVal Ymin As Double, ByVal Ymax As Double, ByVal Zscl As Double, _
-                                 Optional ByVal PntDisp As Boolean = False)
+                                 ByVal PZuColor() As Color, Optional ByVal PntDisp As Boolean = False)
         Dim PU As Double, PS As Double
         ' Only the first entries of PU and PS are used. Block K_ supplies the four corner points
         ' P(0) to P(3).
@@ -128,9 +128,9 @@ Partial Public Class frm結果表示重力式
         End If
     End Sub
 
-    Sub Draw_PZu1(ByVal Cs_ As Integer, ByVal j_ As Integer, ByVal k_ As Integer, ByRef graph As System.Drawing.Graphics, _
+    Shared Sub Draw_PZu1(ByVal Cs_ As Integer, ByVal j_ As Integer, ByVal k_ As Integer, ByRef graph As System.Drawing.Graphics, _
                             ByVal Xmin As Double, ByVal Xmax As Double, ByVal Ymin As Double, ByVal Ymax As Double, ByVal Zscl As Double, _
-                            Optional ByVal PntDisp As Boolean = False)
+                            ByVal PZuColor() As Color, ByVal SmlBlk() As Drawing2D.GraphicsPath, Optional ByVal PntDisp As Boolean = False)
         Dim i As Integer, xx As Integer, yy As Integer, xx2 As Integer, yy2 As Integer
         Dim Pen1 As New Pen(Color.White)
 
@@ -199,10 +199,10 @@ Partial Public Class frm結果表示重力式
     End Sub
 
     '文字描画サブルーチン
-    Sub Draw_PZuMoji1(ByVal Cs_ As Integer, ByVal j_ As Integer, ByVal k_ As Integer, ByVal UP As Double, ByVal UL As Double, ByVal SP As Double, ByVal SL As Double, _
+    Shared Sub Draw_PZuMoji1(ByVal Cs_ As Integer, ByVal j_ As Integer, ByVal k_ As Integer, ByVal UP As Double, ByVal UL As Double, ByVal SP As Double, ByVal SL As Double, _
     ByVal Fu_ As Integer, ByRef graph As System.Drawing.Graphics, _
                             ByVal Xmin As Double, ByVal Xmax As Double, ByVal Ymin As Double, ByVal Ymax As Double, ByVal Zscl As Double, _
-                            Optional ByVal PntDisp As Boolean = False)
+                            ByVal PZuColor() As Color, ByVal CheckBox1 As CheckBox, ByVal CheckBox2 As CheckBox, Optional ByVal PntDisp As Boolean = False)
         Dim Color_ As Color
         Dim xx As Integer, yy As Integer
         If Kyo構造体.Plk(Cs_, j_, k_).Selected = 1 Then Color_ = Color.Yellow _
@@ -290,9 +290,9 @@ Partial Public Class frm結果表示重力式
     ''' Draws every pressure diagram for one case. The order matters: unselected blocks first,
     ''' selected ones over them, then all labels last so no fill covers text.
     ''' </summary>
-    Sub Draw_PZuAll(ByVal Cs_ As Integer, ByRef graph As System.Drawing.Graphics, _
+    Shared Sub Draw_PZuAll(ByVal Cs_ As Integer, ByRef graph As System.Drawing.Graphics, _
                            ByVal Xmin As Double, ByVal Xmax As Double, ByVal Ymin As Double, ByVal Ymax As Double, ByVal Zscl As Double, _
-                           Optional ByVal PntDisp As Boolean = False)
+                           ByVal PZuColor() As Color, ByVal SmlBlk() As Drawing2D.GraphicsPath, ByVal CheckBox1 As CheckBox, ByVal CheckBox2 As CheckBox, Optional ByVal PntDisp As Boolean = False)
         Dim gaiRyoku_ As Kyo構造体.enm外力, k_ As Integer
         ' The loop covers every enum value from Elt主働 through Elt増分主働, so it depends on the enum's
         ' numeric order.
@@ -313,7 +313,7 @@ Partial Public Class frm結果表示重力式
             End If
             For k_ = 0 To Kyo構造体.PZY(Cs_, gaiRyoku_).KN - 1
                 If Kyo構造体.Plk(Cs_, gaiRyoku_, k_).Selected = 0 And Kyo構造体.Plk(Cs_, gaiRyoku_, k_).UseFlg = 1 Then
-                    Draw_PZu1(Cs_, gaiRyoku_, k_, graph, Xmin, Xmax, Ymin, Ymax, Zscl, False)
+                    Draw_PZu1(Cs_, gaiRyoku_, k_, graph, Xmin, Xmax, Ymin, Ymax, Zscl, PZuColor, SmlBlk, False)
                 End If
             Next
         Next
@@ -330,7 +330,7 @@ Partial Public Class frm結果表示重力式
             End If
             For k_ = 0 To Kyo構造体.PZY(Cs_, gaiRyoku_).KN - 1
                 If Kyo構造体.Plk(Cs_, gaiRyoku_, k_).Selected = 1 And Kyo構造体.Plk(Cs_, gaiRyoku_, k_).UseFlg = 1 Then
-                    Draw_PZu1(Cs_, gaiRyoku_, k_, graph, Xmin, Xmax, Ymin, Ymax, Zscl, False)
+                    Draw_PZu1(Cs_, gaiRyoku_, k_, graph, Xmin, Xmax, Ymin, Ymax, Zscl, PZuColor, SmlBlk, False)
                 End If
             Next
         Next
@@ -350,12 +350,12 @@ Partial Public Class frm結果表示重力式
             ' entry DPN-1 gives the bottom.
             If gaiRyoku_ = Kyo構造体.enm外力.Elt動水 Then
                 If Kyo構造体.Plk(Cs_, gaiRyoku_, 0).UseFlg = 1 Then
-                    Draw_PZuMoji1(Cs_, gaiRyoku_, 0, Kyo構造体.PZY(Cs_, gaiRyoku_).PU(0), Kyo構造体.PZY(Cs_, gaiRyoku_).LU(0), Kyo構造体.PZY(Cs_, gaiRyoku_).PU(Kyo構造体.PZY(Cs_, gaiRyoku_).DPN - 1), Kyo構造体.PZY(Cs_, gaiRyoku_).LU(Kyo構造体.PZY(Cs_, gaiRyoku_).DPN - 1), CInt(Kyo構造体.PZY(Cs_, gaiRyoku_).Fu), graph, Xmin, Xmax, Ymin, Ymax, Zscl, False)
+                    Draw_PZuMoji1(Cs_, gaiRyoku_, 0, Kyo構造体.PZY(Cs_, gaiRyoku_).PU(0), Kyo構造体.PZY(Cs_, gaiRyoku_).LU(0), Kyo構造体.PZY(Cs_, gaiRyoku_).PU(Kyo構造体.PZY(Cs_, gaiRyoku_).DPN - 1), Kyo構造体.PZY(Cs_, gaiRyoku_).LU(Kyo構造体.PZY(Cs_, gaiRyoku_).DPN - 1), CInt(Kyo構造体.PZY(Cs_, gaiRyoku_).Fu), graph, Xmin, Xmax, Ymin, Ymax, Zscl, PZuColor, CheckBox1, CheckBox2, False)
                 End If
             Else
                 For k_ = 0 To Kyo構造体.PZY(Cs_, gaiRyoku_).KN - 1
                     If Kyo構造体.Plk(Cs_, gaiRyoku_, k_).UseFlg = 1 Then
-                        Draw_PZuMoji1(Cs_, gaiRyoku_, k_, Kyo構造体.PZY(Cs_, gaiRyoku_).PU(k_), Kyo構造体.PZY(Cs_, gaiRyoku_).LU(k_), Kyo構造体.PZY(Cs_, gaiRyoku_).PS(k_), Kyo構造体.PZY(Cs_, gaiRyoku_).LS(k_), CInt(Kyo構造体.PZY(Cs_, gaiRyoku_).Fu), graph, Xmin, Xmax, Ymin, Ymax, Zscl, False)
+                        Draw_PZuMoji1(Cs_, gaiRyoku_, k_, Kyo構造体.PZY(Cs_, gaiRyoku_).PU(k_), Kyo構造体.PZY(Cs_, gaiRyoku_).LU(k_), Kyo構造体.PZY(Cs_, gaiRyoku_).PS(k_), Kyo構造体.PZY(Cs_, gaiRyoku_).LS(k_), CInt(Kyo構造体.PZY(Cs_, gaiRyoku_).Fu), graph, Xmin, Xmax, Ymin, Ymax, Zscl, PZuColor, CheckBox1, CheckBox2, False)
                     End If
                 Next
             End If
@@ -363,18 +363,18 @@ Partial Public Class frm結果表示重力式
 
         For gaiRyoku_ = Kyo構造体.enm外力.Elt他S1 To Kyo構造体.enm外力.Elt他S4
             If Hensu.Kento(Cs_).P(CInt(gaiRyoku_)) <> 0 Then
-                Draw_PEtc_H_Zu(Cs_, CInt(gaiRyoku_), 0, graph, Xmin, Xmax, Ymin, Ymax, Zscl, False)
-                Draw_PEtc_V_Zu(Cs_, CInt(gaiRyoku_), 0, graph, Xmin, Xmax, Ymin, Ymax, Zscl, False)
+                Draw_PEtc_H_Zu(Cs_, CInt(gaiRyoku_), 0, graph, Xmin, Xmax, Ymin, Ymax, Zscl, PZuColor, False)
+                Draw_PEtc_V_Zu(Cs_, CInt(gaiRyoku_), 0, graph, Xmin, Xmax, Ymin, Ymax, Zscl, PZuColor, False)
             End If
         Next
         ' A groundwater pressure whose first value is 999999.99 or more in magnitude is not drawn.
         If Hensu.Kento(Cs_).P(CInt(Kyo構造体.enm外力.Elt地下水)) <> 0 And Math.Abs(Kyo構造体.PP(Cs_, CInt(Kyo構造体.enm外力.Elt地下水)).PP(0)) < 999999.99 Then
-            Draw_PYo(Cs_, CInt(Kyo構造体.enm外力.Elt地下水), 0, graph, Xmin, Xmax, Ymin, Ymax, Zscl, False)
+            Draw_PYo(Cs_, CInt(Kyo構造体.enm外力.Elt地下水), 0, graph, Xmin, Xmax, Ymin, Ymax, Zscl, PZuColor, SmlBlk, CheckBox1, CheckBox2, False)
         End If
 
         For gaiRyoku_ = Kyo構造体.enm外力.Elt他BV1 To Kyo構造体.enm外力.Elt他BV3
             If Hensu.Kento(Cs_).P(CInt(gaiRyoku_)) <> 0 Then
-                Draw_ETCBV(Cs_, CInt(gaiRyoku_), 0, graph, Xmin, Xmax, Ymin, Ymax, Zscl, False)
+                Draw_ETCBV(Cs_, CInt(gaiRyoku_), 0, graph, Xmin, Xmax, Ymin, Ymax, Zscl, PZuColor, False)
             End If
         Next
 
@@ -383,7 +383,7 @@ Partial Public Class frm結果表示重力式
     ''' <summary>
     ''' Draws numbers for the 20 block slots, unselected first so selected numbers appear on top.
     ''' </summary>
-    Private Sub Draw_BlkNoAll(ByRef graph As System.Drawing.Graphics, ByVal Xmin As Double, ByVal Ymax As Double, ByVal Zscl As Double)
+    Friend Shared Sub Draw_BlkNoAll(ByRef graph As System.Drawing.Graphics, ByVal Xmin As Double, ByVal Ymax As Double, ByVal Zscl As Double, ByVal Blk() As HensuC.Block_Para)
         Dim i As Integer
         For i = 0 To 19
             If Blk(i).Selected = 0 And Blk(i).UseFlg = 1 Then
@@ -397,7 +397,7 @@ Partial Public Class frm結果表示重力式
         Next
     End Sub
 
-    Private Sub Mk_Dan_xyminmax()
+    Friend Shared Sub Mk_Dan_xyminmax(ByVal Mode As Integer, ByVal Blk() As HensuC.Block_Para, ByRef x_min As Double, ByRef x_max As Double, ByRef y_min As Double, ByRef y_max As Double, ByRef AllXmin As Double, ByRef AllXmax As Double, ByRef AllYmin As Double, ByRef AllYmax As Double, ByRef BlkXmin As Double, ByRef BlkXmax As Double, ByRef BlkYmin As Double, ByRef BlkYmax As Double, ByRef PlkXmin As Double, ByRef PlkXmax As Double, ByRef PlkYmin As Double, ByRef PlkYmax As Double, ByRef Bl2Xmin As Double, ByRef Bl2Xmax As Double, ByRef Bl2Ymin As Double, ByRef Bl2Ymax As Double, ByRef TenbaLv As Double, ByRef TeimenLv As Double) 'Mode 0:荷重図を含む全体 1:堤体のみ
         '、描画領域（x_min,y_min,x_max,y_max）を設定し、もしハードコピー
         'なら、それに合せて拡大する
 
@@ -439,7 +439,9 @@ Partial Public Class frm結果表示重力式
         PlkYmin = 999.9
         PlkYmax = -999.9
 
-        ' Extents include every case whose Sw is on, not just the case being shown.
+        ' Extents include every case whose Sw is on, not just the case being shown. Mode 1 leaves
+        ' the loads out, so the view fits the wall body alone.
+        If Mode = 0 Then
         For j = 0 To 9
             If Hensu.Kento(j).Sw = 0 Then Continue For
             For j_ = CInt(Kyo構造体.enm外力.Elt主働) To CInt(Kyo構造体.enm外力.Elt増分主働)
@@ -471,6 +473,7 @@ Partial Public Class frm結果表示重力式
                 End If
             Next
         Next
+        End If
         If PlkXmin < AllXmin Then AllXmin = PlkXmin
         If PlkXmax > AllXmax Then AllXmax = PlkXmax
         If PlkYmin < AllYmin Then AllYmin = PlkYmin

@@ -231,7 +231,7 @@ Partial Public Class frm結果表示統一版
 
     End Sub
     '個別ケース用・杭体応力度
-    Public Sub Make_Grid_個別ケースTH(ByVal Grid As AEC_GRID)
+    Public Shared Sub Make_Grid_個別ケースTH(ByVal Grid As AEC_GRID)
         Dim i As Integer
         Dim MojiOku As Single
         Dim GridHeight, GridWidth As Single
@@ -282,7 +282,7 @@ Partial Public Class frm結果表示統一版
     ''' <summary>
     ''' Four columns with a narrower third column than the TH grid, so width is 1+59+60+60+34 = 214.
     ''' </summary>
-    Public Sub Make_Grid_個別ケースSJ(ByVal Grid As AEC_GRID)
+    Public Shared Sub Make_Grid_個別ケースSJ(ByVal Grid As AEC_GRID)
         Dim i As Integer
         Dim MojiOku As Single
         Dim GridHeight, GridWidth As Single
@@ -337,7 +337,7 @@ Partial Public Class frm結果表示統一版
     ''' Fills rows 0 to 9, one per case, so the grid needs at least 10 rows and 12 columns. Rows
     ''' whose case has Sw = 0 are not written and keep whatever they held before.
     ''' </summary>
-    Public Sub Set_Grid_全体1(ByVal Grid As AEC_GRID) '全体結果出力
+    Public Shared Sub Set_Grid_全体1(ByVal Grid As AEC_GRID) '全体結果出力
         Dim i As Integer
         Dim KekkaHou(1), KekkaV(2) As String
         KekkaHou(0) = "海→"
@@ -404,7 +404,7 @@ Partial Public Class frm結果表示統一版
     ''' <summary>
     ''' Same row rules as Set_Grid_全体1, but it reads check index 3 and writes cells 0 to 4.
     ''' </summary>
-    Public Sub Set_Grid_全体2(ByVal Grid As AEC_GRID) '全体結果出力2
+    Public Shared Sub Set_Grid_全体2(ByVal Grid As AEC_GRID) '全体結果出力2
         Dim i As Integer
         Dim KekkaHou(2) As String
         KekkaHou(0) = "OUT"
@@ -438,7 +438,7 @@ Partial Public Class frm結果表示統一版
     ''' <summary>
     ''' Reads check index 4. Unlike the other fills, values here are never replaced by dashes.
     ''' </summary>
-    Public Sub Set_Grid_Bishop(ByVal Grid As AEC_GRID)
+    Public Shared Sub Set_Grid_Bishop(ByVal Grid As AEC_GRID)
         Dim i As Integer
 
 
@@ -460,7 +460,7 @@ Partial Public Class frm結果表示統一版
     ''' last-row test comes first, and the ElseIf order is only correct for the 18 rows set by
     ''' Make_Grid_個別ケースVH.
     ''' </summary>
-    Public Sub Set_Grid_個別ケースVH(ByVal Grid As AEC_GRID, ByVal CNo As Integer)
+    Public Shared Sub Set_Grid_個別ケースVH(ByVal Grid As AEC_GRID, ByVal CNo As Integer)
         Dim i As Integer
         Dim hh, ii As Integer
         For j = 0 To Grid.Rows.Count - 1
@@ -533,7 +533,7 @@ Partial Public Class frm結果表示統一版
     ''' Writes one row as two groups of three cells, for checks 0 and 1: K1 at 0 and 3, AN at 1 and
     ''' 4, and result at 2 and 5.
     ''' </summary>
-    Public Sub Set_Grid_個別ケースKT(ByVal Grid As AEC_GRID, ByVal CNo As Integer)
+    Public Shared Sub Set_Grid_個別ケースKT(ByVal Grid As AEC_GRID, ByVal CNo As Integer)
         Dim i As Integer
         Dim Kekka(2) As String
         Kekka(0) = "OUT"
@@ -561,7 +561,7 @@ Partial Public Class frm結果表示統一版
     ''' <summary>
     ''' Reads check index 2. The same check fills cells 8 to 11 in the overall grid.
     ''' </summary>
-    Public Sub Set_Grid_個別ケースTH(ByVal Grid As AEC_GRID, ByVal CNo As Integer)
+    Public Shared Sub Set_Grid_個別ケースTH(ByVal Grid As AEC_GRID, ByVal CNo As Integer)
         Dim SJP As Integer = 2
         Dim Kekka(2) As String
         Kekka(0) = "OUT"
@@ -592,7 +592,7 @@ Partial Public Class frm結果表示統一版
     ''' Reads check index 3. Unlike the other single-row grids, AN is the value that is dashed near
     ''' zero here.
     ''' </summary>
-    Public Sub Set_Grid_個別ケースSJ(ByVal Grid As AEC_GRID, ByVal CNo As Integer)
+    Public Shared Sub Set_Grid_個別ケースSJ(ByVal Grid As AEC_GRID, ByVal CNo As Integer)
         Dim SJP As Integer = 3
         Dim Kekka(2) As String
         Kekka(0) = "OUT"
@@ -678,7 +678,7 @@ Partial Public Class frm結果表示統一版
     ''' those with Kento(j).Sw = 0. It returns NowNum when nothing is found. For example, with
     ''' NowNum 3, case 4 disabled and case 5 enabled, forward returns 5.
     ''' </summary>
-    Public Function NextKentoNo(ByVal Sw As Integer, ByVal NowNum As Integer) As Integer
+    Public Shared Function NextKentoNo(ByVal Sw As Integer, ByVal NowNum As Integer) As Integer
         Dim j As Integer
         If Sw = 1 Then
             If NowNum = 9 Then Return NowNum
