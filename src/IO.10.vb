@@ -91,12 +91,12 @@ Partial Module IO
     ''' </summary> 
     Public Function File追記_Stream(ByVal A As String, ByVal B As String) As Object
         Dim ss As String
-        Using sr As New System.IO.StreamReader(B, System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Using sr As New System.IO.StreamReader(B, FileIOEncoding())
             'Bの内容を読み込む 
             ss = sr.ReadToEnd()
         End Using
         ' True appends to A rather than overwriting it.
-        Using sw As New System.IO.StreamWriter(A, True, System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Using sw As New System.IO.StreamWriter(A, True, FileIOEncoding())
             'Aの末尾にBの内容を書き加える 
             sw.Write(ss)
         End Using

@@ -11,7 +11,7 @@ Partial Module IO
         Try
             ' False truncates any existing file instead of appending. Names and section titles
             ' hold Japanese text, so the file must be read back as Shift-JIS too.
-            Using w As New System.IO.StreamWriter(DataFileName, False, System.Text.Encoding.GetEncoding("Shift-JIS"))
+            Using w As New System.IO.StreamWriter(DataFileName, False, FileIOEncoding())
                 '---------------------------------------
                 '　データファイル用（Ver.1用）
                 Dim intx, jx, i, k As Integer

@@ -87,6 +87,16 @@ Module KyoComFunc
     End Sub
 
     ''' <summary>
+    ''' The encoding of VB's sequential files (FileOpen with Input/LineInput/PrintLine): the ANSI code
+    ''' page (Shift-JIS on Japanese Windows), but always UTF-8 in Mono's runtime. Files that those
+    ''' readers read back are written in it.
+    ''' </summary>
+    Public Function FileIOEncoding() As System.Text.Encoding
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then Return New System.Text.UTF8Encoding(False)
+        Return System.Text.Encoding.Default
+    End Function
+
+    ''' <summary>
     ''' Returns the first active case (Sw not 0) among 0 to 9 whose Jou matches, or -1 if none does.
     ''' </summary>
     Function Get_Jou(JouNo As Integer) As Integer

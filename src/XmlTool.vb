@@ -24,7 +24,7 @@ Module XmlTool
         Dim isXmlStarted As Boolean = False
 
         ' ファイルを1行ずつ読み込む
-        Using reader As New System.IO.StreamReader(filePath, System.Text.Encoding.GetEncoding("Shift_JIS"))
+        Using reader As New System.IO.StreamReader(filePath, FileIOEncoding())
             Dim line As String
             Do
                 line = reader.ReadLine()
@@ -68,9 +68,9 @@ Module XmlTool
         Try
             Dim serializer As New XmlSerializer(GetType(WindowsApplication1.三次元形状))
             ' Passing True appends to the file, so any text already in it stays in front of the
-            ' XML. The encoding must stay Shift_JIS to match ReadXML. The serializer writes its
+            ' XML. The encoding must be the one of the text part and of ReadXML. The serializer writes its
             ' own XML declaration, which is what ReadXML looks for.
-            Using writer As New StreamWriter(filePath, True, Encoding.GetEncoding("Shift_JIS"))
+            Using writer As New StreamWriter(filePath, True, FileIOEncoding())
                 ' The empty line makes the appended declaration start on a line of its own, even
                 ' when the existing file does not end with a newline. ReadXML only finds a
                 ' declaration at the start of a line.
