@@ -1,23 +1,23 @@
-' Stand-in for Pil_Create.exe, the pile analysis: Pil_Create <A_MSVResult*.csv> <A_PilResult*.csv>.
-' It reads the file that IO.6.vb Write_MSVFile_Stream writes and answers in the format that
-' Read_PilResult (IO.9.vb), Read_PilResultfor杭頭部 (IO.10.vb) and Read_PilResultfor設計震度
-' (Mdl_____.2.vb) read. It is not the maker's engine. Each pile row is an elastic beam along its
-' axis on the Winkler springs of its layers (Kh·D, Kh by the layer's method, see KhOf), solved by
-' the finite element method; its head
-' springs K1–K4 (rotation held / displacement held) come from unit head displacements, its axial
-' spring Kv from Kv = a·Ap·E/l1 (a by the driving method, l1 the length in the ground) in series
-' with the protruding part E·Ap/h and, for the H29 method, the tip spring kv·Ap
-' (kv = α·E0/0.3·(B/0.3)^-¾). The cap takes the loads per longitudinal spacing: 変位法 (method 0)
-' a rigid cap on the rows' head springs; フレーム (1) the superstructure as a beam (版厚 × spacing)
-' on the rows, each pile an axial member on its tip spring; 仮想固定点 (5) the same with each pile
-' fixed 1/β below the ground and no ground springs. The head displacements so found drive each
-' pile's section forces, with the head rigid and (when compared) hinged. The frame model written
-' is that model: cap nodes at the pile heads and the load point, pile nodes at the table pitch and
-' the layer boundaries, nodal springs and members per spacing. β = (Kh·D/4EI)^¼ per layer; the
-' mean β is taken over 1/β below the ground. For the natural-period files (設計震度, file kind 1 or
-' 2) it writes the period of the structure under its weight as a horizontal load, or for the
-' gravity type on the base and side springs (kv = E0/0.3·(Bv/0.3)^-¾, ks = λ·kv). Units: m, kN,
-' kN/m³; E in kN/mm²; displacements in cm. Exit code 1 on an error (input missing or unreadable).
+' Stand-in for Pil_Create.exe, the pile analysis: Pil_Create <A_MSVResult*.csv>
+' <A_PilResult*.csv>. It reads the file that IO.6.vb Write_MSVFile_Stream writes and answers in
+' the format that Read_PilResult (IO.9.vb), Read_PilResultfor杭頭部 (IO.10.vb) and
+' Read_PilResultfor設計震度 (Mdl_____.2.vb) read. It is not the maker's engine. Each pile row is an
+' elastic beam along its axis on the Winkler springs of its layers (Kh·D, Kh by the layer's
+' method, see KhOf), solved by the finite element method; its head springs K1–K4 (rotation held /
+' displacement held) come from unit head displacements, its axial spring from Kv = a·Ap·E/l1 (a by
+' the driving method, l1 the length in the ground) in series with the protruding part E·Ap/h and,
+' for the H29 method, the tip spring kv·Ap (kv = α·E0/0.3·(B/0.3)^-¾). The cap takes the loads per
+' longitudinal spacing: 変位法 (method 0) a rigid cap on the rows' head springs; フレーム (1) the
+' superstructure as a beam (版厚 × spacing) on the rows, each pile an axial member on its tip
+' spring; 仮想固定点 (5) the same with each pile fixed 1/β below the ground and no ground springs. The
+' head displacements so found drive each pile's section forces, with the head rigid and (when
+' compared) hinged. The frame model written is that model: cap nodes at the pile heads and the
+' load point, pile nodes at the table pitch and the layer boundaries, nodal springs and members
+' per spacing. β = (Kh·D/4EI)^¼ per layer; the mean β is taken over 1/β below the ground. For the
+' natural-period files (設計震度, file kind 1 or 2) it writes the period of the structure under its
+' weight as a horizontal load, or for the gravity type on the base and side springs (kv =
+' E0/0.3·(Bv/0.3)^-¾, ks = λ·kv). Units: m, kN, kN/m³; E in kN/mm²; displacements in cm. Exit code
+' 1 on an error (input missing or unreadable).
 Module Pil_Create
     Dim Ln As String(), Pos As Integer
     Dim o As New System.Text.StringBuilder
