@@ -35,7 +35,7 @@ Partial Module IO
         FileNum = FreeFile()
 
         'ファイル読込み開始
-        FileOpen(FileNum, VB入力File(DataFileName), OpenMode.Input)
+        FileOpen(FileNum, DataFileName, OpenMode.Input)
 
         ' The first number selects the layout; the second is checked only in editor mode.
         Input(FileNum, DFileVerRead)

@@ -98,15 +98,6 @@ Partial Module IO
 
         Open_検討ケースFile = 0
     End Function
-    ''' <summary>
-    ''' The file to open with FileOpen for reading a Shift-JIS file: the VB file reader of Mono
-    ''' decodes UTF-8 only, so under Mono it is a UTF-8 copy in the temp folder.
-    ''' </summary>
-    Public Function VB入力File(ByVal FileName As String) As String
-        If Type.GetType("Mono.Runtime") Is Nothing Then Return FileName
-        VB入力File = System.IO.Path.GetTempPath() & System.IO.Path.GetFileName(FileName) & ".utf8"
-        System.IO.File.WriteAllText(VB入力File, System.IO.File.ReadAllText(FileName, System.Text.Encoding.GetEncoding("Shift-JIS")))
-    End Function
     Public Function GraphCsvRead(ByVal DataFileName As String)
         Dim LineBuff
         If System.IO.File.Exists(DataFileName) = False Then

@@ -2,7 +2,6 @@
 Public Class FileJobsTest
     Private Frm As frmMain
     Private Dir As String
-    Private ReadOnly SJIS As System.Text.Encoding = System.Text.Encoding.GetEncoding(932)
     Private 元の履歴 As String(,)
 
     <OneTimeSetUp>
@@ -98,9 +97,9 @@ Public Class FileJobsTest
     Public Sub 新しい版のファイルは断られ今のデータとファイル名はそのまま()
         Dim F As String = System.IO.Path.Combine(Dir, "新しい版.kyo")
         Syokika() : IO.Write_DFile_Stream(F)
-        Dim L As String() = System.IO.File.ReadAllLines(F, SJIS)
+        Dim L As String() = System.IO.File.ReadAllLines(F, FileIOEncoding())
         L(0) = CStr(DFileVer + 1)
-        System.IO.File.WriteAllLines(F, L, SJIS)
+        System.IO.File.WriteAllLines(F, L, FileIOEncoding())
         Kento(0).Name = "開く前のケース" : Kyo_FILE = "開く前.kyo"
         Dim Shown As New List(Of String)
         Assert.AreEqual(1, 応答(Function() IO.Open_DFile(1, F), Shown))
