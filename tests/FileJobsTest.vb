@@ -34,17 +34,15 @@ Public Class FileJobsTest
     Private Function 応答(ByVal Action As Func(Of Object), ByVal Shown As List(Of String), Optional ByVal FileName As String = "") As Object
         Dim Tm As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler Tm.Tick, Sub()
-                                For Each Fm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                    If Not Fm.Modal Then Continue For
-                                    Shown.Add(Fm.Text)
-                                    Dim Cb As ComboBox = 全部(Fm).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
-                                    If Cb Is Nothing Then
-                                        Fm.Close()
-                                    Else
-                                        Cb.Text = FileName : CType(Fm.AcceptButton, Button).PerformClick()
-                                    End If
-                                    Exit For
-                                Next
+                                Dim Fm As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                If Fm Is Nothing Then Exit Sub
+                                Shown.Add(Fm.Text)
+                                Dim Cb As ComboBox = 全部(Fm).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                If Cb Is Nothing Then
+                                    Fm.Close()
+                                Else
+                                    Cb.Text = FileName : CType(Fm.AcceptButton, Button).PerformClick()
+                                End If
                             End Sub
         Tm.Start()
         Try
