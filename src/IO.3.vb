@@ -10,7 +10,7 @@ Partial Module IO
         Dim ans As Integer = 0
         Try
             ' False truncates any existing file instead of appending. Names and section titles
-            ' hold Japanese text, so the file must be read back as Shift-JIS too.
+            ' hold Japanese text, so the file is written in the encoding Read_DFile's VB reader reads.
             Using w As New System.IO.StreamWriter(DataFileName, False, FileIOEncoding())
                 '---------------------------------------
                 '　データファイル用（Ver.1用）

@@ -408,7 +408,8 @@ Partial Module IO
         If File.Exists(HTmlFile) Then Kill(HTmlFile)
         FileOpen(R, HTmlFile, OpenMode.Output)
         PrintLine(R, "<html lang=""ja"">")
-        PrintLine(R, "<meta http-equiv=""Content-Type"" content=""text/html; charset=Shift_JIS"">")
+        ' PrintLine writes in the VB runtime's encoding, which the page declares.
+        PrintLine(R, "<meta http-equiv=""Content-Type"" content=""text/html; charset=" & FileIOEncoding().WebName & """>")
         ' The refresh delay is 0, so the page jumps straight to the PDF. For example, PN=5 and
         ' "r.pdf" give url=r.pdf#page=5&pagemode=none, which opens at page 5 in viewers that
         ' honour these parameters.
