@@ -23,7 +23,7 @@ Partial Module PrnKui
         Dim XPos As Integer
         ' RNum shifts the start column, e.g. RNum 3 gives XPos 5.
         XPos = 2 + RNum
-        Using wfile As New System.IO.StreamWriter(PfmName, False, System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Using wfile As New System.IO.StreamWriter(PfmName, False, FileIOEncoding())
             wfile.WriteLine(System.IO.Path.GetFileName(PfmName) & "  杭の諸元継手ありN列(N=1～5)")
             wfile.WriteLine(YPos & "," & XPos & ",0,0")
             wfile.WriteLine("23,9,10,10,10,10,10")
@@ -47,7 +47,7 @@ Partial Module PrnKui
         Dim YPos, XPos As Integer
         YPos = 10
         XPos = 1 + RNum
-        Using wfile As New System.IO.StreamWriter(PfmName, False, System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Using wfile As New System.IO.StreamWriter(PfmName, False, FileIOEncoding())
             wfile.WriteLine(System.IO.Path.GetFileName(PfmName) & "  杭頭変位及び作用力(N=1～4)")
             wfile.WriteLine(YPos & "," & XPos & ",0,0")
             wfile.WriteLine("23,12,12,12,12,12")
@@ -65,7 +65,7 @@ Partial Module PrnKui
         Dim YPos As Integer
         Dim XPos As Integer
         XPos = 1 + RNum
-        Using wfile As New System.IO.StreamWriter(PfmName, False, System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Using wfile As New System.IO.StreamWriter(PfmName, False, FileIOEncoding())
             If HyouPtn = 0 Then
                 ' 結合Flg adds one row to YPos for the extra "採用した杭頭条件" line written below, e.g.
                 ' HyouPtn 1 with 結合Flg 1 gives row 22.

@@ -44,7 +44,7 @@ Public Class ReportsTest
     End Sub
 
     Private Function Lines(ByVal f As String) As String()
-        Return System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, f), System.Text.Encoding.Default)
+        Return System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, f), WindowsApplication1.FileIOEncoding())
     End Function
 
     <Test>
@@ -60,7 +60,7 @@ Public Class ReportsTest
         ' 検討条件は根入れ長の算定より前
         Assert.Less(Array.IndexOf(L, "$N1 検討条件図"), Array.IndexOf(L, "$M1 根入れ長及び変位量の算定"))
         ' 諸元表の書式は鋼管杭・継手なしの10行、1列に K諸元表K.PFM を追記したもの
-        Dim S As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift-JIS")
+        Dim S As System.Text.Encoding = WindowsApplication1.FileIOEncoding()
         Dim Pfm() As String = System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, "K諸元表A.pfm"), S)
         Assert.AreEqual("10,3,0,0", Pfm(1))
         Assert.IsTrue(System.IO.File.ReadAllText(System.IO.Path.Combine(Dir, "K諸元表A.pfm"), S).EndsWith(System.IO.File.ReadAllText(System.IO.Path.Combine(Dir, "K諸元表K.PFM"), S)))
@@ -103,7 +103,7 @@ Public Class ReportsTest
         Call PrnCSチャン.Prn検討ケース毎の算定CS()
 
         CollectionAssert.IsSubsetOf({"10  14.000", "11  SKK490", "12  9.0", "13  167.1"}, Lines("ECaseCS0.pdt"))
-        Assert.AreEqual("16,3,0,0", System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, "K諸元表A.pfm"), System.Text.Encoding.GetEncoding("Shift-JIS"))(1))
+        Assert.AreEqual("16,3,0,0", System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, "K諸元表A.pfm"), WindowsApplication1.FileIOEncoding())(1))
     End Sub
 
     <Test>

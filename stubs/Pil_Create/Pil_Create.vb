@@ -57,8 +57,7 @@ Module Pil_Create
             Ln = File.ReadAllLines(args(0), System.Text.Encoding.GetEncoding("Shift-JIS"))
             If Not Seek("##計算条件##") Then Throw New InvalidDataException(args(0) & ": ##計算条件## がありません")
             Calc()
-            Dim enc As System.Text.Encoding = System.Text.Encoding.Default
-            If enc.CodePage = 65001 Then enc = New System.Text.UTF8Encoding(False)
+            Dim enc As System.Text.Encoding = New System.Text.UTF8Encoding(False)   'the program reads it with VB's FileOpen: UTF-8 under Mono
             File.WriteAllText(args(1), o.ToString(), enc)
             Return 0
         Catch ex As Exception

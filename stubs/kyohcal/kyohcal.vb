@@ -54,8 +54,7 @@ Module kyohcal
             Ln = File.ReadAllLines(inFile, System.Text.Encoding.GetEncoding("Shift-JIS"))
             Dim outText As String = Calc()
             Dim mode As Integer = If(Seek("##検討条件##"), CInt(Num()), 0)
-            Dim enc As System.Text.Encoding = System.Text.Encoding.Default
-            If enc.CodePage = 65001 Then enc = New System.Text.UTF8Encoding(False)
+            Dim enc As System.Text.Encoding = New System.Text.UTF8Encoding(False)   'the program reads it with VB's FileOpen: UTF-8 under Mono
             File.WriteAllText(Path.Combine(Path.GetDirectoryName(Path.GetFullPath(inFile)), If(mode = 0, "A_KEKKA.CAL", "W_KEKKA.CAL")), outText, enc)
             Return 0
         Catch ex As Exception
