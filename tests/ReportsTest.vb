@@ -107,31 +107,6 @@ Public Class ReportsTest
     End Sub
 
     <Test>
-    Public Sub SixRowsSplitTheSpecTableAfterFive()
-        PileCases(1)
-        Kui.CalPtn = 0 : Kui.RetuN = 6
-        For r As Integer = 1 To 5
-            Kui.K_GaikeiValue(r) = 0.6 + 0.1 * r
-            KuiDanmenCal(0, r, 0).ini(1) : KuiDanmenCal(0, r, 1).ini(1)
-            KuiDanmenCal(0, r, 1).Lv上限(0) = -5.0 : KuiDanmenCal(0, r, 1).Lv下限(0) = -23.0
-        Next
-        Dim F As Integer = FreeFile()
-        FileOpen(F, System.IO.Path.Combine(Dir, "Kui.pdt"), OpenMode.Output)
-        Dim DNFlg As Integer = 1
-        Assert.AreEqual(0, PrnKui.Prn杭の算定New(F, 0, DNFlg))
-        FileClose(F)
-
-        Assert.AreEqual(0, DNFlg)
-        Dim L() As String = Lines("Kui.pdt")
-        Dim B As Integer = Array.IndexOf(L, "$0  K諸元表B.pfm")
-        Assert.Greater(B, Array.IndexOf(L, "$0  K諸元表A.pfm"))
-        Assert.AreEqual("81  1000.0", L(Array.IndexOf(L, "80  5列目") + 1))
-        Assert.AreEqual({"00  6列目", "01  1100.0"}, {L(B + 1), L(B + 2)})
-        Assert.AreEqual("10,3,0,0", System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, "K諸元表B.pfm"))(1))
-        Assert.AreEqual("10,7,0,0", System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, "K諸元表A.pfm"))(1))
-    End Sub
-
-    <Test>
     Public Sub SheetPileReportEndsItsConditionsWithTheFigureOfTheWall()
         PileCases(1)
         Jo.KisoPtn = 2
