@@ -107,7 +107,7 @@ Partial Public Class frmMain
         Dim F_NAME As String
         F_NAME = Kyo_PATH & "\胸壁操作説明.pdf"
         Try
-            System.Diagnostics.Process.Start(F_NAME)
+            ShellOpen(F_NAME)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
@@ -117,7 +117,7 @@ Partial Public Class frmMain
         Dim F_NAME As String
         F_NAME = Kyo_PATH & "\胸壁商品概説.pdf"
         Try
-            System.Diagnostics.Process.Start(F_NAME)
+            ShellOpen(F_NAME)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
@@ -127,7 +127,7 @@ Partial Public Class frmMain
         Dim F_NAME As String
         F_NAME = "https://www.vendor-site.example/products/k24/faq.htm"
         Try
-            System.Diagnostics.Process.Start(F_NAME)
+            ShellOpen(F_NAME)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
@@ -150,7 +150,7 @@ Partial Public Class frmMain
         F_NAME = LineInput(1)
         FileClose(1)
         Try
-            System.Diagnostics.Process.Start(F_NAME)
+            ShellOpen(F_NAME)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try

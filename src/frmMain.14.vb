@@ -254,11 +254,28 @@ Partial Public Class frmMain
 
         ' The timer disables itself on its first tick, so it fires once per click.
         Timer1.Enabled = True
+        ' A failure to open the page is shown to the user instead of propagating.
+        ShellOpen(Fname)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a document or URL with the desktop's viewer, as Windows' shell does. Mono on Linux
+    ''' cannot open a document that way, so there it is handed to xdg-open with "/" paths.
+    ''' </summary>
+    Friend Sub ShellOpen(ByVal F_NAME As String)
         Try
-            ' A failure to open the page is shown to the user instead of propagating.
-            Process.Start(Fname)
+            Process.Start(F_NAME)
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Dim WName As String = F_NAME.Replace("\"c, "/"c)
+            If System.IO.Path.DirectorySeparatorChar = "\"c OrElse Not (F_NAME.Contains("://") OrElse System.IO.File.Exists(WName)) Then
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+            Try
+                Process.Start("xdg-open", """" & WName & """")
+            Catch ex2 As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            End Try
         End Try
     End Sub
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick

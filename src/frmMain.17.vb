@@ -42,7 +42,7 @@ Partial Public Class frmMain
         Try
             ' The URL opens in the default browser. A launch failure is shown as a message instead
             ' of ending the handler.
-            System.Diagnostics.Process.Start(licenseURL)
+            ShellOpen(licenseURL)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try

@@ -133,8 +133,8 @@ Partial Public Class frmMain
 
                 Dim Wim基礎 As Image
                 ' Image.FromFile throws if the file is missing under Kyo_PATH; nothing here
-                ' catches it.
-                Wim基礎 = Image.FromFile(Kyo_PATH & "\Material\mng基礎重力式.png")
+                ' catches it. "/" serves on Windows and, unlike "\", in GDI+ under Mono too.
+                Wim基礎 = Image.FromFile(Kyo_PATH & "/Material/mng基礎重力式.png")
 
                 Pic基礎形状.BackgroundImage = Wim基礎
                 Pic基礎形状.BackgroundImageLayout = ImageLayout.Center
@@ -156,7 +156,7 @@ Partial Public Class frmMain
             ElseIf WRadio.Name = Radio杭式.Name Then
 
                 Dim Wim基礎 As Image
-                Wim基礎 = Image.FromFile(Kyo_PATH & "\Material\mng基礎杭式.png")
+                Wim基礎 = Image.FromFile(Kyo_PATH & "/Material/mng基礎杭式.png")
 
                 Pic基礎形状.BackgroundImage = Wim基礎
                 Pic基礎形状.BackgroundImageLayout = ImageLayout.Center
@@ -176,7 +176,7 @@ Partial Public Class frmMain
             ElseIf WRadio.Name = Radio矢板式.Name Then
 
                 Dim Wim基礎 As Image
-                Wim基礎 = Image.FromFile(Kyo_PATH & "\Material\mng基礎杭式.png")
+                Wim基礎 = Image.FromFile(Kyo_PATH & "/Material/mng基礎杭式.png")
 
                 Pic基礎形状.BackgroundImage = Wim基礎
                 Pic基礎形状.BackgroundImageLayout = ImageLayout.Center
@@ -196,6 +196,20 @@ Partial Public Class frmMain
 
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' 検討方法 (Tag 0 安全率法, 1 部分係数法H19, 2 部分係数法H30): the factor inputs that the chosen
+    ''' method does not use are disabled. The 重力式 safety factors stay enabled, as H30 takes mB
+    ''' from their bearing values.
+    ''' </summary>
+    Private Sub Radio検討方法_CheckedChanged(sender As Object, e As EventArgs) Handles RadioAnzen.CheckedChanged, RadioBubunH19.CheckedChanged, RadioBubunH30.CheckedChanged
+        If sender.Checked = False Then Exit Sub
+        Group部分係数.Enabled = RadioBubunH19.Checked
+        GroupBox22.Enabled = RadioBubunH30.Checked
+        GroupBox杭式安全率.Enabled = RadioAnzen.Checked
+        Btn部分係数詳細H19杭式.Enabled = RadioBubunH19.Checked
+        Btn部分係数詳細H30杭式.Enabled = RadioBubunH30.Checked
     End Sub
 
 End Class

@@ -708,8 +708,8 @@ Partial Public Class frmMain
         End If
 
         '杭のヤング係数を●算出の場合
-        Kui.TaiyoNen = CInt(frmTab杭条件.txtTaiyoNen.Text)
-        Kui.DenboNen = CInt(frmTab杭条件.txtDenboNen.Text)
+        Kui.TaiyoNen = CInt(Val(frmTab杭条件.txtTaiyoNen.Text))
+        Kui.DenboNen = CInt(Val(frmTab杭条件.txtDenboNen.Text))
         Kui.DenboRitu = funMarume(Val(frmTab杭条件.txtDenboRitu.Text), 0.01, 0)
 
         '「腐食速度」()

@@ -33,11 +33,10 @@ Public Class frm沈下によるデータ移動
 
             '検討点
             For i = 0 To 1
-                ' KPSw picks which point set moves. Only PA or only PM shifts for each check
-                ' point, never both.
-                If KPSw = 0 Then
-                    KP(i).PA.Y -= 沈下
-                Else
+                ' PA is the point the calculation uses, also when set by hand (KPSw = 1); PM moves
+                ' with it then.
+                KP(i).PA.Y -= 沈下
+                If KPSw <> 0 Then
                     KP(i).PM.Y -= 沈下
                 End If
             Next
@@ -157,6 +156,15 @@ Public Class frm沈下によるデータ移動
                             PEtc分布H(i, j).L(k) -= 沈下
                         Next
                     End If
+                    ' The vertical load's Y, like the concentrated loads, only where a load is set.
+                    If Math.Abs(PEtc分布V(i, j).P(0)) > 0.0001 OrElse Math.Abs(PEtc分布V(i, j).P(1)) > 0.0001 Then
+                        PEtc分布V(i, j).H -= 沈下
+                    End If
+                Next
+                For j = 0 To RETUMAX - 1
+                    For k = 0 To PEtc杭分布(i, j).NP - 1
+                        PEtc杭分布(i, j).L(k) -= 沈下
+                    Next
                 Next
             Next
 
@@ -195,6 +203,8 @@ Public Class frm沈下によるデータ移動
                 End If
             Next
 
+            ' Crest and base levels follow the blocks.
+            frmTab壁体構成.Mk_Dan_xyminmax(0)
             ' DataFlg = 1 marks the data as changed, and EndType = 0 reports OK to the caller.
             DataFlg = 1
             EndType = 0
