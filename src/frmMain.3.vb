@@ -133,7 +133,7 @@ Partial Public Class frmMain
 
                 Dim Wim基礎 As Image
                 ' Image.FromFile throws if the file is missing under Kyo_PATH; nothing here
-                ' catches it. "/" serves on Windows and, unlike "\", in GDI+ under Mono too.
+                ' catches it.
                 Wim基礎 = Image.FromFile(Kyo_PATH & "/Material/mng基礎重力式.png")
 
                 Pic基礎形状.BackgroundImage = Wim基礎

@@ -95,6 +95,18 @@ Public Class SekkeiTest
         Assert.AreEqual(Txt(Frm.TxtKuiAnsiji021), Kui.Ansiji(0, 2, 1), 0.000001)
         Assert.AreEqual(Txt(Frm.Txt震度慣性力), Jo.Sindo(1), 0.000001)
         Assert.AreEqual({2, 2, 1, 2, 3, 1}, {Jo.Kento方法, Jo.KisoPtn, Anzen.TenHsin(1), Yaita.Keisiki, Kui.RetuN, modelData.形状設定方法})
+        ' 画面を崩してから SetValue で戻ると、どの入力もデータから元どおりになる
+        For Each c In L
+            If TypeOf c Is TextBox Then c.Text = "0"
+            If TypeOf c Is CheckBox Then CType(c, CheckBox).Checked = Not CType(c, CheckBox).Checked
+            If TypeOf c Is RadioButton Then
+                For Each s As Control In c.Parent.Controls
+                    If TypeOf s Is RadioButton Then CType(s, RadioButton).Checked = True : Exit For
+                Next
+            End If
+        Next
+        Frm.cmbTen1.SelectedIndex = 0
+        Frm.SetValue()
 
         Frm.設計条件ToolStripMenuItem.PerformClick()
         Assert.IsTrue(Frm.TabControl設計.Visible)
