@@ -288,10 +288,12 @@ Public Class SekkeiTest
         System.IO.File.WriteAllText(System.IO.Path.Combine(Bin, "xdg-open"), "#!/bin/sh" & vbLf & "printf '%s\n' ""$1"" >> """ & Log & """" & vbLf)
         Process.Start("chmod", "+x " & System.IO.Path.Combine(Bin, "xdg-open")).WaitForExit()
         If System.IO.File.Exists(Log) Then System.IO.File.Delete(Log)
-        Environment.SetEnvironmentVariable("PATH", Bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim Path As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Bin & ":" & Path)
         For Each M As ToolStripItem In {Frm.操作説明HToolStripMenuItem, Frm.商品概説GToolStripMenuItem, Frm.よくあるご質問ToolStripMenuItem, Frm.更新履歴の確認ToolStripMenuItem}
             M.PerformClick()
         Next
+        Environment.SetEnvironmentVariable("PATH", Path)
         Dim Opened As String() = {}
         For w As Integer = 1 To 100
             If System.IO.File.Exists(Log) Then Opened = System.IO.File.ReadAllLines(Log, System.Text.Encoding.UTF8)
