@@ -278,8 +278,37 @@ Public Class SekkeiTest
         Assert.AreEqual(0.7, Kui.KT_Osikomi_TeidanL(2), 0.000001)
     End Sub
 
-    ' ヘルプ: 文書と URL はデスクトップのビューアへ(Linux では xdg-open)
+    ' 部分係数詳細 ×4 と単位体積重量の詳細ボタンがそれぞれのダイアログを開く
     <Test, Order(6)>
+    Public Sub DetailButtonsOpenTheirDialogs()
+        Frm.ToolStripButton設計.PerformClick()
+        Dim Opened As New List(Of String)
+        Dim Open = Sub(Dlg As Form, Page As TabPage, Btn As Button)
+                       Frm.TabControl設計.SelectedTab = Page
+                       WhenShown(Dlg, Sub()
+                                          Opened.Add(Dlg.Name)
+                                          Dlg.Close()
+                                      End Sub)
+                       Btn.PerformClick()
+                       StopTimers()
+                   End Sub
+        Frm.Radio重力式.Checked = True
+        Frm.RadioBubunH19.Checked = True
+        Open(F.frm部分係数H19重, Frm.TabPage重力式, Frm.Btn部分係数詳細重力H19)
+        Frm.RadioBubunH30.Checked = True
+        Open(F.frm部分係数H30重, Frm.TabPage重力式, Frm.Btn部分係数詳細重力H30)
+        Open(F.frm単位体積重量, Frm.TabPage共通, Frm.Button4)
+        Frm.Radio杭式.Checked = True
+        Open(F.frm部分係数H30杭, Frm.TabPage杭式, Frm.Btn部分係数詳細H30杭式)
+        Frm.RadioBubunH19.Checked = True
+        Open(F.frm部分係数H19杭, Frm.TabPage杭式, Frm.Btn部分係数詳細H19杭式)
+        CollectionAssert.AreEqual({"frm部分係数H19重", "frm部分係数H30重", "frm単位体積重量", "frm部分係数H30杭", "frm部分係数H19杭"}, Opened)
+        Frm.RadioAnzen.Checked = True
+        Frm.TabControl設計.SelectedTab = Frm.TabPage共通
+    End Sub
+
+    ' ヘルプ: 文書と URL はデスクトップのビューアへ(Linux では xdg-open)
+    <Test, Order(7)>
     Public Sub HelpMenuHandsDocumentsAndPagesToTheViewer()
         If System.IO.Path.DirectorySeparatorChar = "\"c Then Assert.Ignore("xdg-open は Linux のみ")
         Dim Bin As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "sekkei-xdg")
@@ -307,7 +336,7 @@ Public Class SekkeiTest
     End Sub
 
     ' バージョン情報、起動時チェックの切替は終了時に保存、システムの終了
-    <Test, Order(7)>
+    <Test, Order(8)>
     Public Sub AboutBoxVersionCheckToggleAndExit()
         WhenShown(F.frmAbout, Sub() F.frmAbout.Close())
         Frm.ﾊﾞｰｼﾞｮﾝ情報AToolStripMenuItem.PerformClick()
