@@ -9,6 +9,11 @@ Public Class SekkeiTest
     Public Sub Start()
         Kyo_PATH = TestContext.CurrentContext.TestDirectory.TrimEnd("/"c, "\"c)
         F = WindowsApplication1.My.MyProject.Forms
+        ' A main window closed by an earlier fixture took the tab forms' pages with it: fresh forms.
+        If F.frmTab壁体構成.TabControl壁体.IsDisposed Then
+            F.frmTab検討ケース = Nothing : F.frmTab壁体構成 = Nothing : F.frmTab水位 = Nothing : F.frmTab外力諸元 = Nothing
+            F.frmTab杭条件 = Nothing : F.frmTab矢板条件 = Nothing : F.frmTab支持力 = Nothing
+        End If
         Frm = F.frmMain
         Frm.Show()
         Application.DoEvents()
