@@ -198,4 +198,18 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    ''' <summary>
+    ''' 検討方法 (Tag 0 安全率法, 1 部分係数法H19, 2 部分係数法H30): the factor inputs that the chosen
+    ''' method does not use are disabled. The 重力式 safety factors stay enabled, as H30 takes mB
+    ''' from their bearing values.
+    ''' </summary>
+    Private Sub Radio検討方法_CheckedChanged(sender As Object, e As EventArgs) Handles RadioAnzen.CheckedChanged, RadioBubunH19.CheckedChanged, RadioBubunH30.CheckedChanged
+        If sender.Checked = False Then Exit Sub
+        Group部分係数.Enabled = RadioBubunH19.Checked
+        GroupBox22.Enabled = RadioBubunH30.Checked
+        GroupBox杭式安全率.Enabled = RadioAnzen.Checked
+        Btn部分係数詳細H19杭式.Enabled = RadioBubunH19.Checked
+        Btn部分係数詳細H30杭式.Enabled = RadioBubunH30.Checked
+    End Sub
+
 End Class
