@@ -20,9 +20,9 @@ Partial Public Class frmMain
 
 
     ''' <summary>
-    ''' Selected, not Selecting, so that Tab切替Action sees the page being opened.
+    ''' Runs before the new page shows; e.Cancel is never set, so the switch always proceeds.
     ''' </summary>
-    Private Sub TabControl_Selecting(sender As Object, e As TabControlEventArgs) Handles TabControl設計.Selected
+    Private Sub TabControl_Selecting(sender As Object, e As TabControlCancelEventArgs) Handles TabControl設計.Selecting
         'クリックされたタブコントロールを取得する
         Dim tab As TabControl = DirectCast(sender, TabControl)
 
