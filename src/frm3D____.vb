@@ -113,6 +113,8 @@ Partial Public Class frm3D形状入力
         GL.Enable(EnableCap.Lighting)
         GL.Enable(EnableCap.DepthTest)
 
+        ' Without WPF (Mono) OpenTK_DrawStringTexture cannot load: the frame is swapped without labels.
+        Try
         If ((MouseState = 12) Or (MouseState = 13) Or (MouseState = 14)) And (SelPntIdx >= 0) And (SelPntIdxParts >= 0) Then
             Dim M(15) As Double
             Dim P(15) As Double
@@ -254,6 +256,8 @@ Partial Public Class frm3D形状入力
             WPnt = (SelectP1 + PltParts.Item(SelPntIdxParts).face_p(SelPntIdx)) * 0.5
             OpenTK_DrawStringTexture(Msg, StringFntSz, LenTextureID, WPnt, 1)
         End If
+        Catch ex As System.IO.FileNotFoundException
+        End Try
 
         GlControl1.SwapBuffers()
     End Sub

@@ -49,6 +49,7 @@ Public Class frmTab壁体構成
         TenbaLv = BlkYmax
         TeimenLv = BlkYmin
         TeimenB = funMarume(Math.Abs(KP(1).PA.X - KP(0).PA.X), 0.001, 0)
+        KentoLabel()
         If Mode <> 0 Then Exit Sub
 
         x_min = BlkXmin : x_max = BlkXmax : y_min = BlkYmin : y_max = BlkYmax
@@ -345,6 +346,7 @@ Public Class frmTab壁体構成
     Private Sub Button3D_Click(sender As Object, e As EventArgs) Handles Button3D.Click
         Call EditMode_Clear()
         frm3D形状入力.ShowDialog()
+        frm3D形状入力.Dispose()
         PicMain.Refresh()
     End Sub
 
