@@ -119,6 +119,7 @@ Partial Class frmTab壁体構成
         Me.Panel12.Controls.Add(Me.Button7)
         Me.Panel12.Controls.Add(Me.Btn全表示)
         Me.Panel12.Controls.Add(Me.LblNowKento)
+        Me.Panel12.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
         Me.Panel12.Location = New System.Drawing.Point(0, 617)
         Me.Panel12.Name = "Panel12"
         Me.Panel12.Size = New System.Drawing.Size(480, 34)
@@ -165,6 +166,7 @@ Partial Class frmTab壁体構成
         Me.Panel壁体形状.Controls.Add(Me.BtnH2)
         Me.Panel壁体形状.Controls.Add(Me.GroupBox1)
         Me.Panel壁体形状.Controls.Add(Me.GroupBox2)
+        Me.Panel壁体形状.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
         Me.Panel壁体形状.Location = New System.Drawing.Point(792, 0)
         Me.Panel壁体形状.Name = "Panel壁体形状"
         Me.Panel壁体形状.Size = New System.Drawing.Size(200, 651)
@@ -335,6 +337,7 @@ Partial Class frmTab壁体構成
         '
         Me.Panel寸法線.Controls.Add(Me.BtnH3)
         Me.Panel寸法線.Controls.Add(Me.GroupBox3)
+        Me.Panel寸法線.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
         Me.Panel寸法線.Location = New System.Drawing.Point(792, 0)
         Me.Panel寸法線.Name = "Panel寸法線"
         Me.Panel寸法線.Size = New System.Drawing.Size(200, 651)

@@ -1,10 +1,10 @@
 ' Stand-in for ViewAEC2007.exe, the report viewer that 帳票印刷 (frmMain.11.vb) starts with
-' "/NotEdit /PDTOPEN" and waits for. It lists the *.PDT report files of its folder and shows the
-' text of the selected one (read only).
+' "/NotEdit /PDTOPEN" and waits for. It lists the *.PDT report files of the folder it is started in
+' (帳票印刷 changes to Kyo_PATH first) and shows the text of the selected one (read only).
 Module ViewAEC2007
     Sub Main()
         Application.EnableVisualStyles()
-        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim dir As String = Directory.GetCurrentDirectory()
         Dim frm As New Form With {.Text = "帳票表示 - " & dir, .Size = New Size(1000, 700)}
         Dim lst As New ListBox With {.Dock = DockStyle.Left, .Width = 220}
         Dim txt As New TextBox With {.Dock = DockStyle.Fill, .Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .WordWrap = False, .Font = New Font(FontFamily.GenericMonospace, 10)}
