@@ -184,6 +184,7 @@ Partial Public Class frm結果表示統一版
             End If
 
         Else
+            TabControl計算結果統一版.SelectedTab = TabPage杭一覧                 '選択中のタブを外すと次のタブが表示されないため先に選ぶ
             TabControl計算結果統一版.Controls.Remove(TabPage重一覧)
             Panel重全体共荷重図.Visible = False
         End If
