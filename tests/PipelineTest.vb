@@ -32,6 +32,12 @@ Public Class PipelineTest
         System.IO.Directory.Delete(Dir, True)
     End Sub
 
+    ' The main window closes as at the program's end, so the next fixture starts the program afresh.
+    <OneTimeTearDown>
+    Public Sub CloseMain()
+        Frm.Close()
+    End Sub
+
     ' 鋼管杭 φ600 t12 長さ 20m を 1 列(間隔 2m)、杭頭は底面 0.0、地表面 -3.0 以深 Kh=10000
     Private Sub 杭式()
         Jo.KisoPtn = 1
