@@ -348,6 +348,7 @@ Partial Public Class frmMain
         震度帳票PrnSw = -1
 
         ' The report switch is -1 while the dialog is open. It becomes 1 on OK and 0 otherwise.
+        frmShindo.WST_FPATH = Kyo_DATA_PATH     '波形ファイルの選択はプロジェクトのフォルダから
         frmShindo.ShowDialog()
         If frmShindo.OKFlg = 1 Then
 

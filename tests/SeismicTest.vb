@@ -50,4 +50,40 @@ Public Class SeismicTest
         Draw_SGraph.Draw_Graph_Point_Cal_Only(5.0, Gal, Kh)
         Assert.AreEqual(500.0, Gal, 0.000001)
     End Sub
+
+    ' 重力式ケーソン 10m×10m(γ=24)、奥行 B=10m、底面 kv=50000(入力)、ks=0.25kv、側面バネなし：
+    ' 固有周期は kyohcal の自重と Pil_Create のバネ Kr=λkvDB から Ts=2π√(W/gKr)、震度はその Ts のスペクトル値から
+    <Test>
+    Public Sub NaturalPeriodAndSeismicCoefficientOfAGravityWall()
+        Dim Prog As String = TestContext.CurrentContext.TestDirectory.TrimEnd("/"c, "\"c)
+        Hensu.Kyo_PATH = Prog : ChDir(Prog)
+        Dim Frm As frmMain = WindowsApplication1.My.MyProject.Forms.frmMain     'frmMain は作られるとき Syokika するので先に
+        Hensu.Syokika()
+        Open_検討ケースFile(0, Prog & "\組合せ.ini")
+        Blk(0).ini() : Blk(0).TJ(0) = 24 : Blk(0).TJ(1) = 24 : Blk(0).GY = -8 : Blk(0).NP = 4 : Blk(0).UseFlg = 1 : BlkNum = 1
+        Blk(0).P(1) = New Drawing.PointF(10, 0) : Blk(0).P(2) = New Drawing.PointF(10, 10) : Blk(0).P(3) = New Drawing.PointF(0, 10)
+        MakeDXY(0)
+        Ds_p(0).Clear() : Ds_p(0).AddRange({New Drawing.PointF(0, 2), New Drawing.PointF(0, -8)})
+        Ds_p(1).Clear() : Ds_p(1).AddRange({New Drawing.PointF(10, 2), New Drawing.PointF(10, -8)})
+        WindowsApplication1.My.MyProject.Forms.frmTab壁体構成.Mk_Dan_xyminmax(0)
+        With Hensu.SindoSansyutu
+            .DD = 10 : .BB = 10 : .nn = 1 : .KhNbai = 1 : .SBaneSw = 0 : .KhSw(0) = 1 : .KhValue(0) = 50000
+        End With
+        Dim spc As String = Put("spc.dat", "          3", "      0.100    100.000", "      1.000   1000.000", "      2.000    500.000")
+        Using F As New frmShindo
+            F.Show()
+            Call_(F, "ReadFile_spc", spc)
+            Call_(F, "Btn_gm01_Click", F, EventArgs.Empty)
+            Dim Ts As Double = 2 * Math.PI * Math.Sqrt(24000.0 / (9.80665 * 1250000.0))
+            Assert.AreEqual(4, SindoSansyutu.KysCnt)                           '地震時ケース 海→/←陸 + 自重 海→/←陸
+            Assert.AreEqual(1, SindoSansyutu.Cal_Fp)
+            Assert.AreEqual(24000.0, SindoSansyutu.mdWr(0), 0.001)
+            Assert.AreEqual(1250000.0, SindoSansyutu.mdKr(0), 0.01)
+            Assert.AreEqual(Ts, SindoSansyutu.mdTs(0), 0.00001)
+            Assert.AreEqual(1000.0 * Ts, SindoSansyutu.GalData(0), 0.01)      '0.1～1s は Gal=1000T
+            Assert.AreEqual((1000.0 * Ts / 980.0) ^ (1 / 3) / 3, SindoSansyutu.SndData(0), 0.0001)
+            Assert.AreEqual(Format(Ts, "##0.00"), F.Txt_gm04.Text)
+        End Using
+        Hensu.Kyo_PATH = Dir
+    End Sub
 End Class
