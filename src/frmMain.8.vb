@@ -405,6 +405,9 @@ Partial Public Class frmMain
 
     ' タグ  杭頭部 諸元 各ボタン有効・無効
     If WTab.SelectedTab.Name = frmTab杭条件.TabPage杭頭部.Name Then
+      ' 検討内容は検討方法の枠だけを見せる (部分係数法の枠は安全率法の枠と同じ位置に重ねてある)
+      frmTab杭条件.GroupBox杭頭部検討内容安全.Visible = (Jo.Kento方法 = 0)
+      frmTab杭条件.GroupBox杭頭部検討内容部分.Visible = (Jo.Kento方法 <> 0)
       ' 選択されている検討方法の把握
       If Jo.Kento方法 = 0 Then
         '安全率照査 基礎条件・安全率（新設計法）
