@@ -305,6 +305,25 @@ Public Class GARDENIA_GRID
         If IsCurrentCellDirty AndAlso TypeOf CurrentCell Is DataGridViewComboBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
     End Sub
 
+    '---- Mono の描画はセルの高さ-4 に収まらない文字を描かない: 低い行 (設計の 18 ドット等) の文字はここで描く ----
+    Private Shared ReadOnly m_Mono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+    Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
+        MyBase.OnCellPainting(e)
+        Dim F As Font = If(e.CellStyle.Font, Font)
+        If Not m_Mono OrElse e.Handled OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse e.CellBounds.Height >= F.Height + 4 OrElse TypeOf e.FormattedValue IsNot String Then Exit Sub
+        e.Paint(e.ClipBounds, e.PaintParts)
+        Dim R As Rectangle = e.CellBounds
+        R.Inflate(-2, 0)
+        If TypeOf Columns(e.ColumnIndex) Is DataGridViewComboBoxColumn Then R.Width -= 16
+        Dim Fl As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine Or TextFormatFlags.NoPadding
+        Select Case e.CellStyle.Alignment
+            Case DataGridViewContentAlignment.TopRight, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.BottomRight : Fl = Fl Or TextFormatFlags.Right
+            Case DataGridViewContentAlignment.TopCenter, DataGridViewContentAlignment.MiddleCenter, DataGridViewContentAlignment.BottomCenter : Fl = Fl Or TextFormatFlags.HorizontalCenter
+        End Select
+        TextRenderer.DrawText(e.Graphics, CStr(e.FormattedValue), F, R, If((e.State And DataGridViewElementStates.Selected) <> 0, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor), Fl)
+        e.Handled = True
+    End Sub
+
     Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
         MyBase.OnDataError(False, e)
     End Sub
