@@ -40,6 +40,7 @@ Partial Class frmTab検討ケース
         '
         'TabPage検討ケース
         '
+        Me.TabPage検討ケース.AutoScroll = True
         Me.TabPage検討ケース.BackColor = System.Drawing.SystemColors.Control
         Me.TabPage検討ケース.Controls.Add(Me.Btn組合せ保存)
         Me.TabPage検討ケース.Controls.Add(Me.Btn組合せ読込)

@@ -43,6 +43,7 @@ Partial Class frmTab水位
         '
         'TabPage水位
         '
+        Me.TabPage水位.AutoScroll = True
         Me.TabPage水位.BackColor = System.Drawing.SystemColors.Control
         Me.TabPage水位.Controls.Add(Me.BtnH4)
         Me.TabPage水位.Controls.Add(Me.Label44)
