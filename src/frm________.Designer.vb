@@ -811,7 +811,7 @@ Partial Class frm受働土圧直接入力
         Me.GroupBox1.Size = New System.Drawing.Size(225, 82)
         Me.GroupBox1.TabIndex = 4
         Me.GroupBox1.TabStop = False
-        Me.GroupBox1.Text = "作用範囲－上限高(m)"
+        Me.GroupBox1.Text = "作用範囲－下限高(m)"
         '
         'LblJD設置
         '
