@@ -162,6 +162,9 @@ Public Class GARDENIA_GRID
         c.SortMode = DataGridViewColumnSortMode.NotSortable
         Columns.RemoveAt(Col)
         Columns.Insert(Col, c)
+        For Each k As DataGridViewColumn In Columns     'Mono は差し替えた列の表示順を入れ違えることがある: 順に末尾へ送って並べ直す
+            k.DisplayIndex = Columns.Count - 1
+        Next
     End Sub
 
     Private Function KeyText(ByVal Row As Integer, ByVal Col As Integer) As String
