@@ -162,6 +162,9 @@ Public Class GARDENIA_GRID
         c.SortMode = DataGridViewColumnSortMode.NotSortable
         Columns.RemoveAt(Col)
         Columns.Insert(Col, c)
+        For Each k As DataGridViewColumn In Columns     'Mono は差し替えた列の表示順を入れ違えることがある: 順に末尾へ送って並べ直す
+            k.DisplayIndex = Columns.Count - 1
+        Next
     End Sub
 
     Private Function KeyText(ByVal Row As Integer, ByVal Col As Integer) As String
@@ -303,6 +306,25 @@ Public Class GARDENIA_GRID
     Protected Overrides Sub OnCurrentCellDirtyStateChanged(e As EventArgs)
         MyBase.OnCurrentCellDirtyStateChanged(e)
         If IsCurrentCellDirty AndAlso TypeOf CurrentCell Is DataGridViewComboBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
+    End Sub
+
+    '---- Mono の描画はセルの高さ-4 に収まらない文字を描かない: 低い行 (設計の 18 ドット等) の文字はここで描く ----
+    Private Shared ReadOnly m_Mono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+    Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
+        MyBase.OnCellPainting(e)
+        Dim F As Font = If(e.CellStyle.Font, Font)
+        If Not m_Mono OrElse e.Handled OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse e.CellBounds.Height >= F.Height + 4 OrElse TypeOf e.FormattedValue IsNot String Then Exit Sub
+        e.Paint(e.ClipBounds, e.PaintParts)
+        Dim R As Rectangle = e.CellBounds
+        R.Inflate(-2, 0)
+        If TypeOf Columns(e.ColumnIndex) Is DataGridViewComboBoxColumn Then R.Width -= 16
+        Dim Fl As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine Or TextFormatFlags.NoPadding
+        Select Case e.CellStyle.Alignment
+            Case DataGridViewContentAlignment.TopRight, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.BottomRight : Fl = Fl Or TextFormatFlags.Right
+            Case DataGridViewContentAlignment.TopCenter, DataGridViewContentAlignment.MiddleCenter, DataGridViewContentAlignment.BottomCenter : Fl = Fl Or TextFormatFlags.HorizontalCenter
+        End Select
+        TextRenderer.DrawText(e.Graphics, CStr(e.FormattedValue), F, R, If((e.State And DataGridViewElementStates.Selected) <> 0, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor), Fl)
+        e.Handled = True
     End Sub
 
     Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
