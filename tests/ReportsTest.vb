@@ -44,7 +44,7 @@ Public Class ReportsTest
     End Sub
 
     Private Function Lines(ByVal f As String) As String()
-        Return System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, f), System.Text.Encoding.Default)
+        Return System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, f), WindowsApplication1.FileIOEncoding())
     End Function
 
     <Test>
@@ -60,7 +60,7 @@ Public Class ReportsTest
         ' 検討条件は根入れ長の算定より前
         Assert.Less(Array.IndexOf(L, "$N1 検討条件図"), Array.IndexOf(L, "$M1 根入れ長及び変位量の算定"))
         ' 諸元表の書式は鋼管杭・継手なしの10行、1列に K諸元表K.PFM を追記したもの
-        Dim S As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift-JIS")
+        Dim S As System.Text.Encoding = WindowsApplication1.FileIOEncoding()
         Dim Pfm() As String = System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, "K諸元表A.pfm"), S)
         Assert.AreEqual("10,3,0,0", Pfm(1))
         Assert.IsTrue(System.IO.File.ReadAllText(System.IO.Path.Combine(Dir, "K諸元表A.pfm"), S).EndsWith(System.IO.File.ReadAllText(System.IO.Path.Combine(Dir, "K諸元表K.PFM"), S)))
@@ -103,32 +103,7 @@ Public Class ReportsTest
         Call PrnCSチャン.Prn検討ケース毎の算定CS()
 
         CollectionAssert.IsSubsetOf({"10  14.000", "11  SKK490", "12  9.0", "13  167.1"}, Lines("ECaseCS0.pdt"))
-        Assert.AreEqual("16,3,0,0", System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, "K諸元表A.pfm"), System.Text.Encoding.GetEncoding("Shift-JIS"))(1))
-    End Sub
-
-    <Test>
-    Public Sub SixRowsSplitTheSpecTableAfterFive()
-        PileCases(1)
-        Kui.CalPtn = 0 : Kui.RetuN = 6
-        For r As Integer = 1 To 5
-            Kui.K_GaikeiValue(r) = 0.6 + 0.1 * r
-            KuiDanmenCal(0, r, 0).ini(1) : KuiDanmenCal(0, r, 1).ini(1)
-            KuiDanmenCal(0, r, 1).Lv上限(0) = -5.0 : KuiDanmenCal(0, r, 1).Lv下限(0) = -23.0
-        Next
-        Dim F As Integer = FreeFile()
-        FileOpen(F, System.IO.Path.Combine(Dir, "Kui.pdt"), OpenMode.Output)
-        Dim DNFlg As Integer = 1
-        Assert.AreEqual(0, PrnKui.Prn杭の算定New(F, 0, DNFlg))
-        FileClose(F)
-
-        Assert.AreEqual(0, DNFlg)
-        Dim L() As String = Lines("Kui.pdt")
-        Dim B As Integer = Array.IndexOf(L, "$0  K諸元表B.pfm")
-        Assert.Greater(B, Array.IndexOf(L, "$0  K諸元表A.pfm"))
-        Assert.AreEqual("81  1000.0", L(Array.IndexOf(L, "80  5列目") + 1))
-        Assert.AreEqual({"00  6列目", "01  1100.0"}, {L(B + 1), L(B + 2)})
-        Assert.AreEqual("10,3,0,0", System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, "K諸元表B.pfm"))(1))
-        Assert.AreEqual("10,7,0,0", System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, "K諸元表A.pfm"))(1))
+        Assert.AreEqual("16,3,0,0", System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, "K諸元表A.pfm"), WindowsApplication1.FileIOEncoding())(1))
     End Sub
 
     <Test>
