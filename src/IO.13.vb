@@ -108,11 +108,11 @@ Partial Module IO
     Function File比較(ByVal FNameA As String, FNameB As String) As Integer
         Dim rtn As Integer = 0
         Dim tx1 As String
-        Using reader As New System.IO.StreamReader(FNameA, System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Using reader As New System.IO.StreamReader(FNameA, FileIOEncoding())
             tx1 = reader.ReadToEnd()
         End Using
         Dim tx2 As String
-        Using reader As New System.IO.StreamReader(FNameB, System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Using reader As New System.IO.StreamReader(FNameB, FileIOEncoding())
             tx2 = reader.ReadToEnd()
         End Using
         If tx1 <> tx2 Then
