@@ -3,7 +3,7 @@
 <SetUpFixture>
 Public Class ProgramSetUp
     <OneTimeSetUp>
-    Public Sub StartInTheProgramFolder()
+    Public Shared Sub StartInTheProgramFolder()
         WindowsApplication1.Kyo_PATH = TestContext.CurrentContext.TestDirectory.TrimEnd("/"c, "\"c)
         ChDir(WindowsApplication1.Kyo_PATH)
     End Sub

@@ -17,6 +17,7 @@ Public Class ReportsTest
 
     <TearDown>
     Public Sub TearDown()
+        ProgramSetUp.StartInTheProgramFolder()
         System.IO.Directory.Delete(Dir, True)
     End Sub
 

@@ -10,6 +10,11 @@ Public Class SeismicTest
         Hensu.SindoSansyutu.ini()
     End Sub
 
+    <OneTimeTearDown>
+    Public Sub Finish()
+        ProgramSetUp.StartInTheProgramFolder()
+    End Sub
+
     Private Function Put(ByVal Name As String, ByVal ParamArray Lines() As String) As String
         Dim p As String = System.IO.Path.Combine(Dir, Name)
         System.IO.File.WriteAllLines(p, Lines, System.Text.Encoding.GetEncoding("Shift-JIS"))

@@ -5,6 +5,11 @@
 <TestFixture>
 Public Class SmallFormsTest
 
+    <TearDown>
+    Public Sub BackToTheProgramFolder()
+        ProgramSetUp.StartInTheProgramFolder()
+    End Sub
+
     Private Sub 他外力初期化()
         For c = 0 To 9
             For n = 0 To 4
