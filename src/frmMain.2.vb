@@ -333,6 +333,9 @@ Partial Public Class frmMain
 
         ' <10.8> '''
         ToolStrip2ClickAction(TabControl設計)   '1点拡大
+        ' The baseline is written again once the drawing has set the check points (as after 新規作成).
+        Write_DFile_Stream(Kyo_PATH & "/DataFileA.kyo", 0)
+        XmlTool.WriteXML(Kyo_PATH & "/DataFileA.kyo", ModelGlobalVariables.modelData)
 
         frmTab外力諸元.Group衝撃砕波.Enabled = False
 
