@@ -78,6 +78,8 @@ Partial Class frmTab外力諸元
         Me.Label511 = New System.Windows.Forms.Label()
         Me.LblωR = New System.Windows.Forms.Label()
         Me.Btn土圧詳細 = New System.Windows.Forms.Button()
+        Me.Btn土圧作用点海側 = New System.Windows.Forms.Button()
+        Me.Btn土圧作用点陸側 = New System.Windows.Forms.Button()
         Me.Group波圧式選択 = New System.Windows.Forms.GroupBox()
         Me.Radio波圧重複波 = New System.Windows.Forms.RadioButton()
         Me.Radio波圧砕波 = New System.Windows.Forms.RadioButton()
@@ -878,6 +880,8 @@ Partial Class frmTab外力諸元
         Me.Panel土圧.Controls.Add(Me.Label511)
         Me.Panel土圧.Controls.Add(Me.LblωR)
         Me.Panel土圧.Controls.Add(Me.Btn土圧詳細)
+        Me.Panel土圧.Controls.Add(Me.Btn土圧作用点海側)
+        Me.Panel土圧.Controls.Add(Me.Btn土圧作用点陸側)
         Me.Panel土圧.Location = New System.Drawing.Point(960, 0)
         Me.Panel土圧.Name = "Panel土圧"
         Me.Panel土圧.Size = New System.Drawing.Size(300, 640)
@@ -1128,6 +1132,24 @@ Partial Class frmTab外力諸元
         Me.Btn土圧詳細.TabIndex = 28
         Me.Btn土圧詳細.Text = "土圧詳細..."
         Me.Btn土圧詳細.UseVisualStyleBackColor = True
+        '
+        'Btn土圧作用点海側
+        '
+        Me.Btn土圧作用点海側.Location = New System.Drawing.Point(8, 280)
+        Me.Btn土圧作用点海側.Name = "Btn土圧作用点海側"
+        Me.Btn土圧作用点海側.Size = New System.Drawing.Size(134, 30)
+        Me.Btn土圧作用点海側.TabIndex = 29
+        Me.Btn土圧作用点海側.Text = "海側作用点設定"
+        Me.Btn土圧作用点海側.UseVisualStyleBackColor = True
+        '
+        'Btn土圧作用点陸側
+        '
+        Me.Btn土圧作用点陸側.Location = New System.Drawing.Point(146, 280)
+        Me.Btn土圧作用点陸側.Name = "Btn土圧作用点陸側"
+        Me.Btn土圧作用点陸側.Size = New System.Drawing.Size(134, 30)
+        Me.Btn土圧作用点陸側.TabIndex = 30
+        Me.Btn土圧作用点陸側.Text = "陸側作用点設定"
+        Me.Btn土圧作用点陸側.UseVisualStyleBackColor = True
         '
         'Group波圧式選択
         '
@@ -3823,6 +3845,8 @@ Partial Class frmTab外力諸元
     Friend WithEvents Label511 As System.Windows.Forms.Label
     Friend WithEvents LblωR As System.Windows.Forms.Label
     Friend WithEvents Btn土圧詳細 As System.Windows.Forms.Button
+    Friend WithEvents Btn土圧作用点海側 As System.Windows.Forms.Button
+    Friend WithEvents Btn土圧作用点陸側 As System.Windows.Forms.Button
     Friend WithEvents Group波圧式選択 As System.Windows.Forms.GroupBox
     Friend WithEvents Radio波圧重複波 As System.Windows.Forms.RadioButton
     Friend WithEvents Radio波圧砕波 As System.Windows.Forms.RadioButton

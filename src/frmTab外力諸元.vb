@@ -229,4 +229,12 @@ Public Class frmTab外力諸元
         Main.SetDoatuPara_Label(CaseNoG)
     End Sub
 
+    ''' <summary>
+    ''' The picture of 壁体構成 sits on the 土圧 / 揚圧力 page (Tab切替Action); its input modes take the
+    ''' clicks: 620 / 630 the earth-pressure points of the sea / land side, 260 / 261 the front / back toe.
+    ''' </summary>
+    Private Sub Btn作用点_Click(sender As Object, e As EventArgs) Handles Btn土圧作用点海側.Click, Btn土圧作用点陸側.Click, Btn前趾点編集.Click, Btn後趾点編集.Click
+        frmTab壁体構成.StartMode(If(sender Is Btn土圧作用点海側, 620, If(sender Is Btn土圧作用点陸側, 630, If(sender Is Btn前趾点編集, 260, 261))))
+    End Sub
+
 End Class
