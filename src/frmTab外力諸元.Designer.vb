@@ -726,6 +726,7 @@ Partial Class frmTab外力諸元
         Me.AeC_GRID他外力集中分布検討ケース.AllowUserToResizeColumns = False
         Me.AeC_GRID他外力集中分布検討ケース.AllowUserToResizeRows = False
         Me.AeC_GRID他外力集中分布検討ケース.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.AeC_GRID他外力集中分布検討ケース.Enabled = False
         Me.AeC_GRID他外力集中分布検討ケース.Location = New System.Drawing.Point(58, 25)
         Me.AeC_GRID他外力集中分布検討ケース.Name = "AeC_GRID他外力集中分布検討ケース"
         Me.AeC_GRID他外力集中分布検討ケース.Size = New System.Drawing.Size(256, 234)
