@@ -260,15 +260,16 @@ Public Class GARDENIA_GRID
         GARDENIA_RowCount = m_RowCount
     End Sub
 
-    Protected Overrides Sub OnRowHeaderMouseClick(e As DataGridViewCellMouseEventArgs)
-        MyBase.OnRowHeaderMouseClick(e)
-        If Not GARDENIA_LineMenuFlag OrElse e.Button <> MouseButtons.Right OrElse e.RowIndex < 0 Then Exit Sub
-        If Not Rows(e.RowIndex).Selected Then
+    Protected Overrides Sub OnMouseClick(e As MouseEventArgs)     'Mono は行ヘッダーのクリックで OnRowHeaderMouseClick を呼ばない
+        MyBase.OnMouseClick(e)
+        Dim h = HitTest(e.X, e.Y)
+        If Not GARDENIA_LineMenuFlag OrElse e.Button <> MouseButtons.Right OrElse h.Type <> DataGridViewHitTestType.RowHeader Then Exit Sub
+        If Not Rows(h.RowIndex).Selected Then
             ClearSelection()
-            Rows(e.RowIndex).Selected = True
+            Rows(h.RowIndex).Selected = True
         End If
         For c = 0 To Columns.Count - 1
-            If Columns(c).Visible Then CurrentCell = Me(c, e.RowIndex) : Exit For
+            If Columns(c).Visible Then CurrentCell = Me(c, h.RowIndex) : Exit For
         Next
         If m_Menu Is Nothing Then
             m_Menu = New ContextMenuStrip
