@@ -132,4 +132,13 @@ Public Class PipelineTest
         System.IO.File.Delete(System.IO.Path.Combine(Kyo_PATH, "A_KEKKA.CAL"))
         Assert.AreEqual({"表示する計算結果がありません"}, Run("結果表示ToolStripMenuItem_Click"))
     End Sub
+
+    <Test>
+    Public Sub Bishop用出力ありで計算するとHqと2bが結果に入る()
+        BishopOutSw = 1
+        Run("計算帳票作成ToolStripMenuItem_Click")
+        Assert.AreEqual(50.0, Syousa(0, 4).K1, 0.001)                               '水平 50
+        Assert.AreEqual(2 * 1.621, Syousa(0, 4).BB, 0.002)                          '2b' = B - 2e、合力位置 1.621
+        Assert.AreEqual(264 / (2 * 1.621), Syousa(0, 4).K2, 0.1)                     'q = ΣV / 2b'
+    End Sub
 End Class

@@ -7,8 +7,8 @@
 '   Mononobe-Okabe with kh in the seismic state) on the loaded side, residual water pressure, the
 '   other concentrated and distributed loads; their resultants and moments about the case's check
 '   point; sliding (μΣV/ΣH), overturning (ΣMv/ΣMh) and the base pressures (trapezoid or triangle)
-'   against the required values read. Bearing capacity, wave, uplift and passive pressure are not
-'   worked out (the bearing check is written as not done).
+'   against the required values read; for the Bishop output H, q and 2b'. Bearing capacity, wave,
+'   uplift and passive pressure are not worked out (the bearing check is written as not done).
 ' Usage: kyohcal [A_DATA.CAL]. The mode is the first value after ##検討条件##: 0 writes A_KEKKA.CAL,
 ' 1 (self weight for the natural period) writes W_KEKKA.CAL, beside the input. Exit code 1 on an
 ' error. The result is written in the system's text encoding, which is what VB's FileOpen reads.
@@ -84,7 +84,7 @@ Module kyohcal
         Seek("##計算条件##")
         NextLine()
         Dim kh = {Num(), Num(), Num()}, gw As Double = Num()
-        NextLine()
+        Dim bishop As Boolean = Num() <> 0
         Dim encho As Double = Num()
         NextLine()
         Dim pile As Boolean = Num() <> 0
@@ -315,6 +315,13 @@ Module kyohcal
             End If
             o.AppendLine("##堤体底面反力##").AppendLine(F3(p1, p2, tansi(jou), bw) & "," & If(p1 > 0, Hnt(p1 <= tansi(jou), tansi(jou)), If(V > 0, 0, 2)))
             o.AppendLine("##支持力##").AppendLine(F3(0, 0, 0, bw) & ",2")
+            ' Bishop: H, q = ΣV/2b' on the effective width 2b' = B - 2|e|, and the eccentricity e.
+            If bishop Then
+                Dim b2 As Double = If(V > 0, Math.Max(0, bw - 2 * Math.Abs(bw / 2 - xr)), 0)
+                Dim bp As String = F3(H, If(b2 > 0, V / b2, 0), b2, If(b2 > 0, bw / 2 - xr, 0))
+                o.AppendLine("##Bishop用パラメータ##").AppendLine(bp)
+                o.AppendLine("##Bishop用パラメータ部分係数##").AppendLine(bp)
+            End If
             For Each k In L.Keys
                 o.AppendLine("##合力" & PName(k) & "##").AppendLine(F3(L(k).V, sg * L(k).H, L(k).MV, sg * L(k).MH))
             Next
