@@ -92,6 +92,8 @@ Module 層分割from鋼管式C__
             S(f).地表面DL = Gl
             S(f).杭先端DL = Tip
             S(f).継手位置DL = TugiDL
+            S(f).NeireL(0) = funMarume((Gl - Tip) / cs, 0.001, 0)          '根入れ長(地表面～杭先端)
+            If TugiDL < 999 Then S(f).NeireL(1) = funMarume((Gl - TugiDL) / cs, 0.001, 0)     '地表面～継手位置
         Next
         For m As Integer = 0 To n - 1
             Dim zm As Double = (Lvs(m) + Lvs(m + 1)) / 2

@@ -97,6 +97,10 @@ Public Class PipelineTest
         Dim I As Double = Math.PI / 64 * (0.6 ^ 4 - 0.576 ^ 4)
         Assert.AreEqual((10000 * 0.6 / (4 * 200000000.0 * I)) ^ 0.25, KuiDanmenCal(0, 0, 1).Beta(0).AveBeta, 0.0001)
         Assert.Greater(Kui結果一覧(0).HeAll.VCal, 0.0)
+        With KuiDanmenCal(0, 0, 1)
+            Assert.AreEqual(.地表面DL - .杭先端DL, .NeireL(0), 0.001)                       '根入れ長は地表面から杭先端まで
+            Assert.Greater(.NeireL(0), 0.0)
+        End With
         For Each f As String In {"ECaseCN0.pdt", "GSiji.pdt", "Kuitou.pdt", "ZKekka.pdt", "ZZCheck.pdt"}
             Assert.IsTrue(System.IO.File.Exists(System.IO.Path.Combine(Kyo_PATH, f)), f)
         Next
