@@ -1090,11 +1090,11 @@ NEXT_FUSEKI_END:
                 End If
                 j += 1
             Loop While (j <= 9)
-            Cmb_gm.Items.Add("自重:海→") : cnt += 1
-            Cmb_gm.Items.Add("自重:←陸") : cnt += 1
+            Cmb_gm.Items.Add("自重:海→") : SindoSansyutu.Notag(cnt) = -1 : cnt += 1
+            Cmb_gm.Items.Add("自重:←陸") : SindoSansyutu.Notag(cnt) = -1 : cnt += 1
         Else
-            Cmb_gm.Items.Add("自重:海→") : cnt += 1
-            Cmb_gm.Items.Add("自重:←陸") : cnt += 1
+            Cmb_gm.Items.Add("自重:海→") : SindoSansyutu.Notag(cnt) = -1 : cnt += 1
+            Cmb_gm.Items.Add("自重:←陸") : SindoSansyutu.Notag(cnt) = -1 : cnt += 1
 
         End If
         ' KysCnt equals the number of combo rows and sizes every per-case loop.

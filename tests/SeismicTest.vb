@@ -91,4 +91,25 @@ Public Class SeismicTest
         End Using
         Hensu.Kyo_PATH = Dir
     End Sub
+
+    ' 地震時ケースを減らして開き直すと、自重の行が前のケース番号を引き継いでいた（自重0・固有周期0）
+    <Test>
+    Public Sub SelfWeightRowsStaySelfWeightAfterASeismicCaseIsDropped()
+        Dim Prog As String = TestContext.CurrentContext.TestDirectory.TrimEnd("/"c, "\"c)
+        Hensu.Kyo_PATH = Prog : ChDir(Prog)
+        Dim Frm As frmMain = WindowsApplication1.My.MyProject.Forms.frmMain
+        Hensu.Syokika()
+        Open_検討ケースFile(0, Prog & "\組合せ.ini")
+        Kento(2) = Kento(1) : Kento(2).Name = "地震時2"
+        Using F As New frmShindo
+            F.Show()
+        End Using
+        Kento(2).Sw = 0
+        Using F As New frmShindo
+            F.Show()
+        End Using
+        Assert.AreEqual(4, SindoSansyutu.KysCnt)
+        Assert.AreEqual({1.0, 1.0, -1.0, -1.0}, {SindoSansyutu.Notag(0), SindoSansyutu.Notag(1), SindoSansyutu.Notag(2), SindoSansyutu.Notag(3)})
+        Hensu.Kyo_PATH = Dir
+    End Sub
 End Class
