@@ -71,6 +71,7 @@ Partial Public Class frmMain
         frmTab支持力.GroupNenseiDo.Location = frmTab支持力.GroupSasituDo.Location
 
         Syokika()
+        XmlTool.InitModelData()     '3D形状も Syokika の単位体積重量で作る (新規作成と同じ)
 
         '**************************************************
         '*　　　　　検討条件前読込
