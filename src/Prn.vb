@@ -724,7 +724,7 @@ NXTKno:
                         PrintLine(FNumPdt, "00  " & Format(KuiDanmenCal(KNo, KuiNum, Cno).Henni(Rno).Dlt1, "0.000"))
                         PrintLine(FNumPdt, "04  " & Format(KuiDanmenCal(KNo, KuiNum, Cno).Henni(Rno).Q0, "0.000"))
                         PrintLine(FNumPdt, "02  " & Format(KuiDanmenCal(KNo, KuiNum, Cno).Henni(Rno).Rh, "0.000"))
-                        PrintLine(FNumPdt, "98  " & String.Format("{0,6:0.0}", Kui.YoungKui(KuiNum)))
+                        PrintLine(FNumPdt, "98  " & String.Format("{0,6:0.0}", Yaita.YanguK))
                         PrintLine(FNumPdt, "05  " & Format(KuiDanmenCal(KNo, KuiNum, Cno).CS(Rno).I_ * 100000000.0, "0"))
 
                         PrintLine(FNumPdt, "03  " & Format(KuiDanmenCal(KNo, KuiNum, Cno).Henni(Rno).Dlt2, "0.000"))
@@ -1278,7 +1278,7 @@ NXTKno:
                             PrintLine(FNumPdt, "02  " & Format(Mo_dummy(JiPt4), "0.000"))                     'Mo
                             ' Several labels can fall on the same point, for example the top and
                             ' the H level. Each prints its own "03" line.
-                            If JiPt4 = N_.MoSn_1m(CultureIdx).TNo Then
+                            If N_.継手位置DL < 999.0 AndAlso JiPt4 = N_.MoSn_1m(CultureIdx).TNo Then
                                 PrintLine(FNumPdt, "03  " & "継手位置")
                             End If
                             If JiPt4 = 0 Then
@@ -2301,7 +2301,7 @@ NXTKno:
                             PrintLine(FNumPdt, "00  " & Format(DL(JiPt4), "0.000"))                           'DL
                             PrintLine(FNumPdt, "01  " & Format(KL(JiPt4), "0.000"))                           'KL
                             PrintLine(FNumPdt, "02  " & Format(Mo_dummy(JiPt4), "0.000"))                     'Mo
-                            If JiPt4 = N_.MoSn_1m(CultureIdx).TNo Then
+                            If N_.継手位置DL < 999.0 AndAlso JiPt4 = N_.MoSn_1m(CultureIdx).TNo Then
                                 PrintLine(FNumPdt, "03  " & "継手位置")
                             End If
                             If JiPt4 = 0 Then
