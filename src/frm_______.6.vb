@@ -119,13 +119,13 @@ Partial Public Class frm結果表示統一版
                 Retu = 11
                 Grid.Rows(Cnt).Cells(Retu).Value = Format(Kento(Cnt).KuiH(0), "0.000")
                 Retu = 12
-                ' Column 12 and its header Label43 switch together. CalPtn 0 or 1 shows the moment
+                ' Column 12 and its header Label110 switch together. CalPtn 0 or 1 shows the moment
                 ' M, and any other pattern shows the height h.
                 If Kui.CalPtn = 0 Or Kui.CalPtn = 1 Then
-                    Label43.Text = "M(kN･m)"
+                    Label110.Text = "M(kN･m)"
                     Grid.Rows(Cnt).Cells(Retu).Value = Format(Kento(Cnt).KuiM(0), "0.000")
                 Else
-                    Label43.Text = "h(m)"
+                    Label110.Text = "h(m)"
                     Grid.Rows(Cnt).Cells(Retu).Value = Format(Kento(Cnt).KuiY(0), "0.000")
                 End If
                 Retu = 13

@@ -136,4 +136,22 @@ Public Class ResultsTest
             System.IO.File.Delete(SDW)
         End Try
     End Sub
+
+    <Test>
+    Public Sub 杭の一覧はチャン式で杭頭からの高さhを見出しh_mで出す()
+        重力式の結果()
+        Hensu.Jo.KisoPtn = 1 : Hensu.Jo.SijiSw(1) = 0
+        Hensu.Kui.RetuN = 1 : Hensu.Kui.KT_RootSw = 0 : Hensu.Kui.TugiMmax2Sw = 0 : Hensu.FuKekka.MainSw = 0
+        Hensu.Kui.CalPtn = Hensu.CalKeisanType.Kokan_ShortC
+        For Each c As Integer In {0, 2}
+            Kui結果一覧(c).Ou1Num(0) = 1
+            Hensu.Kento(c).KuiM(0) = 528 : Hensu.Kento(c).KuiY(0) = 2.5
+        Next
+        Using f As New frm結果表示統一版
+            f.Show()
+            Assert.AreEqual("2.500", f.AeC_GRID結果一覧杭基礎.Rows(0).Cells(12).Value)
+            Assert.AreEqual("h(m)", f.Label110.Text)                        '列12の見出し
+            Assert.AreEqual("q (kN/m2)", f.Label43.Text)                    'Bishop の見出しはそのまま
+        End Using
+    End Sub
 End Class
