@@ -659,7 +659,7 @@ Module Prn変位フレーム
                                         ' A row can receive several 03 markers when positions
                                         ' coincide, for example the top row also being the ground
                                         ' surface. They are written in this order.
-                                        If I = KuiDan1mPt.MoSn_1m(ISet).TNo Then
+                                        If KuiDan1mPt.継手位置DL < 999.0 AndAlso I = KuiDan1mPt.MoSn_1m(ISet).TNo Then
                                             PrintLine(FNum, "03  " & "継手位置")
                                         End If
                                         If I = 0 Then
@@ -1515,7 +1515,7 @@ Module Prn変位フレーム
                                         End If
 
 
-                                        If I = KuiDan1mPt.MoSn_1m(ISet).TNo Then
+                                        If KuiDan1mPt.継手位置DL < 999.0 AndAlso I = KuiDan1mPt.MoSn_1m(ISet).TNo Then
                                             PrintLine(FNum, "03  " & "継手位置")
                                         End If
                                         If I = 0 Then

@@ -190,8 +190,8 @@ Module Pil_Create
         Dim cx As Double() = If(frm, xs, {xc}), bm = {ec * spacing * slab, ec * spacing * slab ^ 3 / 12}
         Dim kc = rows.Select(Function(r) HeadK(r, 1)).ToList(), kd = rows.Select(Function(r) HeadK(r, fk)).ToList()
         Dim Run = Function(ks As List(Of Double()), hg As Boolean, h As Double, v As Double, m As Double) Cap(rows, ks, cx, Not frm, hg, bm, Node(cx, xc), h, v, m)
-        Dim uk = Run(kc, False, lk(0) * spacing, lk(1) * spacing, lk(2) * spacing)
-        Dim ud = {Run(kd, False, ld(0) * spacing, ld(1) * spacing, ld(2) * spacing), Run(kd, True, ld(0) * spacing, ld(1) * spacing, ld(2) * spacing)}
+        Dim uk = Run(kc, False, lk(0), lk(1), lk(2))
+        Dim ud = {Run(kd, False, ld(0), ld(1), ld(2)), Run(kd, True, ld(0), ld(1), ld(2))}
         Dim lc As Integer = 3 * Node(cx, xc)
 
         ' Section forces and displacements: head rigid, then hinged, from the head displacements.
@@ -252,7 +252,7 @@ Module Pil_Create
         End If
 
         ' Natural period: T = 2π√(δ/g), δ the displacement under the weight as a horizontal load.
-        Dim nd As New List(Of String), mb As New List(Of String), hl As Double = If(kind > 0, wgt, ld(0) * spacing)
+        Dim nd As New List(Of String), mb As New List(Of String), hl As Double = If(kind > 0, wgt, ld(0))
         Dim Nd1 = Sub(x As Double, y As Double, kh As Double, kv As Double, kj As Integer, rw As Integer, s As Double, ly As Integer, lh As Double, lv As Double, lm As Double) nd.Add(nd.Count + 1 & "," & F3(x, y, kh, kv, kh, kv) & "," & kj & "," & rw & "," & F3(s) & "," & ly & "," & F3(lh, lv, lm))
         Dim Mb1 = Sub(i As Integer, j As Integer, rw As Integer, e As Double, a As Double, ii As Double, ly As Integer, s As Double) mb.Add(i & "," & j & "," & rw & "," & F3(s, e, a, ii) & "," & ly & ",0")
         If kind > 0 Then
@@ -290,7 +290,7 @@ Module Pil_Create
         ' head with the ground springs (design, per spacing) and its tip; superstructure and pile members.
         If rows.Count > 0 Then
             For Each x In xs
-                Nd1(x, y0, 0, 0, 2, 0, 0, 0, If(x = xc, hl, 0), If(x = xc AndAlso kind = 0, ld(1) * spacing, 0), If(x = xc AndAlso kind = 0, ld(2) * spacing, 0))
+                Nd1(x, y0, 0, 0, 2, 0, 0, 0, If(x = xc, hl, 0), If(x = xc AndAlso kind = 0, ld(1), 0), If(x = xc AndAlso kind = 0, ld(2), 0))
             Next
             For c As Integer = 0 To xs.Length - 2
                 Mb1(c, c + 1, 0, ec, spacing * slab, spacing * slab ^ 3 / 12, 0, xs(c + 1) - xs(c))

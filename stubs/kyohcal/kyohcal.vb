@@ -163,9 +163,9 @@ Module kyohcal
         Dim ten = Nums()
         Seek("##地盤反力##")
         Dim tansi = Nums(), baseB As Double = Num()
-        Dim kuiLg As Double = 0, yaitaW As Double = 0
+        Dim kuiLg As Double = 0, yaitaW As Double = 0, kuiSp As Double = 1
         If pile AndAlso Seek("##杭式/矢板式##") Then
-            Pos += 3
+            Pos += 2 : kuiSp = Num()
             Dim rn As Integer = CInt(Num())
             Pos += rn + 8
             kuiLg = Num() : yaitaW = Num()
@@ -329,7 +329,7 @@ Module kyohcal
 
             ' Pile and sheet-pile types: loads on the pile heads and the horizontal loads by height.
             If pile Then
-                Dim kv As String = F3(V, sg * H, MV - V * kuiLg, If(Math.Abs(H) > 0.001, MH / H, 0))
+                Dim kv As String = F3(V * kuiSp, sg * H * kuiSp, (MV - V * kuiLg) * kuiSp, If(Math.Abs(H) > 0.001, MH / H, 0))
                 o.AppendLine("##杭結果##").AppendLine(kv).AppendLine(kv)
                 For Each k In L.Keys
                     If L(k).Q.Count = 0 OrElse k = 0 OrElse k = 1 OrElse k >= 19 Then Continue For
