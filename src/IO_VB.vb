@@ -364,9 +364,9 @@ Partial Module IO
                         fs.Write(Format(Ha(I).Rmd1, "0.000") & reki)
                         fs.Write(Format(Ha(I).Rmd2, "0.000") & reki)
                         fs.WriteLine(Format(Ha(I).Rmd3, "0.000"))
-                        ' The second-wave switch is written only for formula 2. Other formulas
-                        ' write 0 so the line count stays fixed.
-                        If Ha(I).Siki = 2 Then
+                        ' The second-wave switch is written only for the 合田式 formulas 2 and 8.
+                        ' Other formulas write 0 so the line count stays fixed.
+                        If Ha(I).Siki = 2 Or Ha(I).Siki = 8 Then
                             fs.WriteLine(Format(Ha(I).SSaihaSw, "0"))
                         Else
                             fs.WriteLine(Format(0, "0"))

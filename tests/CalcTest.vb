@@ -160,6 +160,21 @@ Public Class CalcTest
         Assert.AreEqual(999.99, A.継手位置DL, 0.000001)
     End Sub
 
+    ' 合田式(漁港基準)でも衝撃砕波の有無が A_DATA.CAL の波圧条件に出る
+    <Test>
+    Public Sub ImpulsiveBreakingWaveSwitchOfGodaFishingPortReachesTheEngine()
+        Hensu.Syokika()
+        For i As Integer = 1 To 9 : Kento(i).Sw = 0 : Next
+        Kento(0).Sw = 1 : Kento(0).P(7) = 1
+        Ha(0).Siki = 8 : Ha(0).SSaihaSw = 1
+        Dim fn As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "CalcTest_A_DATA.CAL")
+        WindowsApplication1.IO.Write_重力式VC用CSVファイル_Stream(fn, 0)
+        Dim L As String() = System.IO.File.ReadAllLines(fn, System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Dim n As Integer = Array.IndexOf(L, "##波圧条件##")
+        Assert.AreEqual("8", L(n + 2))
+        Assert.AreEqual("1", L(n + 14))
+    End Sub
+
     <Test>
     Public Sub CalculationOfAFileWithoutBlocksStopsAtTheBlockCheck()
         Kyo_PATH = TestContext.CurrentContext.TestDirectory.TrimEnd("/"c, "\"c)
