@@ -119,6 +119,9 @@ Module kyohcal
             For i As Integer = 1 To n : top = Math.Max(top, Nums()(1)) : Next
             soil(s) = {g(1), g(2), phi, If(n > 0, top, Double.MinValue)}
         Next
+        ' Surcharge of each case on the sea and the land side (kN/m2), on top of the soil.
+        Dim omega(9)() As Double
+        For i As Integer = 0 To 9 : omega(i) = Nums() : Next
 
         ' Other loads of each case: concentrated (5), distributed horizontal (3), vertical (3).
         Dim conc As New Dictionary(Of Integer, List(Of Double())), distH As New Dictionary(Of Integer, List(Of Double())), distV As New Dictionary(Of Integer, List(Of Double()))
@@ -218,14 +221,14 @@ Module kyohcal
             If P(1) Then L(1) = lu
             If P(2) AndAlso jou = 1 Then L(2) = li
 
-            ' Active earth pressure of the loaded side down to the base.
+            ' Active earth pressure of the loaded side down to the base, under the case's surcharge.
             Dim sl = soil(hou)
             If P(3) AndAlso sl(3) > teimen Then
                 Dim ka As Double = Ka_(sl(2), If(jou = 1, Math.Atan(kh(0)), 0))
                 Dim lvls As New List(Of Double) From {sl(3)}
                 If c(5 + hou) < sl(3) AndAlso c(5 + hou) > teimen Then lvls.Add(c(5 + hou))
                 lvls.Add(teimen)
-                Dim le As New Load, sv As Double = 0
+                Dim le As New Load, sv As Double = omega(no)(hou)
                 For i As Integer = 0 To lvls.Count - 2
                     Dim sv2 As Double = sv + If(lvls(i + 1) >= c(5 + hou), sl(0), sl(1)) * (lvls(i) - lvls(i + 1))
                     AddSeg(le, lvls(i), ka * sv, lvls(i + 1), ka * sv2, yt)
