@@ -304,11 +304,11 @@ Partial Public Class frm結果表示重力式
             ElseIf Hensu.Kento(Cs_).P(CInt(gaiRyoku_)) = 0 Then
                 Continue For
             End If
-            ' VV loads are never drawn here. 他S1 to 他S4 are drawn by the separate horizontal and
+            ' VV loads are never drawn here. 他S1 to 他S5 are drawn by the separate horizontal and
             ' vertical calls below.
             If gaiRyoku_ = Kyo構造体.enm外力.EltVV主 Or gaiRyoku_ = Kyo構造体.enm外力.EltVV受 Then
                 Continue For
-            ElseIf CInt(Kyo構造体.enm外力.Elt他S1) <= gaiRyoku_ And gaiRyoku_ <= CInt(Kyo構造体.enm外力.Elt他S4) Then
+            ElseIf CInt(Kyo構造体.enm外力.Elt他S1) <= gaiRyoku_ And gaiRyoku_ <= CInt(Kyo構造体.enm外力.Elt他S5) Then
                 Continue For
             End If
             For k_ = 0 To Kyo構造体.PZY(Cs_, gaiRyoku_).KN - 1
@@ -325,7 +325,7 @@ Partial Public Class frm結果表示重力式
             End If
             If gaiRyoku_ = Kyo構造体.enm外力.EltVV主 Or gaiRyoku_ = Kyo構造体.enm外力.EltVV受 Then
                 Continue For
-            ElseIf CInt(Kyo構造体.enm外力.Elt他S1) <= gaiRyoku_ And gaiRyoku_ <= CInt(Kyo構造体.enm外力.Elt他S4) Then
+            ElseIf CInt(Kyo構造体.enm外力.Elt他S1) <= gaiRyoku_ And gaiRyoku_ <= CInt(Kyo構造体.enm外力.Elt他S5) Then
                 Continue For
             End If
             For k_ = 0 To Kyo構造体.PZY(Cs_, gaiRyoku_).KN - 1
@@ -343,7 +343,7 @@ Partial Public Class frm結果表示重力式
             End If
             If gaiRyoku_ = Kyo構造体.enm外力.EltVV主 Or gaiRyoku_ = Kyo構造体.enm外力.EltVV受 Then
                 Continue For
-            ElseIf CInt(Kyo構造体.enm外力.Elt他S1) <= gaiRyoku_ And gaiRyoku_ <= CInt(Kyo構造体.enm外力.Elt他S4) Then
+            ElseIf CInt(Kyo構造体.enm外力.Elt他S1) <= gaiRyoku_ And gaiRyoku_ <= CInt(Kyo構造体.enm外力.Elt他S5) Then
                 Continue For
             End If
             ' Dynamic water is labelled once, on block 0. The first PU/LU gives the top value and
@@ -361,7 +361,7 @@ Partial Public Class frm結果表示重力式
             End If
         Next
 
-        For gaiRyoku_ = Kyo構造体.enm外力.Elt他S1 To Kyo構造体.enm外力.Elt他S4
+        For gaiRyoku_ = Kyo構造体.enm外力.Elt他S1 To Kyo構造体.enm外力.Elt他S5
             If Hensu.Kento(Cs_).P(CInt(gaiRyoku_)) <> 0 Then
                 Draw_PEtc_H_Zu(Cs_, CInt(gaiRyoku_), 0, graph, Xmin, Xmax, Ymin, Ymax, Zscl, PZuColor, False)
                 Draw_PEtc_V_Zu(Cs_, CInt(gaiRyoku_), 0, graph, Xmin, Xmax, Ymin, Ymax, Zscl, PZuColor, False)

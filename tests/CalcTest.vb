@@ -175,6 +175,25 @@ Public Class CalcTest
         Assert.AreEqual("1", L(n + 14))
     End Sub
 
+    ' 荷重図には他外力集中⑤も①～④と同じく矢印で描かれる(水平 40kN、高さ 1.0)
+    <Test>
+    Public Sub FifthConcentratedLoadIsDrawnInTheLoadDiagram()
+        Hensu.Syokika()
+        For i As Integer = 0 To 9 : Kento(i).Sw = 0 : Next
+        Kento(0).ini() : Kento(0).P(15) = 1
+        For j As Integer = 0 To 40
+            Kyo構造体.PZY(0, j).ini(0) : Kyo構造体.PP(0, j).ini() : Kyo構造体.Plk(0, j, 0).ini()
+        Next
+        Kyo構造体.PZY(0, 15).KN = 1 : Kyo構造体.PZY(0, 15).PU(0) = 40
+        Kyo構造体.Plk(0, 15, 0).P(0) = New System.Drawing.PointF(6, 1) : Kyo構造体.Plk(0, 15, 0).P(1) = New System.Drawing.PointF(1, 1)
+        Dim Colors(40) As System.Drawing.Color
+        Colors(15) = System.Drawing.Color.Yellow
+        Using bmp As New System.Drawing.Bitmap(100, 100), g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bmp)
+            frm結果表示重力式.Draw_PZuAll(0, g, 0, 10, 0, 10, 10, Colors, New System.Drawing.Drawing2D.GraphicsPath(20) {}, New CheckBox, New CheckBox)
+            Assert.AreEqual(System.Drawing.Color.Yellow.ToArgb(), bmp.GetPixel(30, 90).ToArgb())
+        End Using
+    End Sub
+
     <Test>
     Public Sub CalculationOfAFileWithoutBlocksStopsAtTheBlockCheck()
         Kyo_PATH = TestContext.CurrentContext.TestDirectory.TrimEnd("/"c, "\"c)
