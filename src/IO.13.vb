@@ -52,8 +52,8 @@ Partial Module IO
                         Dim sumM As Double = 0
                         For j = 0 To 26
                             ' Wave pressure (7) is written only for slot 0, and inertia (2) and
-                            ' hydrodynamic pressure (10) only for slot 1. Terms 12 to 21 are gated
-                            ' by flags P(11) to P(15), not by P(j).
+                            ' hydrodynamic pressure (10) only for slot 1. Terms 12 to 20 are gated
+                            ' by flags P(11) to P(15) and term 21 by P(16), not by P(j).
                             If (j = 7 And Kento(ANo).P(7) = 1 And si = 0) Or
                                (j = 10 And Kento(ANo).P(10) = 1 And si = 1) Or
                                (j = 9 And Kento(ANo).P(9) = 1) Or
@@ -66,7 +66,7 @@ Partial Module IO
                                (j = 18 And Kento(ANo).P(14) = 1) Or
                                (j = 20 And Kento(ANo).P(15) = 1) Or
                                (j = 20 And Kento(ANo).P(15) = 1) Or
-                               (j = 21 And Kento(ANo).P(15) = 1) Then
+                               (j = 21 And Kento(ANo).P(16) = 1) Then
                                 writer.Write(strName(j))
                                 writer.Write(",")
                                 writer.Write(KT_Cal.CMMk(ANo, j, rt))

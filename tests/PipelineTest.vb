@@ -125,6 +125,14 @@ Public Class PipelineTest
         Assert.AreEqual({"1,集中荷重作用数", "2,50,0"}, {IYK(n + 2), IYK(n + 3)})
         Dim CSV() As String = System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, "試験.CSV"), S)
         Assert.AreEqual("▼検討ケースNo1【常時】", CSV(0))
+
+        ' 他外力分布H① (項 21) の行はそのケースの P(16) で出る (P(15) は他集中⑤)
+        KT_Cal.ini() : KT_Cal.CMMk(0, 21, 0) = 40.0
+        KoYaExport(0).KNo = 0 : KoYaExport(1).KNo = -1
+        For k As Integer = 11 To 16 : Kento(0).P(k) = 0 : Next
+        Kento(0).P(16) = 1
+        Write_IYK_Para_Stream(System.IO.Path.Combine(Dir, "分布.CSV"))
+        CollectionAssert.Contains(System.IO.File.ReadAllLines(System.IO.Path.Combine(Dir, "分布.CSV"), S), "他外力分布H①,40,0")
     End Sub
 
     <Test>
