@@ -2442,8 +2442,8 @@ Module Prn杭頭部の結合計算
 
                     '杭体毎
                     PrintLine(fileNumber, "$0  KT_B2SH.pfm")
-                    PrintLine(fileNumber, "00  " & "M$Sd$Z(kN)")
-                    PrintLine(fileNumber, "01  " & "M$Sud$Z(kN)")
+                    PrintLine(fileNumber, "00  " & "M$Sd$Z(kN･m)")
+                    PrintLine(fileNumber, "01  " & "M$Sud$Z(kN･m)")
                     PrintLine(fileNumber, "02  " & "γ$Si$Z|M$Sd$Z|/M$Sud$Z")
                     For j = 0 To Kui.RetuN - 1
                         PrintLine(fileNumber, "$0  KT_B2SB.pfm")
