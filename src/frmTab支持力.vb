@@ -22,8 +22,9 @@ Partial Public Class frmTab支持力
         frmMain.ToolStripStatusLabel1.Text = "支持力係数Nγ,Nqを入力します(→でφから求めます)"
     End Sub
 
-    Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs) Handles TextBox7.TextChanged
-
+    '   φ か基準が変わると、その φ の支持力係数を欄の左 (Label132: Nγ, Label128: Nq) に出す (→ で欄へ)
+    Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs) Handles TextBox7.TextChanged, RadioButton27.CheckedChanged, RadioButton28.CheckedChanged
+        NγNq表示()
     End Sub
 
     Private Sub Label10_Click(sender As Object, e As EventArgs) Handles Label10.Click
@@ -37,25 +38,34 @@ Partial Public Class frmTab支持力
     End Sub
 
     ''' <summary>
-    ''' φ (TextBox7) から支持力係数 Nγ (TextBox9), Nq (TextBox10) を求める。漁港基準はグラフの値
+    ''' φ (TextBox7) から支持力係数 Nγ (Label132), Nq (Label128) を求める (求められないとき False)。漁港基準はグラフの値
     ''' (SJ_KEISU.CSV を GraphCsvRead が読んだ G_Nγ, G_Nq、φ = 15～40 度の整数)、港湾基準は計算式
     ''' Nq = exp(π tanφ) tan²(45°+φ/2), Nγ = (Nq-1) tan(1.4φ) (グラフの値はこの式の整数度の値)。
     ''' </summary>
-    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click, RadioButton27.Click, RadioButton28.Click
+    Private Function NγNq表示() As Boolean
         Dim Φ As Double = Val(TextBox7.Text)
+        Label132.Text = "---" : Label128.Text = "---"
         If RadioButton27.Checked Then
             Dim I As Integer = Int(Φ + 0.5)
-            If I < 15 Or I > 40 Then
-                MsgBox("グラフから読み込めるφは15～40度です", MsgBoxStyle.Exclamation, "支持力係数")
-                Exit Sub
-            End If
-            TextBox9.Text = Format(G_Nγ(I), "0.000")
-            TextBox10.Text = Format(G_Nq(I), "0.000")
+            If I < 15 Or I > 40 Then Return False
+            Label132.Text = Format(G_Nγ(I), "0.000")
+            Label128.Text = Format(G_Nq(I), "0.000")
         Else
             Dim Nq As Double = Math.Exp(Math.PI * Math.Tan(Φ * Math.PI / 180)) * Math.Tan((45 + Φ / 2) * Math.PI / 180) ^ 2
-            TextBox9.Text = Format((Nq - 1) * Math.Tan(1.4 * Φ * Math.PI / 180), "0.000")
-            TextBox10.Text = Format(Nq, "0.000")
+            Label132.Text = Format((Nq - 1) * Math.Tan(1.4 * Φ * Math.PI / 180), "0.000")
+            Label128.Text = Format(Nq, "0.000")
         End If
+        Return True
+    End Function
+
+    '   → : 求めた Nγ, Nq を欄 (TextBox9, TextBox10) に入れる
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
+        If Not NγNq表示() Then
+            MsgBox("グラフから読み込めるφは15～40度です", MsgBoxStyle.Exclamation, "支持力係数")
+            Exit Sub
+        End If
+        TextBox9.Text = Label132.Text
+        TextBox10.Text = Label128.Text
     End Sub
 
     '   水位: 自動計算 (陸側水位) か手動設定 (詳細)
