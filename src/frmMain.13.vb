@@ -1063,7 +1063,7 @@ Partial Public Class frmMain
             End If
 
             If Jo.SijiSw(1) = 1 AndAlso
-                 Kui.Siji_KuiWInputSw = 1 AndAlso
+                 KuiSyogen_InputSw = 1 AndAlso
                  (Kui.Siji_KuiWAutoSW = 0 OrElse Kui.Siji_KuiWAutoSW = 2) Then
                 ErrMsg = ErrMsg + "杭諸元直接入力では支持力の杭重量に腐食前は選択できません" & vbCrLf
                 ErrMsg = ErrMsg + ErrMsg2 + "：【支持力】－【杭式】" & vbCrLf

@@ -114,6 +114,17 @@ Public Class PipelineTest
         Assert.IsFalse(System.IO.File.Exists(System.IO.Path.Combine(Kyo_PATH, "ECaseCN0.pdt")))
     End Sub
 
+    ' 腐食前の杭重量を拒むのは杭諸元直接入力のとき (杭重量の入力値のときではない)
+    <Test>
+    Public Sub 腐食前の杭重量は杭諸元直接入力のときだけ拒まれる()
+        杭式()
+        Jo.SijiSw(1) = 1 : Kui.Siji_KuiWInputSw = 1 : Kui.Siji_KuiWAutoSW = 0
+        Const Msg As String = "杭諸元直接入力では支持力の杭重量に腐食前は選択できません"
+        Assert.IsFalse(String.Join("", Run("計算帳票作成ToolStripMenuItem_Click")).Contains(Msg))
+        Kui.Siji_KuiWInputSw = 0 : KuiSyogen_InputSw = 1
+        Assert.IsTrue(String.Join("", Run("計算帳票作成ToolStripMenuItem_Click")).Contains(Msg))
+    End Sub
+
     <Test>
     Public Sub 上部工用ファイル出力でCSVとIYKができる()
         杭式()
