@@ -300,15 +300,14 @@ Partial Public Class frmMain
       ラジオ(8) = frmTab外力諸元.Radio共通検討No9
       ラジオ(9) = frmTab外力諸元.Radio共通検討No10
 
-      ' Unlike the wave-pressure page, OldRadio共通検討No is not reset here. The last Select() lands
-      ' on the lowest enabled radio, and the previous choice is then selected again if its case is
-      ' active.
+      ' Unlike the wave-pressure page, OldRadio共通検討No is not reset here: only the previous choice
+      ' is selected again if its case is active. No other radio is selected, for under Mono focus
+      ' checks a radio while none is checked, and that check would switch the case.
       For i = 9 To 0 Step -1
         If Kento(i).Sw = 0 Then
           ラジオ(i).Enabled = False
         Else
           ラジオ(i).Enabled = True
-          ラジオ(i).Select()
         End If
       Next
       If Kento(OldRadio共通検討No).Sw = 1 Then
@@ -341,7 +340,6 @@ Partial Public Class frmMain
           ラジオ(i).Enabled = False
         Else
           ラジオ(i).Enabled = True
-          ラジオ(i).Select()
         End If
       Next
       If Kento(OldRadio共通検討No).Sw = 1 Then
@@ -382,7 +380,6 @@ Partial Public Class frmMain
           ラジオ(i).Enabled = False
         Else
           ラジオ(i).Enabled = True
-          ラジオ(i).Select()
         End If
       Next
       If Kento(OldRadio共通検討No).Sw = 1 Then

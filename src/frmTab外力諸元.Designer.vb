@@ -1500,7 +1500,7 @@ Partial Class frmTab外力諸元
         Me.Label515.Location = New System.Drawing.Point(10, 55)
         Me.Label515.Name = "Label515"
         Me.Label515.Size = New System.Drawing.Size(169, 15)
-        Me.Label515.Text = "有義波高 H1/3 (m)"
+        Me.Label515.Text = "直立壁前面の水深 h (m)"
         '
         'TextBox69
         '

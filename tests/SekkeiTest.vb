@@ -312,6 +312,24 @@ Public Class SekkeiTest
         Frm.TabControl設計.SelectedTab = Frm.TabPage共通
     End Sub
 
+    ' 他外力のページへ移っても、選んでいた検討ケースのまま (起動直後はどのラジオも未選択で No1)
+    <Test, Order(7)>
+    Public Sub ArrivingOnAnOtherLoadPageKeepsTheCase()
+        Dim T As frmTab外力諸元 = F.frmTab外力諸元
+        Frm.ToolStripButton外力.PerformClick()
+        T.TabControl外力.SelectedTab = T.TabPage土圧
+        Kento(0).Sw = 1 : Kento(1).Sw = 1 : Frm.OldRadio共通検討No = 0
+        For Each r In {T.Radio共通検討No1, T.Radio共通検討No2}
+            r.Checked = False
+        Next
+        For Each Page In {T.TabPage他外力集中, T.TabPage他外力分布H, T.TabPage他外力分布V}
+            T.TabControl外力.SelectedTab = Page
+            Assert.AreEqual(0, Frm.OldRadio共通検討No, Page.Name)
+            Assert.IsTrue(T.Radio共通検討No1.Checked, Page.Name)
+        Next
+        Frm.ToolStripButton設計.PerformClick()
+    End Sub
+
     ' ヘルプ: 文書と URL はデスクトップのビューアへ(Linux では xdg-open)
     <Test, Order(7)>
     Public Sub HelpMenuHandsDocumentsAndPagesToTheViewer()
