@@ -361,7 +361,7 @@ Partial Class frm3D形状入力
         '
         Me.Button2.Location = New System.Drawing.Point(96, 27)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 23)
+        Me.Button2.Size = New System.Drawing.Size(75, 24)
         Me.Button2.TabIndex = 1
         Me.Button2.Text = "全解除"
         Me.Button2.UseVisualStyleBackColor = True
@@ -370,7 +370,7 @@ Partial Class frm3D形状入力
         '
         Me.Button1.Location = New System.Drawing.Point(18, 27)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
+        Me.Button1.Size = New System.Drawing.Size(75, 24)
         Me.Button1.TabIndex = 0
         Me.Button1.Text = "全選択"
         Me.Button1.UseVisualStyleBackColor = True
@@ -676,7 +676,7 @@ Partial Class frm3D形状入力
         '
         Me.Button2_1.Location = New System.Drawing.Point(240, 21)
         Me.Button2_1.Name = "Button2_1"
-        Me.Button2_1.Size = New System.Drawing.Size(75, 23)
+        Me.Button2_1.Size = New System.Drawing.Size(75, 24)
         Me.Button2_1.TabIndex = 1
         Me.Button2_1.Text = "設定"
         Me.Button2_1.UseVisualStyleBackColor = True
@@ -1024,7 +1024,7 @@ Partial Class frm3D形状入力
         '
         Me.Button3_1.Location = New System.Drawing.Point(240, 21)
         Me.Button3_1.Name = "Button3_1"
-        Me.Button3_1.Size = New System.Drawing.Size(75, 23)
+        Me.Button3_1.Size = New System.Drawing.Size(75, 24)
         Me.Button3_1.TabIndex = 1
         Me.Button3_1.Text = "設定"
         Me.Button3_1.UseVisualStyleBackColor = True
@@ -1317,7 +1317,7 @@ Partial Class frm3D形状入力
         '
         Me.Button4_1.Location = New System.Drawing.Point(240, 21)
         Me.Button4_1.Name = "Button4_1"
-        Me.Button4_1.Size = New System.Drawing.Size(75, 23)
+        Me.Button4_1.Size = New System.Drawing.Size(75, 24)
         Me.Button4_1.TabIndex = 1
         Me.Button4_1.Text = "設定"
         Me.Button4_1.UseVisualStyleBackColor = True
@@ -1610,7 +1610,7 @@ Partial Class frm3D形状入力
         '
         Me.Button5_1.Location = New System.Drawing.Point(240, 21)
         Me.Button5_1.Name = "Button5_1"
-        Me.Button5_1.Size = New System.Drawing.Size(75, 23)
+        Me.Button5_1.Size = New System.Drawing.Size(75, 24)
         Me.Button5_1.TabIndex = 1
         Me.Button5_1.Text = "設定"
         Me.Button5_1.UseVisualStyleBackColor = True
@@ -1836,7 +1836,7 @@ Partial Class frm3D形状入力
         Me.Button6_2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Button6_2.Location = New System.Drawing.Point(861, 12)
         Me.Button6_2.Name = "Button6_2"
-        Me.Button6_2.Size = New System.Drawing.Size(45, 23)
+        Me.Button6_2.Size = New System.Drawing.Size(45, 24)
         Me.Button6_2.TabIndex = 2
         Me.Button6_2.Text = "削除"
         Me.Button6_2.UseVisualStyleBackColor = True
@@ -1846,7 +1846,7 @@ Partial Class frm3D形状入力
         Me.Button6_1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Button6_1.Location = New System.Drawing.Point(816, 12)
         Me.Button6_1.Name = "Button6_1"
-        Me.Button6_1.Size = New System.Drawing.Size(45, 23)
+        Me.Button6_1.Size = New System.Drawing.Size(45, 24)
         Me.Button6_1.TabIndex = 1
         Me.Button6_1.Text = "追加"
         Me.Button6_1.UseVisualStyleBackColor = True
@@ -1975,7 +1975,7 @@ Partial Class frm3D形状入力
         '
         Me.Button6_6.Location = New System.Drawing.Point(240, 21)
         Me.Button6_6.Name = "Button6_6"
-        Me.Button6_6.Size = New System.Drawing.Size(75, 23)
+        Me.Button6_6.Size = New System.Drawing.Size(75, 24)
         Me.Button6_6.TabIndex = 1
         Me.Button6_6.Text = "設定"
         Me.Button6_6.UseVisualStyleBackColor = True
@@ -2266,7 +2266,7 @@ Partial Class frm3D形状入力
         Me.Button_Cancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Button_Cancel.Location = New System.Drawing.Point(808, 673)
         Me.Button_Cancel.Name = "Button_Cancel"
-        Me.Button_Cancel.Size = New System.Drawing.Size(114, 23)
+        Me.Button_Cancel.Size = New System.Drawing.Size(114, 24)
         Me.Button_Cancel.TabIndex = 2
         Me.Button_Cancel.Text = "キャンセル"
         Me.Button_Cancel.UseVisualStyleBackColor = True
@@ -2276,7 +2276,7 @@ Partial Class frm3D形状入力
         Me.Button_OK.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Button_OK.Location = New System.Drawing.Point(691, 673)
         Me.Button_OK.Name = "Button_OK"
-        Me.Button_OK.Size = New System.Drawing.Size(114, 23)
+        Me.Button_OK.Size = New System.Drawing.Size(114, 24)
         Me.Button_OK.TabIndex = 1
         Me.Button_OK.Text = "OK"
         Me.Button_OK.UseVisualStyleBackColor = True

@@ -22,8 +22,8 @@ Partial Public Class frmTab支持力
         frmMain.ToolStripStatusLabel1.Text = "支持力係数Nγ,Nqを入力します(→でφから求めます)"
     End Sub
 
-    '   φ か基準が変わると、その φ の支持力係数を欄の左 (Label132: Nγ, Label128: Nq) に出す (→ で欄へ)
-    Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs) Handles TextBox7.TextChanged, RadioButton27.CheckedChanged, RadioButton28.CheckedChanged
+    '   φ か基準が変わると (基準のクリック、SetValue が Checked で選ぶときは RadioButton27.CheckedChanged: 表示は RadioButton27 で決まる)、その φ の支持力係数を欄の左 (Label132: Nγ, Label128: Nq) に出す (→ で欄へ)
+    Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs) Handles TextBox7.TextChanged, RadioButton27.Click, RadioButton28.Click, RadioButton27.CheckedChanged
         NγNq表示()
     End Sub
 

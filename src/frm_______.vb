@@ -49,7 +49,7 @@ Partial Public Class frm杭諸元直接入力
 
         ' OldRadio杭列数No already equals this button's Tag here, so if a CheckedChanged event is
         ' raised, the handler's guard skips it before it reads the grid, which is not built yet.
-        Rad_Array(OldRadio杭列数No).Select()
+        Rad_Array(OldRadio杭列数No).Checked = True
 
         Call Make_Grid_杭諸元直接入力(AeC_GRID杭諸元直接入力)
         Call Set_Grid_杭諸元直接入力(AeC_GRID杭諸元直接入力, OldRadio杭列数No)
