@@ -997,6 +997,7 @@ Partial Public Class frmMain
             frmTab外力諸元.Btn前趾点編集.Enabled = True
             frmTab外力諸元.Btn後趾点編集.Enabled = True
         End If
+        frmTab外力諸元.Set_Grid_揚圧力()
 
         'REL 3.01A 外力諸元で複数底面を追加 START
         SetDoatuPara_Label(CaseNoG)

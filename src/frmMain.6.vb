@@ -1107,6 +1107,7 @@ Partial Public Class frmMain
             Yo.Rendo = ONE
         End If
         Yo.TeigenN = funMarume(Val(frmTab外力諸元.TxtYoTeigenN.Text), 0.01, 0)
+        frmTab外力諸元.Get_Grid_揚圧力()
 
 
         '----未定radio-------------

@@ -204,6 +204,8 @@ Partial Class frmTab外力諸元
         Me.RadioYoTeigenOn = New System.Windows.Forms.RadioButton()
         Me.Label547 = New System.Windows.Forms.Label()
         Me.TxtYoTeigenN = New System.Windows.Forms.TextBox()
+        Me.Label揚圧力算定方式 = New System.Windows.Forms.Label()
+        Me.AeC_GRID揚圧力 = New WindowsApplication1.AEC_GRID()
         Me.BtnH8 = New System.Windows.Forms.Button()
         Me.Group動水圧地盤高 = New System.Windows.Forms.GroupBox()
         Me.RadioJibanHSw0 = New System.Windows.Forms.RadioButton()
@@ -2236,6 +2238,8 @@ Partial Class frmTab外力諸元
         Me.Panel揚圧力.Controls.Add(Me.Btn前趾点編集)
         Me.Panel揚圧力.Controls.Add(Me.Btn後趾点編集)
         Me.Panel揚圧力.Controls.Add(Me.Group揚圧力低減)
+        Me.Panel揚圧力.Controls.Add(Me.Label揚圧力算定方式)
+        Me.Panel揚圧力.Controls.Add(Me.AeC_GRID揚圧力)
         Me.Panel揚圧力.Location = New System.Drawing.Point(960, 0)
         Me.Panel揚圧力.Name = "Panel揚圧力"
         Me.Panel揚圧力.Size = New System.Drawing.Size(300, 640)
@@ -2353,6 +2357,26 @@ Partial Class frmTab外力諸元
         Me.TxtYoTeigenN.TabIndex = 3
         Me.TxtYoTeigenN.Tag = "0.0"
         Me.TxtYoTeigenN.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label揚圧力算定方式
+        '
+        Me.Label揚圧力算定方式.AutoSize = True
+        Me.Label揚圧力算定方式.Location = New System.Drawing.Point(8, 256)
+        Me.Label揚圧力算定方式.Name = "Label揚圧力算定方式"
+        Me.Label揚圧力算定方式.Size = New System.Drawing.Size(200, 15)
+        Me.Label揚圧力算定方式.Text = "算定方式・揚圧力(kN/m2)"
+        '
+        'AeC_GRID揚圧力
+        '
+        Me.AeC_GRID揚圧力.AllowUserToAddRows = False
+        Me.AeC_GRID揚圧力.AllowUserToDeleteRows = False
+        Me.AeC_GRID揚圧力.AllowUserToResizeColumns = False
+        Me.AeC_GRID揚圧力.AllowUserToResizeRows = False
+        Me.AeC_GRID揚圧力.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.AeC_GRID揚圧力.Location = New System.Drawing.Point(8, 276)
+        Me.AeC_GRID揚圧力.Name = "AeC_GRID揚圧力"
+        Me.AeC_GRID揚圧力.Size = New System.Drawing.Size(280, 270)
+        Me.AeC_GRID揚圧力.TabIndex = 6
         '
         'BtnH8
         '
@@ -3972,6 +3996,8 @@ Partial Class frmTab外力諸元
     Friend WithEvents RadioYoTeigenOn As System.Windows.Forms.RadioButton
     Friend WithEvents Label547 As System.Windows.Forms.Label
     Friend WithEvents TxtYoTeigenN As System.Windows.Forms.TextBox
+    Friend WithEvents Label揚圧力算定方式 As System.Windows.Forms.Label
+    Friend WithEvents AeC_GRID揚圧力 As WindowsApplication1.AEC_GRID
     Friend WithEvents BtnH8 As System.Windows.Forms.Button
     Friend WithEvents Group動水圧地盤高 As System.Windows.Forms.GroupBox
     Friend WithEvents RadioJibanHSw0 As System.Windows.Forms.RadioButton

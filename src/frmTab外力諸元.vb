@@ -20,6 +20,7 @@ Public Class frmTab外力諸元
         GardeNia_GRID他外力杭部分4 = AeC_GRID他外力杭部分4
         GardeNia_GRID他外力杭部分5 = AeC_GRID他外力杭部分5
         GardeNia_GRID他外力杭部分6 = AeC_GRID他外力杭部分6
+        Make_Grid_揚圧力()
 
         Join入力(TabControl外力)
     End Sub
@@ -235,6 +236,61 @@ Public Class frmTab外力諸元
     ''' </summary>
     Private Sub Btn作用点_Click(sender As Object, e As EventArgs) Handles Btn土圧作用点海側.Click, Btn土圧作用点陸側.Click, Btn前趾点編集.Click, Btn後趾点編集.Click
         frmTab壁体構成.StartMode(If(sender Is Btn土圧作用点海側, 620, If(sender Is Btn土圧作用点陸側, 630, If(sender Is Btn前趾点編集, 260, 261))))
+    End Sub
+
+    ''' <summary>
+    ''' The uplift of each case, one row per case: 0 算定方式 (波圧式 = Yo.Siki 0, the uplift of the
+    ''' 波圧 page's formula; 入力値 = 1), 1 / 2 the uplift pressures 海側 / 陸側 Yo.DPUmi / Yo.DPRiku
+    ''' (kN/m2), entered with 入力値 only.
+    ''' </summary>
+    Private Sub Make_Grid_揚圧力()
+        Dim Grid As GARDENIA_GRID = AeC_GRID揚圧力
+        Dim H As Integer
+        Grid.Set_GridofRowCount_TxtAll(3)
+        Grid.Set_GridofCol_ComboBox(0, "波圧式|入力値")
+        Grid.RowCount = KNTMAX
+        Grid.RowHeadersWidth = 45
+        Grid.TopLeftHeaderCell.Value = "No"
+        H = Grid.ColumnHeadersHeight
+        For i = 0 To 2
+            Grid.Columns(i).HeaderText = {"算定方式", "海側", "陸側"}(i)
+            Grid.Columns(i).Width = If(i = 0, 90, 70)
+        Next
+        For i = 0 To KNTMAX - 1
+            Grid.Rows(i).HeaderCell.Value = CStr(i + 1)
+            H += Grid.Rows(i).Height
+        Next
+        Grid.Height = H + 3
+        Grid.Set_CellTVal(1, 0, "波圧式")
+        Grid.Set_CellTVal(2, 0, "波圧式")
+        Grid.Set_KetaMoji(1, "#0.000", True)
+        Grid.Set_KetaMoji(2, "#0.000", True)
+        Grid.GARDENIA_EnterFlg = True
+        Grid.StandardTab = True
+    End Sub
+
+    ''' <summary>
+    ''' SetValue: the uplift grid from Yo.Siki / DPUmi / DPRiku of every case.
+    ''' </summary>
+    Friend Sub Set_Grid_揚圧力()
+        For i = 0 To KNTMAX - 1
+            AeC_GRID揚圧力.Rows(i).Cells(0).Value = If(Yo.Siki(i) = 1, "入力値", "波圧式")
+            AeC_GRID揚圧力.Rows(i).Cells(1).Value = Format(Yo.DPUmi(i), "0.000")
+            AeC_GRID揚圧力.Rows(i).Cells(2).Value = Format(Yo.DPRiku(i), "0.000")
+        Next
+        AeC_GRID揚圧力.Set_GridofCellEditData()
+    End Sub
+
+    ''' <summary>
+    ''' GetValue: Yo.Siki / DPUmi / DPRiku of every case from the uplift grid.
+    ''' </summary>
+    Friend Sub Get_Grid_揚圧力()
+        AeC_GRID揚圧力.EndEdit()
+        For i = 0 To KNTMAX - 1
+            Yo.Siki(i) = If(CStr(AeC_GRID揚圧力.Rows(i).Cells(0).Value) = "入力値", 1, 0)
+            Yo.DPUmi(i) = funMarume(Val(AeC_GRID揚圧力.Rows(i).Cells(1).EditedFormattedValue), 0.001, 0)
+            Yo.DPRiku(i) = funMarume(Val(AeC_GRID揚圧力.Rows(i).Cells(2).EditedFormattedValue), 0.001, 0)
+        Next
     End Sub
 
 End Class

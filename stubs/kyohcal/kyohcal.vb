@@ -5,10 +5,12 @@
 '   self weight and buoyancy of the blocks (polygon areas, unit weights, water level = mean of the
 '   case's buoyancy levels), inertia force = kh × weight, active earth pressure (Rankine, or
 '   Mononobe-Okabe with kh in the seismic state) on the loaded side, residual water pressure, the
-'   other concentrated and distributed loads; their resultants and moments about the case's check
-'   point; sliding (μΣV/ΣH), overturning (ΣMv/ΣMh) and the base pressures (trapezoid or triangle)
-'   against the required values read; for the Bishop output H, q and 2b'. Bearing capacity, wave,
-'   uplift and passive pressure are not worked out (the bearing check is written as not done).
+'   other concentrated and distributed loads; with 算定方式 入力値 the uplift, linear from the sea-side
+'   pressure at the front toe to the land-side one at the back toe; their resultants and moments
+'   about the case's check point; sliding (μΣV/ΣH), overturning (ΣMv/ΣMh) and the base pressures
+'   (trapezoid or triangle) against the required values read; for the Bishop output H, q and 2b'.
+'   Bearing capacity, wave, the uplift of the wave formula and passive pressure are not worked out
+'   (the bearing check is written as not done; the passive pressure's resultant is written as 0).
 ' Usage: kyohcal [A_DATA.CAL]. The mode is the first value after ##検討条件##: 0 writes A_KEKKA.CAL,
 ' 1 (self weight for the natural period) writes W_KEKKA.CAL, beside the input. Exit code 1 on an
 ' error. The result is written in the system's text encoding, which is what VB's FileOpen reads.
@@ -160,6 +162,14 @@ Module kyohcal
                 NextLine()
             Next
         End While
+        ' Uplift: the front and back toe (X, Y), the reduction, then for each case with P(8) its
+        ' method (1 入力値) and the pressures at the front and the back toe.
+        Seek("##揚圧力条件##")
+        Dim toe = Nums(), upl As New Dictionary(Of Integer, Double())
+        NextLine()
+        For Each c In cs
+            If c(9 + 8) <> 0 Then upl(CInt(c(0))) = Nums()
+        Next
         Seek("##滑動##")
         Dim katu = Nums(), myu As Double = Num()
         Seek("##転倒##")
@@ -220,6 +230,16 @@ Module kyohcal
             If P(0) Then L(0) = lw
             If P(1) Then L(1) = lu
             If P(2) AndAlso jou = 1 Then L(2) = li
+            If P(5) Then L(5) = New Load
+
+            ' Uplift given as input: a trapezoid from the front toe to the back toe, acting upward.
+            If P(8) AndAlso upl.ContainsKey(no) AndAlso upl(no)(0) = 1 Then
+                Dim pu As Double = upl(no)(1), ps As Double = upl(no)(2), ld As New Load
+                ld.V = -(pu + ps) / 2 * Math.Abs(toe(2) - toe(0))
+                If pu + ps <> 0 Then ld.MV = ld.V * Math.Abs(toe(0) + (toe(2) - toe(0)) * (pu + 2 * ps) / (3 * (pu + ps)) - xt)
+                ld.Segs.Add({pu, ps, toe(0), toe(1), toe(2), toe(3)})
+                L(8) = ld
+            End If
 
             ' Active earth pressure of the loaded side down to the base, under the case's surcharge.
             Dim sl = soil(hou)
@@ -293,6 +313,8 @@ Module kyohcal
                     For Each s In ld.Segs
                         o.AppendLine(F3(s) & If(k = 3, "", ",0"))
                     Next
+                ElseIf k = 8 Then
+                    o.AppendLine("##揚圧力##").AppendLine("0," & F3(ld.Segs(0)))
                 ElseIf k >= 11 Then
                     Dim e = ld.Segs(0)
                     o.AppendLine("##" & PName(k) & "##").AppendLine(F3(e(1), e(2), e(0), e(4), e(5), e(3)))
@@ -357,6 +379,8 @@ Module kyohcal
             Case 1 : Return "浮力"
             Case 2 : Return "慣性力"
             Case 3 : Return "主働土圧"
+            Case 5 : Return "受働土圧"
+            Case 8 : Return "揚圧力"
             Case 9 : Return "静水圧"
             Case 11 To 15 : Return "他集中" & Zen(k - 11)
             Case 16 To 18 : Return "他分布H" & Zen(k - 16)
