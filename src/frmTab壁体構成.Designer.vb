@@ -39,6 +39,9 @@ Partial Class frmTab壁体構成
         Me.BtnBlk移動 = New System.Windows.Forms.Button()
         Me.Button20 = New System.Windows.Forms.Button()
         Me.Button3D = New System.Windows.Forms.Button()
+        Me.BtnBlk複写 = New System.Windows.Forms.Button()
+        Me.BtnBlkNo移動 = New System.Windows.Forms.Button()
+        Me.BtnBlk変形 = New System.Windows.Forms.Button()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.Chk検討点手動編集 = New System.Windows.Forms.CheckBox()
         Me.Btn検討点編集海 = New System.Windows.Forms.Button()
@@ -206,9 +209,12 @@ Partial Class frmTab壁体構成
         Me.GroupBox1.Controls.Add(Me.BtnBlk移動)
         Me.GroupBox1.Controls.Add(Me.Button20)
         Me.GroupBox1.Controls.Add(Me.Button3D)
+        Me.GroupBox1.Controls.Add(Me.BtnBlk複写)
+        Me.GroupBox1.Controls.Add(Me.BtnBlkNo移動)
+        Me.GroupBox1.Controls.Add(Me.BtnBlk変形)
         Me.GroupBox1.Location = New System.Drawing.Point(8, 78)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(184, 150)
+        Me.GroupBox1.Size = New System.Drawing.Size(184, 184)
         Me.GroupBox1.TabIndex = 2
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "壁体ブロック"
@@ -276,6 +282,36 @@ Partial Class frmTab壁体構成
         Me.Button3D.Text = "3D登録"
         Me.Button3D.UseVisualStyleBackColor = True
         '
+        'BtnBlk複写
+        '
+        Me.BtnBlk複写.Location = New System.Drawing.Point(8, 150)
+        Me.BtnBlk複写.Name = "BtnBlk複写"
+        Me.BtnBlk複写.Size = New System.Drawing.Size(50, 28)
+        Me.BtnBlk複写.TabIndex = 6
+        Me.BtnBlk複写.Text = "複写"
+        Me.ToolTip1.SetToolTip(Me.BtnBlk複写, "ブロック複写")
+        Me.BtnBlk複写.UseVisualStyleBackColor = True
+        '
+        'BtnBlkNo移動
+        '
+        Me.BtnBlkNo移動.Location = New System.Drawing.Point(61, 150)
+        Me.BtnBlkNo移動.Name = "BtnBlkNo移動"
+        Me.BtnBlkNo移動.Size = New System.Drawing.Size(62, 28)
+        Me.BtnBlkNo移動.TabIndex = 7
+        Me.BtnBlkNo移動.Text = "No移動"
+        Me.ToolTip1.SetToolTip(Me.BtnBlkNo移動, "ブロックNo(A,B,C･･･)の位置を移動")
+        Me.BtnBlkNo移動.UseVisualStyleBackColor = True
+        '
+        'BtnBlk変形
+        '
+        Me.BtnBlk変形.Location = New System.Drawing.Point(126, 150)
+        Me.BtnBlk変形.Name = "BtnBlk変形"
+        Me.BtnBlk変形.Size = New System.Drawing.Size(50, 28)
+        Me.BtnBlk変形.TabIndex = 8
+        Me.BtnBlk変形.Text = "変形"
+        Me.ToolTip1.SetToolTip(Me.BtnBlk変形, "ブロックの構成点を移動")
+        Me.BtnBlk変形.UseVisualStyleBackColor = True
+        '
         'GroupBox2
         '
         Me.GroupBox2.Controls.Add(Me.Chk検討点手動編集)
@@ -283,7 +319,7 @@ Partial Class frmTab壁体構成
         Me.GroupBox2.Controls.Add(Me.Btn検討点編集陸)
         Me.GroupBox2.Controls.Add(Me.LblKentoUmi)
         Me.GroupBox2.Controls.Add(Me.LblKentoRiku)
-        Me.GroupBox2.Location = New System.Drawing.Point(8, 236)
+        Me.GroupBox2.Location = New System.Drawing.Point(8, 270)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(184, 128)
         Me.GroupBox2.TabIndex = 3
@@ -312,7 +348,7 @@ Partial Class frmTab壁体構成
         'Btn検討点編集陸
         '
         Me.Btn検討点編集陸.Enabled = False
-        Me.Btn検討点編集陸.Location = New System.Drawing.Point(8, 86)
+        Me.Btn検討点編集陸.Location = New System.Drawing.Point(62, 48)
         Me.Btn検討点編集陸.Name = "Btn検討点編集陸"
         Me.Btn検討点編集陸.Size = New System.Drawing.Size(50, 28)
         Me.Btn検討点編集陸.TabIndex = 2
@@ -322,14 +358,14 @@ Partial Class frmTab壁体構成
         'LblKentoUmi
         '
         Me.LblKentoUmi.AutoSize = True
-        Me.LblKentoUmi.Location = New System.Drawing.Point(62, 54)
+        Me.LblKentoUmi.Location = New System.Drawing.Point(8, 84)
         Me.LblKentoUmi.Name = "LblKentoUmi"
         Me.LblKentoUmi.Text = "海側"
         '
         'LblKentoRiku
         '
         Me.LblKentoRiku.AutoSize = True
-        Me.LblKentoRiku.Location = New System.Drawing.Point(62, 92)
+        Me.LblKentoRiku.Location = New System.Drawing.Point(8, 104)
         Me.LblKentoRiku.Name = "LblKentoRiku"
         Me.LblKentoRiku.Text = "陸側"
         '
@@ -445,6 +481,9 @@ Partial Class frmTab壁体構成
     Friend WithEvents BtnBlk移動 As System.Windows.Forms.Button
     Friend WithEvents Button20 As System.Windows.Forms.Button
     Friend WithEvents Button3D As System.Windows.Forms.Button
+    Friend WithEvents BtnBlk複写 As System.Windows.Forms.Button
+    Friend WithEvents BtnBlkNo移動 As System.Windows.Forms.Button
+    Friend WithEvents BtnBlk変形 As System.Windows.Forms.Button
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Chk検討点手動編集 As System.Windows.Forms.CheckBox
     Friend WithEvents Btn検討点編集海 As System.Windows.Forms.Button

@@ -9,6 +9,10 @@ Public Class frmTab壁体構成
     Private BaseP As PointF                             'ブロック移動基準点
     Private PickP As New List(Of PointF)                '任意形状ブロックの構成点
     Private KPNo As Integer                             '編集する検討点 0:海側 1:陸側
+    Private PickNo As Integer                           '変形する構成点、編集する土圧作用点の番号
+    '土圧作用点の編集(640,650)ボタン  外力諸元の土圧タブの作用点設定ボタンの下に置く
+    Private WithEvents Btn作用点編集海 As New Button With {.Text = "海側作用点編集", .Location = New Point(8, 314), .Size = New Size(134, 30)}
+    Private WithEvents Btn作用点編集陸 As New Button With {.Text = "陸側作用点編集", .Location = New Point(146, 314), .Size = New Size(134, 30)}
 
     '   タブ選択イベント
     Private Sub TabControl_Selecting(sender As Object, e As TabControlCancelEventArgs) Handles TabControl壁体.Selecting
@@ -17,6 +21,7 @@ Public Class frmTab壁体構成
 
     ''' <summary>
     ''' ブロック範囲(BlkXmin～BlkYmax)、天端・底面標高、検討点(KPSw=0のとき最下段の左端・右端)、底面幅を求める.
+    ''' 趾点を壁体と連動する(Yo.Rendo=0)時は前趾点・後趾点を海側・陸側の検討点とする.
     ''' Mode=0 のときは表示範囲(x_min～y_max)も全体が入るように設定する.
     ''' </summary>
     Public Sub Mk_Dan_xyminmax(ByVal Mode As Integer)
@@ -46,6 +51,7 @@ Public Class frmTab壁体構成
                 KP(j).PA.Y = CSng(BlkYmin)
             Next
         End If
+        If Yo.Rendo = 0 Then Yo.PZen = KP(0).PA : Yo.PKou = KP(1).PA
         TenbaLv = BlkYmax
         TeimenLv = BlkYmin
         TeimenB = funMarume(Math.Abs(KP(1).PA.X - KP(0).PA.X), 0.001, 0)
@@ -285,8 +291,9 @@ Public Class frmTab壁体構成
 #Region "コマンド"
     ''' <summary>
     ''' 入力モードを開始する. Modeはメッセージ番号(frmMain.Disp_Message)と同じ.
-    ''' 4,6:拡大・縮小 12:ブロック編集 14:ブロック移動 20:ブロック削除 23:任意形状ブロック登録 220:検討点
-    ''' 300～330:寸法構成点(上部、下部、海側、陸側) 620,630:土圧作用点(海側、陸側) 260:揚圧力 前趾・後趾
+    ''' 4,6:拡大・縮小 12:ブロック編集 14:ブロック移動 17:ブロック複写 20:ブロック削除 21:ブロックNo移動 23:任意形状ブロック登録
+    ''' 25:ブロック変形 220:検討点 300～330:寸法構成点(上部、下部、海側、陸側) 620,630:土圧作用点(海側、陸側)
+    ''' 640,650:土圧作用点編集(海側、陸側) 260:揚圧力 前趾・後趾
     ''' </summary>
     Public Sub StartMode(ByVal Mode As Integer)
         Call EditMode_Clear()
@@ -332,15 +339,30 @@ Public Class frmTab壁体構成
         StartMode(14)
     End Sub
 
+    Private Sub BtnBlk操作_Click(sender As Object, e As EventArgs) Handles BtnBlk複写.Click, BtnBlkNo移動.Click, BtnBlk変形.Click
+        StartMode(If(sender Is BtnBlk複写, 17, If(sender Is BtnBlkNo移動, 21, 25)))
+    End Sub
+
+    Private Sub Btn作用点編集_Click(sender As Object, e As EventArgs) Handles Btn作用点編集海.Click, Btn作用点編集陸.Click
+        StartMode(If(sender Is Btn作用点編集海, 640, 650))
+    End Sub
+
+    '   frmMainに載る時、土圧作用点の編集ボタンを外力諸元の土圧タブに置く
+    Private Sub TabControl壁体_ParentChanged(sender As Object, e As EventArgs) Handles TabControl壁体.ParentChanged
+        If TypeOf TabControl壁体.Parent Is frmMain Then frmTab外力諸元.Panel土圧.Controls.AddRange({Btn作用点編集海, Btn作用点編集陸})
+    End Sub
+
     '   2D登録  座標を入力してブロックを追加
     Private Sub Button20_Click(sender As Object, e As EventArgs) Handles Button20.Click
         Call EditMode_Clear()
         BlkAdd(New List(Of PointF))
     End Sub
 
-    '   移動・追加・削除は2D登録の時のみ
+    '   移動・複写・変形・追加・削除は2D登録の時のみ
     Private Sub RadioButton8_EnabledChanged(sender As Object, e As EventArgs) Handles RadioButton8.EnabledChanged
         BtnBlk移動.Enabled = RadioButton8.Enabled
+        BtnBlk複写.Enabled = RadioButton8.Enabled
+        BtnBlk変形.Enabled = RadioButton8.Enabled
     End Sub
 
     Private Sub Button3D_Click(sender As Object, e As EventArgs) Handles Button3D.Click
@@ -394,9 +416,9 @@ Public Class frmTab壁体構成
     Private Sub PicMain_MouseDown(sender As Object, e As MouseEventArgs) Handles PicMain.MouseDown
         If e.Button <> MouseButtons.Left Then Exit Sub
         Mouse_xa = e.X : Mouse_ya = e.Y : Mouse_xb = e.X : Mouse_yb = e.Y
-        If mb_MouseEditMode = 4 Or mb_MouseEditMode = 6 Then
+        If mb_MouseEditMode = 4 Or mb_MouseEditMode = 6 Or mb_MouseEditMode = 17 Then
             Raber_DispSW = True
-            Call frmMain.Disp_Message(mb_MouseEditMode + 1)
+            If mb_MouseEditMode <> 17 Then Call frmMain.Disp_Message(mb_MouseEditMode + 1)
         End If
     End Sub
 
@@ -433,7 +455,7 @@ Public Class frmTab壁体構成
                     Shukusho_disp(Mouse_xa, Mouse_ya, e.X, e.Y)
                 End If
                 SetMode(Mode)
-            Case 12, 14, 20
+            Case 12, 14, 20, 21, 25
                 Dim b As Integer = SearchBlk(kx, ky)
                 If b < 0 Then Exit Sub
                 If Mode = 12 Then
@@ -443,7 +465,7 @@ Public Class frmTab壁体構成
                 Else
                     Blk(b).Selected = 1
                     SelBlkNo = b
-                    SetMode(15)
+                    SetMode(Mode + 1)
                 End If
             Case 15
                 BaseP = SnapP(e.X, e.Y)
@@ -456,6 +478,52 @@ Public Class frmTab壁体構成
                 SelectedClear()
                 Call Mk_Dan_xyminmax(1)
                 SetMode(14)
+            Case 17
+                Raber_DispSW = False
+                If Math.Sqrt((Mouse_xa - e.X) ^ 2 + (Mouse_ya - e.Y) ^ 2) < 2 Then
+                    Dim b As Integer = SearchBlk(kx, ky)
+                    If b >= 0 Then Blk(b).Selected = 1 - Blk(b).Selected
+                Else
+                    Dim r As New Rectangle(Math.Min(Mouse_xa, e.X), Math.Min(Mouse_ya, e.Y), Math.Abs(e.X - Mouse_xa), Math.Abs(e.Y - Mouse_ya))
+                    For k As Integer = 0 To BLKMAX - 1
+                        If Blk(k).UseFlg = 0 Then Continue For
+                        Blk(k).Selected = 1
+                        For i As Integer = 0 To Blk(k).NP - 1
+                            If Not r.Contains(Point.Round(KzToGz(Blk(k).P(i).X + Blk(k).GX, Blk(k).P(i).Y + Blk(k).GY))) Then Blk(k).Selected = 0
+                        Next
+                    Next
+                End If
+            Case 18
+                BaseP = SnapP(e.X, e.Y)
+                SetMode(19)
+            Case 19
+                Dim p As PointF = SnapP(e.X, e.Y)
+                BlkCopy(p.X - BaseP.X, p.Y - BaseP.Y)
+                SetMode(17)
+            Case 22
+                Blk(SelBlkNo).BX = funMarume(kx - Blk(SelBlkNo).GX, 0.001, 0)
+                Blk(SelBlkNo).BY = funMarume(ky - Blk(SelBlkNo).GY, 0.001, 0)
+                Blk(SelBlkNo).BxySw = True
+                DataFlg = 1
+                SelectedClear()
+                SetMode(21)
+            Case 26
+                Dim L As New List(Of PointF)
+                For i As Integer = 0 To Blk(SelBlkNo).NP - 1
+                    L.Add(New PointF(CSng(Blk(SelBlkNo).P(i).X + Blk(SelBlkNo).GX), CSng(Blk(SelBlkNo).P(i).Y + Blk(SelBlkNo).GY)))
+                Next
+                PickNo = NearP(L, e.X, e.Y)
+                If PickNo < 0 Then Exit Sub
+                PickP.Add(L(PickNo))
+                SetMode(27)
+            Case 27
+                Dim p As PointF = SnapP(e.X, e.Y)
+                Blk(SelBlkNo).P(PickNo) = New PointF(CSng(funMarume(p.X - Blk(SelBlkNo).GX, 0.001, 0)), CSng(funMarume(p.Y - Blk(SelBlkNo).GY, 0.001, 0)))
+                MakeDXY(SelBlkNo)
+                DataFlg = 1
+                PickP.Clear()
+                Call Mk_Dan_xyminmax(1)
+                SetMode(26)
             Case 23
                 If PickP.Count < 50 Then PickP.Add(SnapP(e.X, e.Y))
             Case 220
@@ -470,6 +538,16 @@ Public Class frmTab壁体構成
             Case 620, 630
                 Ds_p((Mode - 620) \ 10).Add(SnapP(e.X, e.Y))
                 DataFlg = 1
+            Case 640, 650
+                Dim L As List(Of PointF) = Ds_p((Mode - 640) \ 10)
+                If PickP.Count = 0 Then
+                    PickNo = NearP(L, e.X, e.Y)
+                    If PickNo >= 0 Then PickP.Add(L(PickNo))
+                Else
+                    L(PickNo) = SnapP(e.X, e.Y)
+                    DataFlg = 1
+                    PickP.Clear()
+                End If
             Case 260
                 Yo.PZen = SnapP(e.X, e.Y)
                 DataFlg = 1
@@ -485,9 +563,14 @@ Public Class frmTab壁体構成
     '   右クリック: 選択時→次の処理、未選択時→終了
     Private Sub MouseRight()
         Select Case mb_MouseEditMode
-            Case 15, 16
+            Case 15, 16, 18, 19, 22, 26, 27
                 SelectedClear()
-                SetMode(14)
+                PickP.Clear()
+                SetMode(If(mb_MouseEditMode < 17, 14, If(mb_MouseEditMode < 20, 17, If(mb_MouseEditMode < 25, 21, 25))))
+            Case 17
+                If Array.Exists(Blk, Function(b) b.Selected = 1) Then SetMode(18) Else Call EditMode_Clear()
+            Case 640, 650
+                If PickP.Count = 0 Then Call EditMode_Clear() Else PickP.Clear()
             Case 23
                 If PickP.Count = 0 Then
                     Call EditMode_Clear()
@@ -529,18 +612,27 @@ Public Class frmTab壁体構成
         Return New PointF(CSng(funMarume(px, 0.001, 0)), CSng(funMarume(py, 0.001, 0)))
     End Function
 
-    '   図面座標を含むブロック(重なる時は後のブロック)  無ければ -1
+    '   画面上でクリック位置から6ピクセル以内の点(後の点)の番号  無ければ -1
+    Private Function NearP(ByVal L As List(Of PointF), ByVal ex As Integer, ByVal ey As Integer) As Integer
+        NearP = -1
+        For i As Integer = 0 To L.Count - 1
+            Dim q As PointF = KzToGz(L(i).X, L(i).Y)
+            If Math.Abs(q.X - ex) <= 6 And Math.Abs(q.Y - ey) <= 6 Then NearP = i
+        Next
+    End Function
+
+    '   図面座標を含むブロック(重なる時は後のブロック)  無ければ -1  判定は画面座標(ピクセル)で行う
     Private Function SearchBlk(ByVal kx As Double, ByVal ky As Double) As Integer
         SearchBlk = -1
         For k As Integer = 0 To BLKMAX - 1
             If Blk(k).UseFlg = 0 Or Blk(k).NP < 3 Then Continue For
             Dim pts(Blk(k).NP - 1) As PointF
             For i As Integer = 0 To Blk(k).NP - 1
-                pts(i) = New PointF(CSng(Blk(k).P(i).X + Blk(k).GX), CSng(Blk(k).P(i).Y + Blk(k).GY))
+                pts(i) = KzToGz(Blk(k).P(i).X + Blk(k).GX, Blk(k).P(i).Y + Blk(k).GY)
             Next
             Using gp As New Drawing2D.GraphicsPath()
                 gp.AddPolygon(pts)
-                If gp.IsVisible(CSng(kx), CSng(ky)) Then SearchBlk = k
+                If gp.IsVisible(KzToGz(kx, ky)) Then SearchBlk = k
             End Using
         Next
     End Function
@@ -583,6 +675,30 @@ Public Class frmTab壁体構成
             Next
             Call Mk_Dan_xyminmax(1)
         End If
+    End Sub
+
+    '   選択中のブロックを(dx,dy)ずらして複写する  複写したブロックは空いている最小のブロックNo
+    Private Sub BlkCopy(ByVal dx As Double, ByVal dy As Double)
+        For b As Integer = 0 To BLKMAX - 1
+            If Blk(b).UseFlg = 0 Or Blk(b).Selected = 0 Then Continue For
+            Dim k As Integer
+            For k = 0 To BLKMAX - 1
+                If Blk(k).UseFlg = 0 Then Exit For
+            Next
+            If k = BLKMAX Then
+                MsgBox("ブロック数が最大数に達しています。最大20個まで登録できます。", MsgBoxStyle.Exclamation, "エラー")
+                Exit For
+            End If
+            Blk(k).copy(Blk(b))
+            Blk(k).Bno = SearchBNo()
+            Blk(k).GX = funMarume(Blk(k).GX + dx, 0.001, 0)
+            Blk(k).GY = funMarume(Blk(k).GY + dy, 0.001, 0)
+            Blk(k).Selected = 0
+            BlkNum += 1
+            DataFlg = 1
+        Next
+        SelectedClear()
+        Call Mk_Dan_xyminmax(1)
     End Sub
 
     Private Sub BlkDelete(ByVal b As Integer)

@@ -152,6 +152,7 @@ Public Class frmTab外力諸元
         TxtYoTeigenN.Enabled = RadioYoTeigenOn.Checked
         Btn前趾点編集.Enabled = Radio連動1.Checked
         Btn後趾点編集.Enabled = Radio連動1.Checked
+        If sender Is Radio連動0 And Radio連動0.Checked And Main IsNot Nothing Then Yo.Rendo = 0 : frmTab壁体構成.ViewALL(1)
         TxtHanniSes_JogenHM.Enabled = RadioHanniSes_JogenSw1.Checked
         TxtHanniSes_KagenHM.Enabled = RadioHanniSes_KagenSw1.Checked
         TxtJibanHValue.Enabled = RadioJibanHSw1.Checked

@@ -7,6 +7,7 @@ Public Class HekitaiTest
         Next
         BlkNum = 0
         KPSw = 0
+        Yo.Rendo = 0
         zx_min = 0 : zx_max = 800 : zy_min = 0 : zy_max = 600
     End Sub
 
@@ -48,6 +49,54 @@ Public Class HekitaiTest
         f.ViewALL(0)
         Assert.AreEqual(-1.0F, KP(0).PA.X)
         Assert.AreEqual(9.0, TeimenB, 0.000001)
+    End Sub
+
+    ' 図面座標(x,y)を画面の PicMain で押して離す
+    Private Sub Click(ByVal f As frmTab壁体構成, ByVal x As Double, ByVal y As Double, Optional ByVal b As MouseButtons = MouseButtons.Left)
+        Dim NP As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim q As System.Drawing.PointF = CType(GetType(frmTab壁体構成).GetMethod("KzToGz", NP).Invoke(f, {x, y}), System.Drawing.PointF)
+        Dim e As New MouseEventArgs(b, 1, CInt(q.X), CInt(q.Y), 0)
+        GetType(Control).GetMethod("OnMouseDown", NP).Invoke(f.PicMain, {e})
+        GetType(Control).GetMethod("OnMouseUp", NP).Invoke(f.PicMain, {e})
+    End Sub
+
+    <Test>
+    Public Sub CopyModeCopiesTheChosenBlockFromBasePointToTarget()
+        Dim f As New frmTab壁体構成()
+        f.StartMode(17)                             '先に: メッセージを出す frmMain が作られる時にデータは初期化される
+        AddBlk(0, {0, 0, 4, 0, 4, 3, 0, 3}, 0, 0)
+        f.ViewALL(0)
+        Click(f, 3.5, 2.5)                          'ブロックAを選択
+        Click(f, 1, 1, MouseButtons.Right)          '選択時→複写基準点指定
+        Click(f, 0, 0)                              '基準点(構成点)
+        Click(f, 4, 0)                              '複写先(構成点)
+        Assert.AreEqual(17, mb_MouseEditMode)
+        Assert.AreEqual(2, BlkNum)
+        Assert.AreEqual({1, 4.0, 0.0, 4.0}, {Blk(1).Bno, Blk(1).GX, Blk(1).GY, Blk(1).P(2).X})
+    End Sub
+
+    <Test>
+    Public Sub ClickInsideAThinSlabPicksTheSlab()
+        Dim f As New frmTab壁体構成()
+        f.StartMode(14)
+        AddBlk(0, {0, 0, 8, 0, 8, 0.4, 0, 0.4}, 0, -4)   '底版 A 厚さ0.4m
+        AddBlk(1, {0, 0, 3, 0, 3, 5, 0, 5}, 1, -3.6)     '壁 B
+        f.ViewALL(0)
+        Click(f, 6.5, -3.8)
+        Assert.AreEqual(15, mb_MouseEditMode)
+        Assert.AreEqual({1, 0}, {Blk(0).Selected, Blk(1).Selected})
+    End Sub
+
+    <Test>
+    Public Sub ToesFollowTheWallOnlyWhenLinked()
+        Dim f As New frmTab壁体構成()
+        AddBlk(0, {0, 0, 4, 0, 4, 3, 0, 3}, 2, -1)
+        f.Mk_Dan_xyminmax(0)
+        Assert.AreEqual({New System.Drawing.PointF(2, -1), New System.Drawing.PointF(6, -1)}, {Yo.PZen, Yo.PKou})
+        Yo.Rendo = 1                                     '個別に編集する
+        Blk(0).GX = 3
+        f.Mk_Dan_xyminmax(0)
+        Assert.AreEqual(6.0F, Yo.PKou.X)
     End Sub
 
     <Test>
