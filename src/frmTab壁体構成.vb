@@ -10,9 +10,6 @@ Public Class frmTab壁体構成
     Private PickP As New List(Of PointF)                '任意形状ブロックの構成点
     Private KPNo As Integer                             '編集する検討点 0:海側 1:陸側
     Private PickNo As Integer                           '変形する構成点、編集する土圧作用点の番号
-    '土圧作用点の編集(640,650)ボタン  外力諸元の土圧タブの作用点設定ボタンの下に置く
-    Private WithEvents Btn作用点編集海 As New Button With {.Text = "海側作用点編集", .Location = New Point(8, 314), .Size = New Size(134, 30)}
-    Private WithEvents Btn作用点編集陸 As New Button With {.Text = "陸側作用点編集", .Location = New Point(146, 314), .Size = New Size(134, 30)}
 
     '   タブ選択イベント
     Private Sub TabControl_Selecting(sender As Object, e As TabControlCancelEventArgs) Handles TabControl壁体.Selecting
@@ -341,15 +338,6 @@ Public Class frmTab壁体構成
 
     Private Sub BtnBlk操作_Click(sender As Object, e As EventArgs) Handles BtnBlk複写.Click, BtnBlkNo移動.Click, BtnBlk変形.Click
         StartMode(If(sender Is BtnBlk複写, 17, If(sender Is BtnBlkNo移動, 21, 25)))
-    End Sub
-
-    Private Sub Btn作用点編集_Click(sender As Object, e As EventArgs) Handles Btn作用点編集海.Click, Btn作用点編集陸.Click
-        StartMode(If(sender Is Btn作用点編集海, 640, 650))
-    End Sub
-
-    '   frmMainに載る時、土圧作用点の編集ボタンを外力諸元の土圧タブに置く
-    Private Sub TabControl壁体_ParentChanged(sender As Object, e As EventArgs) Handles TabControl壁体.ParentChanged
-        If TypeOf TabControl壁体.Parent Is frmMain Then frmTab外力諸元.Panel土圧.Controls.AddRange({Btn作用点編集海, Btn作用点編集陸})
     End Sub
 
     '   2D登録  座標を入力してブロックを追加

@@ -80,6 +80,8 @@ Partial Class frmTab外力諸元
         Me.Btn土圧詳細 = New System.Windows.Forms.Button()
         Me.Btn土圧作用点海側 = New System.Windows.Forms.Button()
         Me.Btn土圧作用点陸側 = New System.Windows.Forms.Button()
+        Me.Btn作用点編集海 = New System.Windows.Forms.Button()
+        Me.Btn作用点編集陸 = New System.Windows.Forms.Button()
         Me.Group波圧式選択 = New System.Windows.Forms.GroupBox()
         Me.Radio波圧重複波 = New System.Windows.Forms.RadioButton()
         Me.Radio波圧砕波 = New System.Windows.Forms.RadioButton()
@@ -885,6 +887,8 @@ Partial Class frmTab外力諸元
         Me.Panel土圧.Controls.Add(Me.Btn土圧詳細)
         Me.Panel土圧.Controls.Add(Me.Btn土圧作用点海側)
         Me.Panel土圧.Controls.Add(Me.Btn土圧作用点陸側)
+        Me.Panel土圧.Controls.Add(Me.Btn作用点編集海)
+        Me.Panel土圧.Controls.Add(Me.Btn作用点編集陸)
         Me.Panel土圧.Location = New System.Drawing.Point(960, 0)
         Me.Panel土圧.Name = "Panel土圧"
         Me.Panel土圧.Size = New System.Drawing.Size(300, 640)
@@ -1153,6 +1157,24 @@ Partial Class frmTab外力諸元
         Me.Btn土圧作用点陸側.TabIndex = 30
         Me.Btn土圧作用点陸側.Text = "陸側作用点設定"
         Me.Btn土圧作用点陸側.UseVisualStyleBackColor = True
+        '
+        'Btn作用点編集海
+        '
+        Me.Btn作用点編集海.Location = New System.Drawing.Point(8, 314)
+        Me.Btn作用点編集海.Name = "Btn作用点編集海"
+        Me.Btn作用点編集海.Size = New System.Drawing.Size(134, 30)
+        Me.Btn作用点編集海.TabIndex = 31
+        Me.Btn作用点編集海.Text = "海側作用点編集"
+        Me.Btn作用点編集海.UseVisualStyleBackColor = True
+        '
+        'Btn作用点編集陸
+        '
+        Me.Btn作用点編集陸.Location = New System.Drawing.Point(146, 314)
+        Me.Btn作用点編集陸.Name = "Btn作用点編集陸"
+        Me.Btn作用点編集陸.Size = New System.Drawing.Size(134, 30)
+        Me.Btn作用点編集陸.TabIndex = 32
+        Me.Btn作用点編集陸.Text = "陸側作用点編集"
+        Me.Btn作用点編集陸.UseVisualStyleBackColor = True
         '
         'Group波圧式選択
         '
@@ -3872,6 +3894,8 @@ Partial Class frmTab外力諸元
     Friend WithEvents Btn土圧詳細 As System.Windows.Forms.Button
     Friend WithEvents Btn土圧作用点海側 As System.Windows.Forms.Button
     Friend WithEvents Btn土圧作用点陸側 As System.Windows.Forms.Button
+    Friend WithEvents Btn作用点編集海 As System.Windows.Forms.Button
+    Friend WithEvents Btn作用点編集陸 As System.Windows.Forms.Button
     Friend WithEvents Group波圧式選択 As System.Windows.Forms.GroupBox
     Friend WithEvents Radio波圧重複波 As System.Windows.Forms.RadioButton
     Friend WithEvents Radio波圧砕波 As System.Windows.Forms.RadioButton

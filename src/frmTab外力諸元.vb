@@ -233,10 +233,10 @@ Public Class frmTab外力諸元
 
     ''' <summary>
     ''' The picture of 壁体構成 sits on the 土圧 / 揚圧力 page (Tab切替Action); its input modes take the
-    ''' clicks: 620 / 630 the earth-pressure points of the sea / land side, 260 / 261 the front / back toe.
+    ''' clicks: 620 / 630 the earth-pressure points of the sea / land side, 640 / 650 their edit, 260 / 261 the front / back toe.
     ''' </summary>
-    Private Sub Btn作用点_Click(sender As Object, e As EventArgs) Handles Btn土圧作用点海側.Click, Btn土圧作用点陸側.Click, Btn前趾点編集.Click, Btn後趾点編集.Click
-        frmTab壁体構成.StartMode(If(sender Is Btn土圧作用点海側, 620, If(sender Is Btn土圧作用点陸側, 630, If(sender Is Btn前趾点編集, 260, 261))))
+    Private Sub Btn作用点_Click(sender As Object, e As EventArgs) Handles Btn土圧作用点海側.Click, Btn土圧作用点陸側.Click, Btn作用点編集海.Click, Btn作用点編集陸.Click, Btn前趾点編集.Click, Btn後趾点編集.Click
+        frmTab壁体構成.StartMode(If(sender Is Btn土圧作用点海側, 620, If(sender Is Btn土圧作用点陸側, 630, If(sender Is Btn作用点編集海, 640, If(sender Is Btn作用点編集陸, 650, If(sender Is Btn前趾点編集, 260, 261))))))
     End Sub
 
     ''' <summary>
