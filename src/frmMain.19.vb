@@ -80,7 +80,7 @@ Partial Public Class frmMain
             W = W + Grid.Columns(i).Width
         Next
         For i = 0 To Grid.RowCount - 1
-            Grid.Rows(i).Height = frmTab杭条件.Panel杭頭部行幅.Height - 1
+            Grid.Rows(i).Height = (frmTab杭条件.Panel55.Top - frmTab杭条件.Panel杭頭部行幅.Top) * (i + 1) \ (Grid.RowCount - 1) - H   '見出しの行の間隔に合わせる (累計で丸める)
             H = H + Grid.Rows(i).Height
         Next
         Grid.Width = W + 3

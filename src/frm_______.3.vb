@@ -9,14 +9,14 @@ Partial Public Class frm結果表示統一版
         ' この呼び出しは、Windows フォーム デザイナーで必要です。
         InitializeComponent()
 
-        Dim 横幅 As Integer = 830
+        Dim 横幅 As Integer = 830 * 倍率.Width
         Dim 縦幅 As Integer = 888 - 130
 
-        ' The window is 830 × 758. The picture is 790 wide, the grid panel sits directly below it,
+        ' The window is 830 × 倍率 wide, 758 high. The picture is 40 narrower, the grid panel sits directly below it,
         ' and the command panel's right edge lines up with the picture's right edge.
         PicKekka.Size = New System.Drawing.Size(横幅 - 40, 291)
         Panelグリッド全体.Top = PicKekka.Top + PicKekka.Height
-        Panelグリッド全体.Height = 390
+        Panelグリッド全体.Height = 390 * 倍率.Height
         Panel拡大等コマンド.Top = Panelグリッド全体.Top + 10
 
         Panel拡大等コマンド.Left = PicKekka.Left + PicKekka.Width - Panel拡大等コマンド.Width
@@ -39,6 +39,13 @@ Partial Public Class frm結果表示統一版
     Dim SmlBlk(10) As Drawing2D.GraphicsPath
 
     'ズーム用　変数
+
+    Shared 倍率 As New SizeF(1, 1)      'AutoScaleMode.Font がデザイナの部品に掛けた倍率 (Mono のフォントでは 1 を超える)
+
+    Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+        倍率 = factor
+        MyBase.ScaleControl(factor, specified)
+    End Sub
 
 #End Region
 
@@ -124,6 +131,7 @@ Partial Public Class frm結果表示統一版
         Next
 
         LoadSw = 1
+        frm結果表示統一版_Resize(Me, e)                     '開いた窓に合わせてタブと図を配置
 
         Pnl主働土圧.BackColor = PZuColor(3)
         Pnl波圧.BackColor = PZuColor(7)
@@ -419,6 +427,7 @@ Partial Public Class frm結果表示統一版
 
         Grid.Width = Page_W
         Grid.Height = Page_H
+        Grid倍率(Grid)
 
         ' Tab moves focus to the next control instead of the next cell.
         Grid.StandardTab = True
@@ -429,6 +438,21 @@ Partial Public Class frm結果表示統一版
         Grid.CurrentCell.Selected = False
         Grid.CurrentRow.Selected = False
 
+    End Sub
+
+    ''' <summary>
+    ''' 画素で決めた Grid の列幅・行の高さ・大きさを、見出しのラベルと同じ倍率にする (位置の累計で丸める)
+    ''' </summary>
+    Public Shared Sub Grid倍率(ByVal Grid As DataGridView)
+        Dim 計, 前 As Integer
+        For Each c As DataGridViewColumn In Grid.Columns
+            計 += c.Width : c.Width = CInt(計 * 倍率.Width) - 前 : 前 += c.Width
+        Next
+        計 = 0 : 前 = 0
+        For Each r As DataGridViewRow In Grid.Rows
+            計 += r.Height : r.Height = CInt(計 * 倍率.Height) - 前 : 前 += r.Height
+        Next
+        Grid.Size = New Size(CInt(Grid.Width * 倍率.Width), CInt(Grid.Height * 倍率.Height))
     End Sub
 
 #End Region

@@ -49,6 +49,7 @@ Partial Public Class frm結果表示統一版
             MojiOku = 1
             .Width = GridWidth
             .Height = GridHeight
+            Grid倍率(Grid)
 
             ' タブストップの為
             .StandardTab = True
@@ -166,6 +167,7 @@ Partial Public Class frm結果表示統一版
             MojiOku = 1
             .Width = GridWidth
             .Height = GridHeight
+            Grid倍率(Grid)
 
             ' タブストップの為
             .StandardTab = True
@@ -217,6 +219,7 @@ Partial Public Class frm結果表示統一版
             MojiOku = 1
             .Width = GridWidth
             .Height = GridHeight
+            Grid倍率(Grid)
 
             ' タブストップの為
             .StandardTab = True
@@ -265,6 +268,7 @@ Partial Public Class frm結果表示統一版
             MojiOku = 1
             .Width = GridWidth
             .Height = GridHeight
+            Grid倍率(Grid)
 
             ' タブストップの為
             .StandardTab = True
@@ -316,6 +320,7 @@ Partial Public Class frm結果表示統一版
             MojiOku = 1
             .Width = GridWidth
             .Height = GridHeight
+            Grid倍率(Grid)
 
             ' タブストップの為
             .StandardTab = True

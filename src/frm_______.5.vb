@@ -587,6 +587,7 @@ NextK1020:
 
         Grid.Width = CInt(gridWide)
         Grid.Height = CInt(gridHigh)
+        Grid倍率(Grid)
 
         Grid.StandardTab = True
         ' Setting CurrentCell and then clearing the selection leaves no cell highlighted at first.

@@ -199,6 +199,7 @@ Partial Public Class frm結果表示統一版
         ' scroll bars.
         Grid.Width = GridWWi    'データグリッドビュー幅
         Grid.Height = GridWHi   'データグリッドビュー高さ
+        Grid倍率(Grid)
         ''----------------------------------------------------------
 
         Grid.StandardTab = True
@@ -335,6 +336,7 @@ Partial Public Class frm結果表示統一版
 
         Grid.Width = GridWWi    'データグリッドビュー幅
         Grid.Height = GridWHi   'データグリッドビュー高さ
+        Grid倍率(Grid)
         ''----------------------------------------------------------
 
         Grid.StandardTab = True
@@ -456,6 +458,7 @@ Partial Public Class frm結果表示統一版
 
         Grid.Width = GridWWi    'データグリッドビュー幅
         Grid.Height = GridWHi   'データグリッドビュー高さ
+        Grid倍率(Grid)
         ''----------------------------------------------------------
 
         Grid.StandardTab = True
@@ -555,6 +558,7 @@ Partial Public Class frm結果表示統一版
 
         Grid.Width = GridWWi    'データグリッドビュー幅
         Grid.Height = GridWHi   'データグリッドビュー高さ
+        Grid倍率(Grid)
         ''----------------------------------------------------------
 
         Grid.StandardTab = True
@@ -651,6 +655,7 @@ Partial Public Class frm結果表示統一版
 
         Grid.Width = GridWWi    'データグリッドビュー幅
         Grid.Height = GridWHi   'データグリッドビュー高さ
+        Grid倍率(Grid)
         ''----------------------------------------------------------
 
         Grid.StandardTab = True

@@ -39,6 +39,7 @@ Partial Public Class frm結果表示統一版
 
         Grid.Width = CInt(TotalWidth)
         Grid.Height = CInt(TotalHeight)
+        Grid倍率(Grid)
 
         Grid.StandardTab = True
         ' Needs at least one row, so RetuN must be at least 1.

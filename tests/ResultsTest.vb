@@ -72,6 +72,21 @@ Public Class ResultsTest
     End Sub
 
     <Test>
+    Public Sub ダイアログで開くとケース切替パネルが窓の中にある()
+        重力式の結果()
+        Using f As New frm結果表示統一版
+            Dim 枠 As System.Drawing.Rectangle
+            AddHandler f.Shown, Sub()
+                                    f.TabControl計算結果統一版.SelectedTab = f.TabPage共荷重図
+                                    枠 = f.RectangleToClient(f.Panelケース切替.RectangleToScreen(f.Panelケース切替.ClientRectangle))
+                                    f.Close()
+                                End Sub
+            f.ShowDialog()
+            Assert.IsTrue(f.ClientRectangle.Contains(枠), 枠.ToString() & " / " & f.ClientRectangle.ToString())
+        End Using
+    End Sub
+
+    <Test>
     Public Sub 荷重図を描き堤体全表示で壁体が大きくなり次のケースへ進む()
         重力式の結果()
         Using f As New frm結果表示統一版
