@@ -236,7 +236,7 @@ Partial Public Class frmMain
                     File.Copy(Kyo_PATH + "\A_KEKKA.CAL", filename2, True)
                     Read_CFile_重力式(Kyo_PATH + "\A_KEKKA.CAL")
                     If Jo.KisoPtn = 0 Then
-                        frm結果表示統一版.ShowDialog()
+                        frm結果表示統一版.ShowDialog(Me)
                         frm結果表示統一版.Dispose()
                     Else
                         If Read_CFile_杭式(Kyo_PATH + "\A_KEKKA.CAL") = -1 Then
@@ -413,7 +413,7 @@ Partial Public Class frmMain
                             End If
                         End If
                         Call PrnKui結果一覧()
-                        frm結果表示統一版.ShowDialog()
+                        frm結果表示統一版.ShowDialog(Me)
                         frm結果表示統一版.Dispose()
                     End If
                     Call PrnCheckSheet.WriteCheckSheet()                              'add 99-08-06 m
@@ -439,7 +439,7 @@ Partial Public Class frmMain
             ' is read or written.
             Case Hensu.CalEndStatus.EndButton  'clicl stop button
                 If File.Exists(Kyo_PATH + "\A_KEKKA.CAL") = True Then
-                    frm結果表示統一版.ShowDialog()
+                    frm結果表示統一版.ShowDialog(Me)
                     frm結果表示統一版.Dispose()
                 End If
             ' On cancel the result file is deleted, so 結果表示 afterwards reports that there is no
@@ -461,7 +461,7 @@ TUGi:
     Private Sub 結果表示ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 結果表示ToolStripMenuItem.Click
 
         If File.Exists(Kyo_PATH + "\A_KEKKA.CAL") = True Then
-            frm結果表示統一版.ShowDialog()
+            frm結果表示統一版.ShowDialog(Me)
             frm結果表示統一版.Dispose()
         Else
             MsgBox("表示する計算結果がありません", MsgBoxStyle.Information, "確認")
