@@ -10,9 +10,9 @@ Partial Public Class frm結果表示統一版
         InitializeComponent()
 
         Dim 横幅 As Integer = 830 * 倍率.Width
-        Dim 縦幅 As Integer = 888 - 130
+        Dim 縦幅 As Integer = (888 - 130) * 倍率.Height
 
-        ' The window is 830 × 倍率 wide, 758 high. The picture is 40 narrower, the grid panel sits directly below it,
+        ' The window is 830 × 758, times 倍率. The picture is 40 narrower, the grid panel sits directly below it,
         ' and the command panel's right edge lines up with the picture's right edge.
         PicKekka.Size = New System.Drawing.Size(横幅 - 40, 291)
         Panelグリッド全体.Top = PicKekka.Top + PicKekka.Height
