@@ -349,7 +349,7 @@ Partial Public Class frmMain
 
         ' The report switch is -1 while the dialog is open. It becomes 1 on OK and 0 otherwise.
         frmShindo.WST_FPATH = Kyo_DATA_PATH     '波形ファイルの選択はプロジェクトのフォルダから
-        frmShindo.ShowDialog()
+        frmShindo.ShowDialog(Me)
         If frmShindo.OKFlg = 1 Then
 
             ' All three coefficients get the same selected value, rounded to two places. For

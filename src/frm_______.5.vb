@@ -530,7 +530,7 @@ NextK1020:
     End Sub
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
-        My.Forms.frmBishop出力.ShowDialog()
+        My.Forms.frmBishop出力.ShowDialog(Me)
     End Sub
 
     ''' <summary>
