@@ -644,7 +644,7 @@ Public Class frmTab壁体構成
         Next
         SelBlkNo = k
         BlkPushNo = 0
-        frmBlock任意形状.ShowDialog()
+        frmBlock任意形状.ShowDialog(frmMain)
         If frmBlock任意形状.EndType <> 0 Then Blk(k).ini()
         PicMain.Refresh()
     End Sub
@@ -655,7 +655,7 @@ Public Class frmTab壁体構成
         PicMain.Refresh()
         SelBlkNo = b
         BlkPushNo = 1
-        frmBlock任意形状.ShowDialog()
+        frmBlock任意形状.ShowDialog(frmMain)
         SelectedClear()
         If frmBlock任意形状.EndType = 0 Then
             For k As Integer = 0 To BLKMAX - 1
