@@ -219,6 +219,7 @@ Partial Module IO
                         Input(CTtmp, pp3)
                         Input(CTtmp, K1)
                         Input(CTtmp, K2)
+                        PZY(Kouji_Kisou, 8).KN = 1
                         PZY(Kouji_Kisou, 8).YoBPtn = YoNaiNo
                         PZY(Kouji_Kisou, 8).PU(0) = pp1
                         PZY(Kouji_Kisou, 8).PS(0) = DPFCW

@@ -240,15 +240,15 @@ NextK1020:
             ' When YoBPtn = 0, both intensities are drawn downward by magnitude. Any other value
             ' adds them with their signs.
             If Kyo構造体.PZY(CNo, 8).YoBPtn = 0 Then
-                Kyo構造体.Plk(CNo, 8, 0).P(2).X = Kyo構造体.PZY(CNo, 8).YoZen.X
-                Kyo構造体.Plk(CNo, 8, 0).P(2).Y = Kyo構造体.Plk(CNo, 8, 0).P(0).Y - Math.Abs(Kyo構造体.PZY(CNo, 8).PU(0) * K2)
-                Kyo構造体.Plk(CNo, 8, 0).P(3).X = Kyo構造体.PZY(CNo, 8).YoKou.X
-                Kyo構造体.Plk(CNo, 8, 0).P(3).Y = Kyo構造体.Plk(CNo, 8, 0).P(1).Y - Math.Abs(Kyo構造体.PZY(CNo, 8).PS(0) * K2)
+                Kyo構造体.Plk(CNo, 8, 0).P(3).X = Kyo構造体.PZY(CNo, 8).YoZen.X
+                Kyo構造体.Plk(CNo, 8, 0).P(3).Y = Kyo構造体.Plk(CNo, 8, 0).P(0).Y - Math.Abs(Kyo構造体.PZY(CNo, 8).PU(0) * K2)
+                Kyo構造体.Plk(CNo, 8, 0).P(2).X = Kyo構造体.PZY(CNo, 8).YoKou.X
+                Kyo構造体.Plk(CNo, 8, 0).P(2).Y = Kyo構造体.Plk(CNo, 8, 0).P(1).Y - Math.Abs(Kyo構造体.PZY(CNo, 8).PS(0) * K2)
             Else
-                Kyo構造体.Plk(CNo, 8, 0).P(2).X = Kyo構造体.PZY(CNo, 8).YoZen.X
-                Kyo構造体.Plk(CNo, 8, 0).P(2).Y = Kyo構造体.Plk(CNo, 8, 0).P(0).Y + Kyo構造体.PZY(CNo, 8).PU(0) * K2
-                Kyo構造体.Plk(CNo, 8, 0).P(3).X = Kyo構造体.PZY(CNo, 8).YoKou.X
-                Kyo構造体.Plk(CNo, 8, 0).P(3).Y = Kyo構造体.Plk(CNo, 8, 0).P(1).Y + Kyo構造体.PZY(CNo, 8).PS(0) * K2
+                Kyo構造体.Plk(CNo, 8, 0).P(3).X = Kyo構造体.PZY(CNo, 8).YoZen.X
+                Kyo構造体.Plk(CNo, 8, 0).P(3).Y = Kyo構造体.Plk(CNo, 8, 0).P(0).Y + Kyo構造体.PZY(CNo, 8).PU(0) * K2
+                Kyo構造体.Plk(CNo, 8, 0).P(2).X = Kyo構造体.PZY(CNo, 8).YoKou.X
+                Kyo構造体.Plk(CNo, 8, 0).P(2).Y = Kyo構造体.Plk(CNo, 8, 0).P(1).Y + Kyo構造体.PZY(CNo, 8).PS(0) * K2
             End If
             Kyo構造体.Plk(CNo, 8, 0).GY = -RMX / 2.0
         End If
