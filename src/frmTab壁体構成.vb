@@ -627,16 +627,19 @@ Public Class frmTab壁体構成
 #End Region
 
 #Region "ブロック"
+    '   空いている最小のブロック番号  無ければ最大数のメッセージを出して -1
+    Private Function FreeBlk() As Integer
+        For k As Integer = 0 To BLKMAX - 1
+            If Blk(k).UseFlg = 0 Then Return k
+        Next
+        MsgBox("ブロック数が最大数に達しています。最大20個まで登録できます。", MsgBoxStyle.Exclamation, "エラー")
+        Return -1
+    End Function
+
     '   ブロック追加 (Pが空の時は座標入力)  frmBlock任意形状で登録
     Private Sub BlkAdd(ByVal P As List(Of PointF))
-        Dim k As Integer
-        For k = 0 To BLKMAX - 1
-            If Blk(k).UseFlg = 0 Then Exit For
-        Next
-        If k = BLKMAX Then
-            MsgBox("ブロック数が最大数に達しています。最大20個まで登録できます。", MsgBoxStyle.Exclamation, "エラー")
-            Exit Sub
-        End If
+        Dim k As Integer = FreeBlk()
+        If k < 0 Then Exit Sub
         Blk(k).ini()
         Blk(k).NP = P.Count
         For i As Integer = 0 To P.Count - 1
@@ -669,14 +672,8 @@ Public Class frmTab壁体構成
     Private Sub BlkCopy(ByVal dx As Double, ByVal dy As Double)
         For b As Integer = 0 To BLKMAX - 1
             If Blk(b).UseFlg = 0 Or Blk(b).Selected = 0 Then Continue For
-            Dim k As Integer
-            For k = 0 To BLKMAX - 1
-                If Blk(k).UseFlg = 0 Then Exit For
-            Next
-            If k = BLKMAX Then
-                MsgBox("ブロック数が最大数に達しています。最大20個まで登録できます。", MsgBoxStyle.Exclamation, "エラー")
-                Exit For
-            End If
+            Dim k As Integer = FreeBlk()
+            If k < 0 Then Exit For
             Blk(k).copy(Blk(b))
             Blk(k).Bno = SearchBNo()
             Blk(k).GX = funMarume(Blk(k).GX + dx, 0.001, 0)
