@@ -615,6 +615,8 @@ Module C型S型計算from鋼管式C__
                     b = 0
                     C = 1
                     For k As Integer = 0 To 1
+                        a = 0
+                        b = 0
                         Dim kuin As Kyo構造体.KuiDanmenPara
                         kuin.ini(KuiDanmenCal(i, j, k).SouN)
                         kuin.Copy(KuiDanmenCal(i, j, k)) 'sをすべてkuin（作業用）にコピーする
@@ -940,6 +942,7 @@ Module C型S型計算from鋼管式C__
                 vpr = 250 * n1
                 vpr = funMarume(vpr, KETA1, 0)
             End If
+            Wuckm.Qd = vpr
 
         ElseIf Kui.Siji_DasetuPtn = 4 Then
             If n1 > 40 Then
@@ -1363,7 +1366,7 @@ Module C型S型計算from鋼管式C__
         '  *****<<ru_pt4>>杭の長期極限支持力度を求める。 Start *****'
         Wuckm.U(0) = Yaita.Siji_Yaita1Kankaku * 2
         Wuckm.U(1) = Wuckm.U(0)
-        Wuckm.Ap1m(0) = KuiDanmenCal(KNo, R, 0).a(KuiDanmenCal(KNo, R, 1).SouN - 1)
+        Wuckm.Ap1m(0) = KuiDanmenCal(KNo, R, 0).a(KuiDanmenCal(KNo, R, 0).SouN - 1)
         Wuckm.Ap1m(1) = KuiDanmenCal(KNo, R, 1).a(KuiDanmenCal(KNo, R, 1).SouN - 1)
 
         Wuckm.Ap(0) = funMarume(Wuckm.Ap1m(0) * Yaita.Siji_Yaita1Kankaku, KETA3, 0)
