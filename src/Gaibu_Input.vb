@@ -150,6 +150,8 @@ Module Gaibu_Input
                 Hensu.Kui.Hk_Num = PP
             End Using
         Catch ex As Exception
+            ' A read error keeps the series of the groups read in full, and Hk_Num counts them.
+            Hensu.Kui.Hk_Num = PP
         End Try
     End Sub
 
