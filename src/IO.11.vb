@@ -105,7 +105,7 @@ Partial Module IO
         Do While EOF(CTtmp) <> True
             ' The Try wraps a single marker so that a non-numeric value (InvalidCastException)
             ' only records that marker and reading carries on with the next line. That section
-            ' stays partly filled. Other exception types are not caught here.
+            ' stays partly filled. Other exception types close the file and are passed on.
             Try
                 kk = LineInput(CTtmp)
                 Select Case kk
@@ -662,6 +662,9 @@ Partial Module IO
                 ' Each failed section adds its marker line, so the message can list several
                 ' markers.
                 ErrStr = ErrStr & kk & vbCrLf
+            Catch ex As Exception
+                FileClose({CTtmp})
+                Throw
             End Try
         Loop
         ' All non-numeric failures are reported together in one dialog after reading, not one
