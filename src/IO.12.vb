@@ -824,7 +824,7 @@ Partial Module IO
                             Haba2 = PZY(No3, 39).PU(No5)
                             ' Same rule as the passive maxima: keeps the signed end value with the
                             ' larger magnitude, e.g. PS −3 and PU 2 give −3.
-                            If Max波陸 < Math.Max(Math.Abs(daku), Math.Abs(Haba2)) Then
+                            If Math.Abs(Max波陸) < Math.Max(Math.Abs(daku), Math.Abs(Haba2)) Then
                                 Max波陸 = daku
                                 If Math.Abs(daku) < Math.Abs(Haba2) Then Max波陸 = Haba2
                             End If
@@ -1150,9 +1150,9 @@ Partial Module IO
                         'ここで正負逆転
                         Haba2 = -1 * PZY(No3, 5).PU(No5)
                         ' Keeps the signed value of this segment's larger-magnitude end, e.g. daku
-                        ' −3 and Haba2 2 give −3. The test compares the stored signed value with
+                        ' −3 and Haba2 2 give −3. The test compares the stored value's magnitude with
                         ' magnitudes, and the start value 0 lets any non-zero segment in.
-                        If Max受常 < Math.Max(Math.Abs(daku), Math.Abs(Haba2)) Then
+                        If Math.Abs(Max受常) < Math.Max(Math.Abs(daku), Math.Abs(Haba2)) Then
                             Max受常 = daku
                             If Math.Abs(daku) < Math.Abs(Haba2) Then Max受常 = Haba2
                         End If
@@ -1200,7 +1200,7 @@ Partial Module IO
                         sokut = PZY(No3, 5).LU(No5) - TeimenLv
                         'ここで正負逆転
                         Haba2 = -1 * PZY(No3, 5).PU(No5)
-                        If Max受地 < Math.Max(Math.Abs(daku), Math.Abs(Haba2)) Then
+                        If Math.Abs(Max受地) < Math.Max(Math.Abs(daku), Math.Abs(Haba2)) Then
                             Max受地 = daku
                             If Math.Abs(daku) < Math.Abs(Haba2) Then Max受地 = Haba2
                         End If
@@ -1902,7 +1902,7 @@ Partial Module IO
             If i8 = 1 Then No0 = No0 + 1
             sw.WriteLine(No0)
             No1 = 0
-            If HW(No1, 0, 0) = 1 Then
+            If HW(No1, 2, 0) = 1 Then
                 No2 = 0
                 sw.Write(No2)
                 sw.Write(",")
@@ -1984,7 +1984,7 @@ Partial Module IO
             End If
             No1 = 1
             '動水圧
-            If HW(No1, 0, 1) = 1 Then
+            If HW(No1, 2, 1) = 1 Then
                 No8 = 1
                 対象 = KNO(No8)
                 If Kento(対象).Hou = 0 Then
