@@ -1208,9 +1208,10 @@ DP_NonSelect:
                 '--------------------------------
             End Using
         Catch e As Exception
+            Return -1
         End Try
-        ' The function returns 0 on every path: a full write, the early stop, or an exception
-        ' caught above. The result therefore never tells the caller whether the file was written.
+        ' The function returns 0 after a full write or the early stop, and -1 when an exception
+        ' is caught above.
         Write_DFile_Stream = 0
 
     End Function
