@@ -36,6 +36,7 @@ Partial Module IO
 
         'ファイル読込み開始
         FileOpen(FileNum, DataFileName, OpenMode.Input)
+        Try
 
         ' The first number selects the layout; the second is checked only in editor mode.
         Input(FileNum, DFileVerRead)
@@ -1910,6 +1911,10 @@ Passd:
 
         ' Reached only after every section for this version has been read.
         Read_DFile = 0
+        Catch
+            FileClose(FileNum)
+            Throw
+        End Try
     End Function
 
 End Module
