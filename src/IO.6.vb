@@ -337,7 +337,7 @@ Partial Module IO
                     sw.Write(Format(Kusai_d, "0.00") & kanmaStr)
                     sw.Write(Format(Ramuda_yu, "0.00") & kanmaStr)
                     sw.Write(Format(SentanRp, "0.000") & kanmaStr)
-                    sw.Write(Format(GoukeiRu, "0.000") & kanmaStr)
+                    sw.Write(Format(SyumenRf, "0.000") & kanmaStr)
                     sw.Write(Format(GammaU, "0.000000") & kanmaStr)
                     sw.WriteLine(Format(GammaY, "0.000000"))
                 Next
