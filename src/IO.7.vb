@@ -588,10 +588,14 @@ Partial Module IO
 
             Catch ex As InvalidCastException
                 ' s still holds the tag line of the section being read, so the message names the
-                ' section, not the bad value. Only InvalidCastException is caught here. Values
+                ' section, not the bad value. Only InvalidCastException is recorded here; other
+                ' exceptions close the file and are passed on. Values
                 ' stored before the failure stay, and the rest of that section is then read line
                 ' by line and ignored unless a line matches a tag.
                 stErr += s & vbCrLf
+            Catch ex As Exception
+                FileClose(FreNo)
+                Throw
             End Try
 
         Loop
