@@ -587,6 +587,10 @@ Partial Module IO
                                     Dim Flg_tmp As Integer
                                     Flg_tmp = 0
                                     If System.Math.Abs(M_tmp(lkbk, 0)) < System.Math.Abs(M_tmp(lkbk, 1)) Then Flg_tmp = 1
+                                    bv_KuiDanmen_tmp.MoSn_1m(2).MmaxSw(lkbk) = 1
+                                    bv_KuiDanmen_tmp.MoSn_1m(2).MmaxMo(lkbk) = M_tmp(lkbk, Flg_tmp)
+                                    bv_KuiDanmen_tmp.MoSn_1m(2).MmaxDL(lkbk) = D_tmp(lkbk, Flg_tmp)
+                                    bv_KuiDanmen_tmp.MoSn_1m(2).MmaxKL(lkbk) = x_tmp(lkbk, Flg_tmp)
 
                                     Dim n_tmp As Integer
                                     n_tmp = 0
