@@ -866,7 +866,9 @@ Partial Module Kyo構造体
             Me.UUU = c_jib.UUU
             Me.FrCal = c_jib.FrCal
             Me.FrInp = c_jib.FrInp     'フルード数
+            Me.Fr地盤高 = c_jib.Fr地盤高
             Me.津波式GAlFa = c_jib.津波式GAlFa
+            Me.津波式G地盤高 = c_jib.津波式G地盤高
 
         End Sub
     End Structure
@@ -2189,6 +2191,7 @@ Partial Module Kyo構造体
             Me.I_ = c_jib.I_
             Me.mxhf = c_jib.mxhf
             Me.lxhf = c_jib.lxhf
+            Me.Khr = c_jib.Khr
 
         End Sub
     End Structure
@@ -3568,6 +3571,10 @@ Partial Module Kyo構造体
             Me.dsw(m) = NYD.dsw(n)
             Me.ysw(m) = NYD.ysw(n)
             Me.usw(m) = NYD.usw(n)
+            Me.ht(m) = NYD.ht(n)
+            For k As Integer = 0 To 4
+                Me.Alfa(m, k) = NYD.Alfa(n, k)
+            Next
 
         End Sub
     End Structure
