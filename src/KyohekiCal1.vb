@@ -116,7 +116,7 @@ Module KyohekiCal1
 
     Public Function HireiHaibun(PA As Double, PB As Double, IA As Double, IB As Double, IC As Double) As Double
         If Math.Abs(IB - IA) < 0.0000001 Then
-            If Math.Abs(PB - PB) < 0.0000001 Then
+            If Math.Abs(PB - PA) < 0.0000001 Then
                 HireiHaibun = PA
             Else
                 MsgBox("Function HireiHaibunでオーバーフローが発生しました", vbCritical, "エラー")
@@ -162,6 +162,7 @@ Module KyohekiCal1
                     N0 = N0 + 1
                 Next I
                 N = N0
+                If N = 0 Then Continue For
                 Kaisuu = 1
                 Dim KuiDanmen_C As KuiDanmenPara
                 KuiDanmen_C.ini(KuiDanmenCal(KNo, J, Kaisuu).SouN)
@@ -273,9 +274,9 @@ Module KyohekiCal1
                 If Lr < Math.Abs(PZY_for_MSVR(CNo, J).PU(i)) Then Lr = Math.Abs(PZY_for_MSVR(CNo, J).PU(i))
                 If Lr < Math.Abs(PZY_for_MSVR(CNo, J).PS(i)) Then Lr = Math.Abs(PZY_for_MSVR(CNo, J).PS(i))
             Next i
-            ' A zero maximum becomes 1 so the scale below never divides by zero.
-            If Math.Abs(Lr) < 0.0001 Then Lr = 1
         Next J
+        ' A zero maximum becomes 1 so the scale below never divides by zero.
+        If Math.Abs(Lr) < 0.0001 Then Lr = 1
 
         ' The largest load is drawn as long as the smallest pile spacing, or twice the block width
         ' for a single row. E.g. spacing 2.5 with Lr 50 gives k 0.05.
