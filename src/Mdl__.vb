@@ -175,8 +175,8 @@ Module Mdl矢板
             End If
         Next
 
-        ' Needs at least one listed row; with an empty list, setting index 0 throws.
-        wCmb.SelectedIndex = 0
+        ' Index 0 is selected only when at least one row is listed.
+        If wCmb.Items.Count > 0 Then wCmb.SelectedIndex = 0
 
     End Sub
 
@@ -220,7 +220,7 @@ Module Mdl矢板
             End Using
 
         Catch ex As Exception
-
+            Return 1
         End Try
 
         Return 0
