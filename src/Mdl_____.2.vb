@@ -329,7 +329,8 @@ LP1:
         Dim LunCount As Integer
         Dim FNoR As Integer = FreeFile()
         FileOpen(FNoR, DataFileName, OpenMode.Input)
-        ' FCnt never changes here, so every KuiDanmenFAf and KuiDanmenFBf write lands in slot 1.
+        Try
+        ' FCnt never changes here, so every KuiDanmenFAf write lands in slot 1.
         Dim FCnt As Integer = 1
         ' Each section is found by its marker line, and every other line is skipped. Sections can
         ' come in any order, and a repeated section overwrites the earlier values.
@@ -348,7 +349,7 @@ label3:
             For i = 0 To LunCount - 1
                 Input(FNoR, LunCount) : Input(FNoR, inp)
                 ' A layer count that differs from the stored one only raises a message. Reading
-                ' goes on with the file's count, which can run past the arrays sized by SouN.
+                ' goes on with the file's count, and layers beyond the stored SouN are not stored.
                 If LunCount <> KuiDanmenSnd(KntHou, i).SouN Then MsgBox("PilResultのSouNが異なります！ Read_PilResult()")
                 Dim SouN As Integer = LunCount
                 ' Skips the column header line before the layer lines.
@@ -361,6 +362,7 @@ label3:
                     Input(FNoR, dummy) : Input(FNoR, D算β)
                     ' The three trailing values on each layer line are read and discarded.
                     Input(FNoR, dummy) : Input(FNoR, dummy) : Input(FNoR, dummy)
+                    If j >= KuiDanmenSnd(KntHou, i).SouN Then Continue For
 
                     KuiDanmenSnd(KntHou, i).Lv上限(j) = Lv上限
                     KuiDanmenSnd(KntHou, i).Lv下限(j) = Lv下限
@@ -385,7 +387,7 @@ label3:
                         End If
                         If k = 1 Then
                             KuiDanmenSnd(KntHou, i).Beta(j).AveBeta = dValue
-                            KuiDanmenFBf(i, FCnt).Beta(j).AveBeta = dValue
+                            KuiDanmenFAf(i, FCnt).Beta(j).AveBeta = dValue
                         End If
                     Next
                 Next
@@ -543,7 +545,10 @@ label6:
 
         End While
 
-        FileClose(FNoR)
+        Finally
+            FileClose(FNoR)
+        End Try
+        If strMsg <> "" Then MsgBox(strMsg, MsgBoxStyle.Exclamation)
 
         Return 0
     End Function
