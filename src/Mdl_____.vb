@@ -58,7 +58,7 @@ Module Mdl矢板グラフ
         ' inside the plot. SouN must not exceed the length of t1, MfZZ or AfZZ.
         For i = 0 To SouN - 1
             If PTpoint < t1(i) Then
-                PTpoint = t1(i)
+                PTpoint = CInt(Ceiling(t1(i)))
             End If
         Next
 
@@ -412,6 +412,7 @@ Module Mdl矢板グラフ
         Dim index As Integer
         Dim buf As String = ""
 
+        Try
         Do Until EOF(rf)
             buf = LineInput(rf)
 
@@ -437,7 +438,9 @@ Module Mdl矢板グラフ
             index += 1
 
         Loop
-        FileClose(rf)
+        Finally
+            FileClose(rf)
+        End Try
 
         Return 0
     End Function
