@@ -1588,12 +1588,14 @@ NXTKno:
                             For R = 0 To Kui.RetuN - 1
                                 D_ck(R).ini()
                                 D_ck(R).Copy(KuiDanmenCal(KNo, R, Cno_ck).ORyoku1(eiv))
-                                ' The print call is made once per row inside this loop. A return
-                                ' of −2 marks that row's segment result with Hnt = −1.
-                                If (CInt(PrnKui.Prn応力(KNo, eiv, D_ck, FNumPdt)) = -2) Then
-                                    KuiDanmenCal(KNo, R, Cno_ck).ORyoku1(eiv).Hnt = -1
-                                End If
                             Next
+                            ' The print call is made once per segment after every row is
+                            ' filled. A return of −2 marks each row's segment result with Hnt = −1.
+                            If (CInt(PrnKui.Prn応力(KNo, eiv, D_ck, FNumPdt)) = -2) Then
+                                For R = 0 To Kui.RetuN - 1
+                                    KuiDanmenCal(KNo, R, Cno_ck).ORyoku1(eiv).Hnt = -1
+                                Next
+                            End If
                         Next
                     End If
 
@@ -1824,9 +1826,9 @@ NXTKno:
                 elm.ini(KuiDanmenCal(KNo, R, C).SouN)
                 elm.Copy(KuiDanmenCal(KNo, R, C))
                 Kankaku = Kui.FnlJyudanKankaku
-                ' The modulus always comes from YoungKui(0), whatever the row. For KisoPtn 2 it
+                ' The modulus comes from the row's YoungKui entry. For KisoPtn 2 it
                 ' comes from the sheet-pile modulus instead.
-                E = Kui.YoungKui(0) * 100
+                E = Kui.YoungKui(R) * 100
                 ' Sheet-pile modulus, with the same ×100 scaling.
                 If Jo.KisoPtn = 2 Then      '矢板の場合
                     E = Yaita.YanguK * 100
@@ -2508,10 +2510,12 @@ NXTKno:
                             For R = 0 To Kui.RetuN - 1
                                 D_ck(R).ini()
                                 D_ck(R).Copy(KuiDanmenCal(KNo, R, Cno_ck).ORyoku1(eiv))
-                                If (CInt(PrnKui.Prn応力Yaita(KNo, eiv, D_ck, FNumPdt)) = -2) Then
-                                    KuiDanmenCal(KNo, R, Cno_ck).ORyoku1(eiv).Hnt = -1
-                                End If
                             Next
+                            If (CInt(PrnKui.Prn応力Yaita(KNo, eiv, D_ck, FNumPdt)) = -2) Then
+                                For R = 0 To Kui.RetuN - 1
+                                    KuiDanmenCal(KNo, R, Cno_ck).ORyoku1(eiv).Hnt = -1
+                                Next
+                            End If
                         Next
                     End If
 
