@@ -281,6 +281,22 @@ Module CalTool
             Exit Function
         End If
 
+        ' A corner is found on two edges, so keep the two points that lie farthest apart.
+        If n >= 3 Then
+            Dim a As Integer, b As Integer, ia As Integer, ib As Integer
+            Dim d As Double, dm As Double
+            dm = -1
+            For ia = 0 To n - 2
+                For ib = ia + 1 To n - 1
+                    d = (rx(ib) - rx(ia)) * (rx(ib) - rx(ia)) + (ry(ib) - ry(ia)) * (ry(ib) - ry(ia))
+                    If d > dm Then dm = d : a = ia : b = ib
+                Next ib
+            Next ia
+            rx(0) = rx(a) : ry(0) = ry(a)
+            rx(1) = rx(b) : ry(1) = ry(b)
+            n = 2
+        End If
+
         ' 交点が2の場合はそのまま(True)
         If n = 2 Then
             ' The new start comes from the edge tested first, so the result can run opposite to
