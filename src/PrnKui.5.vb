@@ -313,6 +313,12 @@ Partial Module PrnKui
                 Else
                     PrintLine(FileNo, "$0  PS式007DH.PFM")
                 End If
+            ElseIf Kui.Siji_DasetuPtn = 6 Then '振動機+鋼管杭
+                If Kui.KouzaiPtn = 0 Then
+                    PrintLine(FileNo, "$0  PS式007EK.PFM")
+                Else
+                    PrintLine(FileNo, "$0  PS式007EH.PFM")
+                End If
             End If
         End If
 
