@@ -467,7 +467,7 @@ Partial Module PrnKui
 160:        Kui結果一覧(i).NeAll.Hnt = A
 
             '継手位置≧1/2Mmax
-            If Kui.TugiMmax2Sw = 1 And (Kui.CalPtn = 0 Or (Kui.CalPtn = 0 And Kui.仮想固定点法Sw = 0)) Then
+            If Kui.TugiMmax2Sw = 1 And (Kui.CalPtn = 0 Or (Kui.CalPtn = 1 And Kui.仮想固定点法Sw = 0)) Then
                 For i3 = 0 To Kui.RetuN - 1
                     ' Defaults to "not judged" (Hnt 2) with a VKyo far below any real value. Any
                     ' real Mmax1_2KL from case j = 1 then replaces it. If there is no joint, or no
@@ -510,7 +510,7 @@ Partial Module PrnKui
                 Kui結果一覧(i).Mmax1_2All.Hnt = 2
             End If
 
-            If Kui.TugiMmax2Sw = 1 And (Kui.CalPtn = 0 Or (Kui.CalPtn = 0 And Kui.仮想固定点法Sw = 0)) Then
+            If Kui.TugiMmax2Sw = 1 And (Kui.CalPtn = 0 Or (Kui.CalPtn = 1 And Kui.仮想固定点法Sw = 0)) Then
                 k = 0
                 k = k + 2
                 k = k + Kui.RetuN
