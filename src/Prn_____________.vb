@@ -1504,7 +1504,7 @@ Module Prn杭頭部の結合計算
                 PrintLine(fileNumber, "0" & CStr(i) & "  " & Format(KT_Cal.Fck, "0.00"))
                 PrintLine(fileNumber, "0" & CStr(i + 3) & "  " & Format(KT_Cal.Zca(i), "0.00"))
                 PrintLine(fileNumber, "0" & CStr(i + 6) & "  " & Format(KT_Cal.Ta(i), "0.00"))
-                PrintLine(fileNumber, "0" & CStr(i + 9) & "  " & Format(KT_Cal.Zsa(i), "0.00"))
+                PrintLine(fileNumber, Format(i + 9, "00") & "  " & Format(KT_Cal.Zsa(i), "0.00"))
             Next
 
             PrintLine(fileNumber, "$0  L1.pfm")
