@@ -722,13 +722,14 @@ Tuti:
             jcaly = -3
         End If
 
-        ' The result is zeroed when any segment starting at or beyond ax has both ends near zero.
+        ' The result is zeroed when the segment containing ax has both ends near zero.
         For i = 0 To n - 2
-            If ax <= xx(i) + 0.0001 Then
+            If ax <= xx(i + 1) + 0.0001 Or i = n - 2 Then
                 If Math.Abs(yy(i)) < 0.0001 And Math.Abs(yy(i + 1)) < 0.0001 Then
                     ay = 0
                     jcaly = -3
                 End If
+                Exit For
             End If
         Next
 
