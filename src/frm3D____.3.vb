@@ -377,7 +377,6 @@ Partial Public Class frm3D形状入力
         GL.Disable(EnableCap.Lighting)
         ' draw data
         GL.LineWidth(2.0F)
-        GL.Begin(BeginMode.Lines)
         Dim rotCenterPosList As New List(Of List(Of Vector3d))
         Dim gv As Vector3d
         Dim r As Double, t As Double
@@ -393,7 +392,7 @@ Partial Public Class frm3D形状入力
 
             '水平ライン
             GL.Color3(1.0, 0.0, 0.0)
-            GL.Begin(BeginMode.LineLoop)
+            GL.Begin(BeginMode.LineStrip)
             For j As Integer = 0 To rchCnt
                 r = (180.0 / rchCnt) * j
                 gv.X = gp.X + rate * Sin(r * PI / 180) * Cos(t * PI / 180.0)
@@ -578,6 +577,7 @@ Partial Public Class frm3D形状入力
         If cameraNavi = 0 Then
             targetCamera = cameraUpVec
             rotAxis0 = Vector3d.Cross(targetCamera, view1)
+            rotAxis0.Normalize()
             ' view × (up × view) is the up vector made perpendicular to the view direction.
             rotAxis1 = Vector3d.Cross(view1, rotAxis0)
             rotAxis1.Normalize()
@@ -709,7 +709,7 @@ Partial Public Class frm3D形状入力
 
         OpenTK_MultiplyMatrix4x4ByVector4(outp, finalMatrix, inp)
 
-        If Math.Abs(outp.Z) < 0.00001 Then
+        If Math.Abs(outp.W) < 0.00001 Then
             Return (0)
         End If
         outp.W = 1.0 / outp.W
