@@ -30,6 +30,7 @@ Partial Public Class frm3D形状入力
         Upward.X = -Matrix.M23
         Upward.Y = Matrix.M13
         Upward.Z = 0
+        If Upward.X = 0 AndAlso Upward.Y = 0 Then Exit Sub
         Upward.Normalize()
 
         Dim Cos As Double = OpenTK.Vector3d.Dot(New OpenTK.Vector3d(Matrix.M11, Matrix.M21, Matrix.M31), Upward)
@@ -94,7 +95,7 @@ Partial Public Class frm3D形状入力
         Next Idx
 
         ' Descending distance, so the farthest layer is drawn first.
-        ViewOrderList.Sort(Function(a, b) CInt(b.DT - a.DT))
+        ViewOrderList.Sort(Function(a, b) b.DT.CompareTo(a.DT))
     End Sub
 
     Private Sub CreateTexture(ByVal bmp As Bitmap)
