@@ -544,6 +544,9 @@ Partial Public Class frm3D形状入力
             Next
 
 
+            ' Outlines belong to no part, so the picking pass does not draw them.
+            If selectsw = 1 Then Continue For
+
             ' Blue outlines. Lighting is turned off so that GL.Color3 sets the line color. It is
             ' turned back on at the end of each pass, so lighting is enabled when the method
             ' returns.
