@@ -95,7 +95,9 @@ Partial Public Class frmMain
         Else
             img = Image.FromFile(Kyo_PATH & "/Material/mng支持力粘土層.png")
         End If
+        Dim oldImg As Image = frmTab支持力.Pic重力式支持力.BackgroundImage
         frmTab支持力.Pic重力式支持力.BackgroundImage = img
+        If oldImg IsNot Nothing AndAlso oldImg IsNot img Then oldImg.Dispose()
         frmTab支持力.Pic重力式支持力.BackgroundImageLayout = ImageLayout.Center
     End Sub
 
@@ -172,6 +174,8 @@ Partial Public Class frmMain
             MyProcess.Dispose()
             Exit Sub
         ElseIf MyProcess.ExitCode = 259 Then
+            MyProcess.Close()
+            MyProcess.Dispose()
             Exit Sub
         ElseIf MyProcess.ExitCode = 3 Then
             MyProcess.Close()
