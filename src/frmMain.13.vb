@@ -280,6 +280,7 @@ Partial Public Class frmMain
                     If joLv - 0.0001 < ka Then
                         ErrMsg = ErrMsg + "波圧の作用範囲を上限＞下限としてください：【外力諸元】－【波圧】" & vbCrLf
                     End If
+                    Exit For
                 End If
             End If
         Next i
