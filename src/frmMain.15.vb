@@ -245,6 +245,7 @@ Partial Public Class frmMain
         ' Unchecking a button also raises CheckedChanged. Only the newly checked button changes
         ' the diagram.
         If Sdr.Checked = True Then
+            Dim oldImg As Image = frmTab杭条件.Pic杭寸法.BackgroundImage
             If Sdr.Name = Radio1列.Name Then
                 ' Image.FromFile throws if the file is missing under Kyo_PATH\Material. It keeps
                 ' the file open while the image is in use.
@@ -260,6 +261,7 @@ Partial Public Class frmMain
                 frmTab杭条件.Pic杭寸法.BackgroundImage = img
                 frmTab杭条件.Pic杭寸法.BackgroundImageLayout = ImageLayout.Center
             End If
+            If oldImg IsNot Nothing AndAlso oldImg IsNot frmTab杭条件.Pic杭寸法.BackgroundImage Then oldImg.Dispose()
 
         End If
     End Sub
