@@ -33,7 +33,7 @@ Partial Public Class frm結果表示杭式
         Call Set_Grid_根入れ(AeC_GRID根入れ結果, NowCs)
 
         'Mmax1/2の設定
-        If Kui.TugiMmax2Sw = 1 And (Kui.CalPtn = 0 Or (Kui.CalPtn = 0 And Kui.仮想固定点法Sw = 0)) Then
+        If Kui.TugiMmax2Sw = 1 And (Kui.CalPtn = 0 Or (Kui.CalPtn = 1 And Kui.仮想固定点法Sw = 0)) Then
             PanelMmax1_2.Visible = True
             Call Make_Grid_Mmax1_2(AeC_GRIDMmax1_2結果)
             Call Set_Grid_Mmax1_2(AeC_GRIDMmax1_2結果, NowCs)
