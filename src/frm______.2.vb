@@ -327,7 +327,7 @@ Partial Public Class frm結果表示杭式
         Set_Grid_根入れ(AeC_GRID根入れ結果, NowCs)
 
         '限界状態設計法Ｍｍａｘ時
-        If (Kui.TugiMmax2Sw = 1) And ((Kui.CalPtn = 0) Or ((Kui.CalPtn = 0) And (Kui.仮想固定点法Sw = 0))) Then  '通常仮想固定点法を使用した場合表示しない
+        If (Kui.TugiMmax2Sw = 1) And ((Kui.CalPtn = 0) Or ((Kui.CalPtn = 1) And (Kui.仮想固定点法Sw = 0))) Then  '通常仮想固定点法を使用した場合表示しない
             Make_Grid_Mmax1_2(AeC_GRIDMmax1_2結果)
             Set_Grid_Mmax1_2(AeC_GRIDMmax1_2結果, NowCs)
         End If
