@@ -124,8 +124,11 @@ Partial Public Class frm結果表示重力式
             ' the rest of the paint.
             graph.RotateTransform(-strAngle)
             graph.TranslateTransform(-xx, -yy)
+            fFont.Dispose()
+            strBrush.Dispose()
 
         End If
+        Pen1.Dispose()
     End Sub
 
     Shared Sub Draw_PZu1(ByVal Cs_ As Integer, ByVal j_ As Integer, ByVal k_ As Integer, ByRef graph As System.Drawing.Graphics, _
@@ -165,6 +168,8 @@ Partial Public Class frm結果表示重力式
             ' replaces an earlier one.
             If Hensu.DebugSw = 1 Then
                 SmlBlk(k_) = brh
+            Else
+                brh.Dispose()
             End If
         End If
 
