@@ -66,7 +66,7 @@ Partial Public Class frm結果表示重力式
                     End If
                     Plk(CNo, ei, 0).NuriSw = PZY(CNo, ei).NuriSw(0)
                     For i = 0 To Plk(CNo, ei, 0).NP - 1
-                        If AXmax < Plk(CNo, ei, 0).P(i).X Then AXmax = Plk(CNo, ei, 0).P(i).X
+                        If AXmax < Math.Abs(Plk(CNo, ei, 0).P(i).X) Then AXmax = Math.Abs(Plk(CNo, ei, 0).P(i).X)
                     Next
                 Else
                     For iP = 0 To PZY(CNo, ei).KN - 1
@@ -77,7 +77,7 @@ Partial Public Class frm結果表示重力式
                             Plk(CNo, ei, iP).P(0).Y = PZY(CNo, ei).LU(iP)
                             Plk(CNo, ei, iP).P(1).X = PZY(CNo, ei).PS(iP)
                             Plk(CNo, ei, iP).P(1).Y = PZY(CNo, ei).LS(iP)
-                            If AXmax < Plk(CNo, ei, iP).P(1).X Then AXmax = Plk(CNo, ei, iP).P(1).X
+                            If AXmax < Math.Abs(Plk(CNo, ei, iP).P(1).X) Then AXmax = Math.Abs(Plk(CNo, ei, iP).P(1).X)
                             Plk(CNo, ei, iP).P(2).X = 0
                             Plk(CNo, ei, iP).P(2).Y = PZY(CNo, ei).LS(iP)
                             Plk(CNo, ei, iP).NP = 3
@@ -94,7 +94,7 @@ Partial Public Class frm結果表示重力式
                         End If
                         Plk(CNo, ei, iP).NuriSw = PZY(CNo, ei).NuriSw(iP)
                         For i = 0 To Plk(CNo, ei, iP).NP - 1
-                            If AXmax < Plk(CNo, ei, iP).P(i).X Then AXmax = Plk(CNo, ei, iP).P(i).X
+                            If AXmax < Math.Abs(Plk(CNo, ei, iP).P(i).X) Then AXmax = Math.Abs(Plk(CNo, ei, iP).P(i).X)
                         Next
                         Plk(CNo, ei, iP).UseFlg = 1
                     Next
