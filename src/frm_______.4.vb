@@ -658,7 +658,7 @@ Partial Public Class frm結果表示統一版
             Set_Grid_応力度(Me.AeC_GRID応力度結果, NowCs) '応力度グリッドのセット
             Make_Grid_根入れ(Me.AeC_GRID根入れ結果) '根入れグリッド
             Set_Grid_根入れ(Me.AeC_GRID根入れ結果, NowCs) '根入れグリッドのセット
-            If Kui.TugiMmax2Sw = 1 And (Kui.CalPtn = 0 Or (Kui.CalPtn = 0 And Kui.仮想固定点法Sw = 0)) Then
+            If Kui.TugiMmax2Sw = 1 And (Kui.CalPtn = 0 Or (Kui.CalPtn = 1 And Kui.仮想固定点法Sw = 0)) Then
                 Make_Grid_Mmax1_2(Me.AeC_GRIDMmax1_2結果) ' 杭の最大曲げモーメント
                 Set_Grid_Mmax1_2(Me.AeC_GRIDMmax1_2結果, NowCs)
             End If
