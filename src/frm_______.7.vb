@@ -462,11 +462,10 @@ Partial Public Class frm結果表示統一版
             End If
 
         Next
+終了:
         Font.Dispose()
         Brush_Orange.Dispose()
         Brush_Chocolate.Dispose()
-
-終了:
 
     End Sub
 End Class
