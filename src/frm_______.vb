@@ -114,7 +114,8 @@ Line_Get_Grid_2:
 
         ' With CKSw = 1 nothing is stored. The function only returns 1 when the row count or any
         ' value differs from the working copy by 0.001 or more. With CKSw = 0 the grid is written
-        ' into the working copy.
+        ' into the working copy. An area, moment or modulus cell that still shows the working value
+        ' as formatted counts as unedited and keeps the full stored value in both modes.
         If DMY_NN = KuiSyogen_InputBack(Index).NN Or CKSw = 0 Then
             KuiSyogen_InputBack(Index).NN = DMY_NN
         Else
@@ -136,7 +137,9 @@ Line_Get_Grid_2:
             End If
 
             'AA(ii)	杭断面積(mm2)
-            If Math.Abs(KuiSyogen_InputBack(Index).AA(ii) - Val(Grid.Rows(ii).Cells(1).Value)) < 0.001 Or CKSw = 0 Then
+            If Grid.Rows(ii).Cells(1).Value = Format(KuiSyogen_InputBack(Index).AA(ii), "0.0") Then
+                ' 表示値のまま（未編集）
+            ElseIf Math.Abs(KuiSyogen_InputBack(Index).AA(ii) - Val(Grid.Rows(ii).Cells(1).Value)) < 0.001 Or CKSw = 0 Then
                 KuiSyogen_InputBack(Index).AA(ii) = funMarume(Val(Grid.Rows(ii).Cells(1).Value), 0.001, 0)
             Else
                 Ret = 1
@@ -144,14 +147,18 @@ Line_Get_Grid_2:
 
 
             'II(ii)	杭断面二次モーメント(mm4)が格納される(mm4)
-            If Math.Abs(KuiSyogen_InputBack(Index).II(ii) - Val(Grid.Rows(ii).Cells(2).Value)) < 0.001 Or CKSw = 0 Then
+            If Grid.Rows(ii).Cells(2).Value = Format(KuiSyogen_InputBack(Index).II(ii), "0") Then
+                ' 表示値のまま（未編集）
+            ElseIf Math.Abs(KuiSyogen_InputBack(Index).II(ii) - Val(Grid.Rows(ii).Cells(2).Value)) < 0.001 Or CKSw = 0 Then
                 KuiSyogen_InputBack(Index).II(ii) = funMarume(Val(Grid.Rows(ii).Cells(2).Value), 0.001, 0)
             Else
                 Ret = 1
             End If
 
             'ZZ(ii)	杭断面係数(mm3)が格納される(mm3)
-            If Math.Abs(KuiSyogen_InputBack(Index).ZZ(ii) - Val(Grid.Rows(ii).Cells(3).Value)) < 0.001 Or CKSw = 0 Then
+            If Grid.Rows(ii).Cells(3).Value = Format(KuiSyogen_InputBack(Index).ZZ(ii), "0") Then
+                ' 表示値のまま（未編集）
+            ElseIf Math.Abs(KuiSyogen_InputBack(Index).ZZ(ii) - Val(Grid.Rows(ii).Cells(3).Value)) < 0.001 Or CKSw = 0 Then
                 KuiSyogen_InputBack(Index).ZZ(ii) = funMarume(Val(Grid.Rows(ii).Cells(3).Value), 0.001, 0)
             Else
                 Ret = 1
@@ -368,8 +375,6 @@ Line_Get_Grid_2:
                 End If
             Next
             DataFlgBack = 1
-            ' The global flag is set here at once, before OK. Cancel does not reset it.
-            Hensu.DataFlg = 1
         End If
 
     End Sub
