@@ -16,6 +16,7 @@ Public Class frm受働土圧直接入力
         Dim I As Integer
 
         OldRadio検討ケースNo = CaseNoG
+        DataFlgBack = DataFlg
         For I = 0 To 9
             NPBack(I) = Doa.NP(I)
             For ix = 0 To Doa.NP(I) - 1
@@ -92,7 +93,7 @@ Public Class frm受働土圧直接入力
                     .CurrentCell.Selected = False
                     ' The compare pass has to run before the store pass. Storing first would
                     ' overwrite YBack/PBack, and no change would ever be found.
-                    If DataFlg <> 1 Then DataFlg = Get_Grid_受働土圧手動(AeC_GRID1, OldRadio検討ケースNo, 1)
+                    If DataFlgBack <> 1 Then DataFlgBack = Get_Grid_受働土圧手動(AeC_GRID1, OldRadio検討ケースNo, 1)
                     Call Get_Grid_受働土圧手動(AeC_GRID1, OldRadio検討ケースNo, 0)
                     Call Set_Grid_受働土圧手動(AeC_GRID1, sender.tag)
                     OldRadio検討ケースNo = sender.tag
