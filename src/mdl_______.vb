@@ -520,9 +520,8 @@ Module mdl設計震度グラフ
 
         If ValFlg = 1 Then
             w_x1 = Log10(wTS)
-            ' The horizontal leader ends at log T = -1, which is 0.1 s. When x_min is -2, that
-            ' point is one decade inside the left edge.
-            w_x2 = -1.0
+            ' The horizontal leader ends at the left axis, log T = x_min.
+            w_x2 = x_min
             w_y1 = w_y2
             xs = mgn_x + ((w_x1 - x_min) * d_scl(0))
             ys = mgn_y - ((w_y1 - y_min) * d_scl(1))
