@@ -169,7 +169,7 @@ Partial Module IO
             frmMain.GetValue()
             ' Kyo_DATA_PATH is joined without a separator, so it must already end with one.
             DatFile = Kyo_DATA_PATH & DatFile
-            Call Write_DFile_Stream(DatFile, 0)
+            If Write_DFile_Stream(DatFile, 0) <> 0 Then Exit Function
             XmlTool.WriteXML(DatFile, modelData)
             File_Save = -1
             GetFilePath(DatFile, Kyo_DATA_PATH, Kyo_FILE)
@@ -224,7 +224,7 @@ Partial Module IO
         If FileBuff <> "" Then
 
             frmMain.GetValue()
-            Call Write_DFile_Stream(FileBuff, 0)
+            If Write_DFile_Stream(FileBuff, 0) <> 0 Then SaveAs_DFile = False : Exit Function
             XmlTool.WriteXML(FileBuff, modelData)
             SaveAs_DFile = True
             UpdateFileMenu(FileBuff)
