@@ -228,8 +228,7 @@ Partial Public Class frmMain
         KNy.Init(100)
         Get_KoYaita_Data()  '鋼矢板のカタログを読み込む
         Set_List_Yaita(frmTab矢板条件.Cmb鋼矢板, KNy)
-        ' This needs at least one sheet pile in the list, or setting index 0 throws.
-        frmTab矢板条件.Cmb鋼矢板.SelectedIndex = 0
+        If frmTab矢板条件.Cmb鋼矢板.Items.Count > 0 Then frmTab矢板条件.Cmb鋼矢板.SelectedIndex = 0
 
         ' Every Fdm entry is reset before r_yit_fdm runs.
         For i As Integer = 0 To Fdm.Length - 1
