@@ -247,9 +247,7 @@ Partial Public Class frm結果表示統一版
             Make_Grid_根入れ(AeC_GRID根入れ結果)
             Set_Grid_根入れ(AeC_GRID根入れ結果, NowCs)
 
-            ' Since CalPtn = 0 appears on both sides of the Or, the panel shows whenever
-            ' TugiMmax2Sw = 1 and CalPtn = 0, whatever 仮想固定点法Sw holds.
-            If Hensu.Kui.TugiMmax2Sw = 1 And (Hensu.Kui.CalPtn = 0 Or (Hensu.Kui.CalPtn = 0 And Hensu.Kui.仮想固定点法Sw = 0 _
+            If Hensu.Kui.TugiMmax2Sw = 1 And (Hensu.Kui.CalPtn = 0 Or (Hensu.Kui.CalPtn = 1 And Hensu.Kui.仮想固定点法Sw = 0 _
                                                                        )) Then
                 PanelMmax1_2.Visible = True
                 Make_Grid_Mmax1_2(AeC_GRIDMmax1_2結果)
