@@ -184,4 +184,18 @@ Public Class FileJobsTest
         Assert.AreEqual("", GetSetting(IO.ThisApp, IO.ThisKey, "RecentFile1", ""))
         Assert.IsFalse(Frm.MenuItem_RecentFile02.Available)
     End Sub
+
+    <Test>
+    Public Sub 途中で切れたファイルは開けなくても同じ名前で保存し直せる()
+        Dim F As String = System.IO.Path.Combine(Dir, "切れた.kyo")
+        Syokika() : IO.Write_DFile_Stream(F)
+        Dim L As String() = System.IO.File.ReadAllLines(F, FileIOEncoding())
+        System.IO.File.WriteAllLines(F, L.Take(L.Length \ 2), FileIOEncoding())
+        Dim Shown As New List(Of String)
+        Assert.Catch(Sub() 応答(Function() IO.Open_DFile(1, F), Shown))
+        Syokika() : Kento(0).Name = "保存し直し"
+        Assert.AreEqual(0, IO.Write_DFile_Stream(F))
+        Assert.AreEqual(0, IO.Read_DFile(F))
+        Assert.AreEqual("保存し直し", Kento(0).Name)
+    End Sub
 End Class
