@@ -169,4 +169,27 @@ Public Class ResultsTest
             Assert.AreEqual("q (kN/m2)", f.Label43.Text)                    'Bishop の見出しはそのまま
         End Using
     End Sub
+
+    <Test>
+    Public Sub フレーム計算で仮想固定点法なしならケース切替で継手位置の判定を出す()
+        重力式の結果()
+        Hensu.Jo.KisoPtn = 1 : Hensu.Jo.SijiSw(1) = 0
+        Hensu.Kui.RetuN = 1 : Hensu.Kui.KT_RootSw = 0 : Hensu.FuKekka.MainSw = 0 : Hensu.Kui.KuiPtn2(0) = 0
+        Hensu.Kui.CalPtn = Hensu.CalKeisanType.Haichi : Hensu.Kui.仮想固定点法Sw = 0 : Hensu.Kui.TugiMmax2Sw = 1
+        For Each c As Integer In {0, 2}
+            Kui結果一覧(c).Ou1Num(0) = 1
+            Kui結果一覧(c).Mmax1_21(0).VCal = 12.5
+            Kui結果一覧(c).Mmax1_21(0).VKyo = If(c = 0, 8.25, 14.75)
+            Kui結果一覧(c).Mmax1_21(0).Hnt = If(c = 0, 1, 0)
+        Next
+        Using f As New frm結果表示統一版
+            f.Show()
+            f.TabControl計算結果統一版.SelectedTab = f.TabPage共荷重図
+            f.Button4.PerformClick()
+            Assert.AreEqual("No-3", f.Label149.Text)
+            Assert.AreEqual(1, f.AeC_GRIDMmax1_2結果.RowCount)
+            Assert.AreEqual("14.750", f.AeC_GRIDMmax1_2結果.Rows(0).Cells(3).Value)
+            Assert.AreEqual("OUT", f.AeC_GRIDMmax1_2結果.Rows(0).Cells(4).Value)
+        End Using
+    End Sub
 End Class
