@@ -112,4 +112,28 @@ Public Class ThreeDTest
         Assert.AreEqual({"入力エラー:1"}, shown.ToArray())
         f.Dispose()
     End Sub
+
+    ' OpenTK の行列を GL.GetDouble が返す並び（列優先）の配列にする
+    Private Shared Function GLArray(m As OpenTK.Matrix4d) As Double()
+        Return {m.M11, m.M12, m.M13, m.M14, m.M21, m.M22, m.M23, m.M24, m.M31, m.M32, m.M33, m.M34, m.M41, m.M42, m.M43, m.M44}
+    End Function
+
+    <Test>
+    Public Sub RotationCentreOnTheGroundUnprojectsToItselfAndGivesTheMarkerItsSize()
+        ' 回転中心マーカー（透視投影）: 中心を画面へ射影し、同じ深さで中心と 8 画素右を逆射影した距離が半径
+        Dim f = OpenForm()
+        Dim mv = GLArray(OpenTK.Matrix4d.LookAt(New OpenTK.Vector3d(20, -30, 10), New OpenTK.Vector3d(1, 2, 0), OpenTK.Vector3d.UnitZ))
+        Dim pr = GLArray(OpenTK.Matrix4d.CreatePerspectiveFieldOfView(30 * Math.PI / 180, 1.5, 1, 100))
+        Dim vp = {0, 0, 600, 400}
+        Dim win(2) As Double
+        Assert.AreEqual(1, Run(f, "OpenTK_GluProject", 1.0, 2.0, 0.0, mv, pr, vp, win))      '地面 z=0 上の点
+        Dim p0 As Object() = {win(0), win(1), win(2), mv, pr, vp, 0.0, 0.0, 0.0}
+        Dim p1 As Object() = {win(0) + 8, win(1), win(2), mv, pr, vp, 0.0, 0.0, 0.0}
+        Assert.AreEqual(1, Run(f, "OpenTK_GluUnProject", p0))
+        Assert.AreEqual(1, Run(f, "OpenTK_GluUnProject", p1))
+        Assert.AreEqual({1.0, 2.0, 0.0}, {p0(6), p0(7), p0(8)}.Select(Function(v) Math.Round(CDbl(v), 6)).ToArray())
+        Dim rate = New OpenTK.Vector3d(p1(6) - p0(6), p1(7) - p0(7), p1(8) - p0(8)).Length
+        Assert.Greater(rate, 0.1)
+        f.Dispose()
+    End Sub
 End Class
