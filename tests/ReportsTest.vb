@@ -157,4 +157,51 @@ Public Class ReportsTest
         StringAssert.DoesNotContain("支持力 ", J.Replace("【支持力:", ""))
         StringAssert.DoesNotContain("杭頭部", J)
     End Sub
+
+    ' フレーム計算(仮想固定点法なし)でも継手位置≧1/2Mmax の照査が一覧に載る
+    <Test>
+    Public Sub JointPositionCheckIsListedForTheFrameMethod()
+        PileCases(1)
+        Kui.CalPtn = 1 : Kui.仮想固定点法Sw = 0 : Kui.TugiMmax2Sw = 1 : Kui.KuiPtn2(0) = 1 : Kui.Tugiteiti(0) = 14.0
+        KuiDanmenCal(0, 0, 1).MoSn_1m(0).Mmax1_2KL = 10.0 : KuiDanmenCal(0, 0, 1).MoSn_1m(0).Mmax1_2Hnt = 1
+        PrnKui.PrnKui結果一覧()
+
+        Dim L() As String = Lines("ZKekka.pdt")
+        Dim At As Integer = Array.IndexOf(L, "00  ◇継手位置≧1/2Mmax")
+        Assert.GreaterOrEqual(At, 0)
+        CollectionAssert.IsSubsetOf({"02  14.000(m)", "04  10.000(m)", "03  ≧", "05  OK"}, L.Skip(At).Take(9).ToArray())
+    End Sub
+
+    ' 許容応力度法の杭頭部：状態ごとの σsa は 09、10、11 番に入る
+    <Test>
+    Public Sub AllowableSteelStressOfEachStateGoesToItsTwoDigitField()
+        PileCases(1)
+        KT_Cal.ini()
+        KT_Cal.Zsa(0) = 140.0 : KT_Cal.Zsa(1) = 210.0 : KT_Cal.Zsa(2) = 210.5
+        Prn杭頭部の結合計算.Prn杭頭部()
+
+        Dim L() As String = Lines("Kuitou.pdt")
+        Dim At As Integer = Array.IndexOf(L, "$0  KT_許容値H.PFM")
+        Assert.GreaterOrEqual(At, 0)
+        CollectionAssert.IsSubsetOf({"09  140.00", "10  210.00", "11  210.50"}, L.Skip(At).Take(13).ToArray())
+    End Sub
+
+    ' 深部で 0 に減衰するモーメントでも、補間点を挟む2点が 0 でなければ値は 0 にならない
+    <Test>
+    Public Sub InterpolationBetweenNonzeroSamplesIsNotZeroedByALaterZeroTail()
+        Dim ay As Double
+        Assert.AreEqual(0, Mdlモーメント変位図.jcal_Ragranju(4, {10.0, 11.0, 12.0, 13.0}, {3.0, 1.0, 0.0, 0.0}, 10.5, ay))
+        Assert.AreEqual(1.875, ay, 0.000001)
+    End Sub
+
+    ' 部分係数法(H30)・振動機+鋼管杭：周面抵抗力の式(007E)も H19 と同じく載る
+    <Test>
+    Public Sub ShaftResistanceSheetOfTheVibroHammerPileIsPrintedForMethod2()
+        PileCases(1)
+        Jo.Kento方法 = 2 : Kui.Siji_DasetuPtn = 6
+        PrnKui.Prn支持力()
+
+        Dim L() As String = Lines("GSiji.pdt")
+        Assert.AreEqual("$0  PS式007EK.PFM", L(Array.IndexOf(L, "$M2 杭の周面抵抗力") + 1))
+    End Sub
 End Class
