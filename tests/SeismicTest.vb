@@ -112,4 +112,47 @@ Public Class SeismicTest
         Assert.AreEqual({1.0, 1.0, -1.0, -1.0}, {SindoSansyutu.Notag(0), SindoSansyutu.Notag(1), SindoSansyutu.Notag(2), SindoSansyutu.Notag(3)})
         Hensu.Kyo_PATH = Dir
     End Sub
+
+    ' 底面の硬い重力式(kv=1000000)は固有周期が 0.1s 未満：横軸は 0.01s から始まり、応答値の引出線は左の軸(x=800)まで届く
+    <Test>
+    Public Sub GalLeaderOfAShortPeriodReachesTheLeftAxis()
+        Dim Prog As String = TestContext.CurrentContext.TestDirectory.TrimEnd("/"c, "\"c)
+        Hensu.Kyo_PATH = Prog : ChDir(Prog)
+        Dim Frm As frmMain = WindowsApplication1.My.MyProject.Forms.frmMain
+        Hensu.Syokika()
+        Open_検討ケースFile(0, Prog & "\組合せ.ini")
+        Blk(0).ini() : Blk(0).TJ(0) = 24 : Blk(0).TJ(1) = 24 : Blk(0).GY = -8 : Blk(0).NP = 4 : Blk(0).UseFlg = 1 : BlkNum = 1
+        Blk(0).P(1) = New Drawing.PointF(10, 0) : Blk(0).P(2) = New Drawing.PointF(10, 10) : Blk(0).P(3) = New Drawing.PointF(0, 10)
+        MakeDXY(0)
+        Ds_p(0).Clear() : Ds_p(0).AddRange({New Drawing.PointF(0, 2), New Drawing.PointF(0, -8)})
+        Ds_p(1).Clear() : Ds_p(1).AddRange({New Drawing.PointF(10, 2), New Drawing.PointF(10, -8)})
+        WindowsApplication1.My.MyProject.Forms.frmTab壁体構成.Mk_Dan_xyminmax(0)
+        With Hensu.SindoSansyutu
+            .DD = 10 : .BB = 10 : .nn = 1 : .KhNbai = 1 : .SBaneSw = 0 : .KhSw(0) = 1 : .KhValue(0) = 1000000
+        End With
+        Dim spc As String = Put("spc.dat", "          3", "      0.010     10.000", "      0.100    100.000", "      1.000   1000.000")
+        Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                For Each fm As Form In Application.OpenForms
+                                    If fm.Modal Then fm.Close() : Exit For
+                                Next
+                            End Sub
+        Using F As New frmShindo
+            F.Show()
+            Call_(F, "ReadFile_spc", spc)
+            SindoSansyutu.Cal_Sp = 1                                           '応答スペクトルの算定が済んだところ
+            Call_(F, "Btn_gm01_Click", F, EventArgs.Empty)
+            Assert.Less(SindoSansyutu.mdTs(SindoSansyutu.Cmb_Fpc), 0.1)
+            tm.Start()
+            Call_(F, "Btn_OK_Click", F, EventArgs.Empty)
+            tm.Stop() : tm.Dispose()
+        End Using
+        Hensu.Kyo_PATH = Dir
+
+        Dim Blue() As String = Array.FindAll(System.IO.File.ReadAllLines(Prog & "/ZM_GRAPH.PZK"), Function(z) z.EndsWith(" 0x0000ff"))
+        Assert.AreEqual(2, Blue.Length)
+        Dim p() As String = Blue(1).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.AreEqual(800, CInt(p(3)))
+        Assert.AreEqual(p(2), p(4))
+    End Sub
 End Class
