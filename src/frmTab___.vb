@@ -89,9 +89,11 @@ Partial Public Class frmTab杭条件
         ' This is the only field on the tab that swaps the diagram. The other handlers change just
         ' the help message. Image.FromFile throws if the file is missing and keeps the file open
         ' while the image is in use.
+        Dim oldImg As Image = Me.Pic杭寸法.BackgroundImage
         Dim img As Image = System.Drawing.Image.FromFile(Hensu.Kyo_PATH + "/Material/mng杭縦断方向間隔.png")
         Me.Pic杭寸法.BackgroundImage = img
         Me.Pic杭寸法.BackgroundImageLayout = ImageLayout.Center
+        If oldImg IsNot Nothing AndAlso oldImg IsNot img Then oldImg.Dispose()
     End Sub
 
     ''' <summary>
@@ -99,6 +101,7 @@ Partial Public Class frmTab杭条件
     ''' other than the 1- or 2-column radio falls through to the 3-column picture.
     ''' </summary>
     Private Sub TxtJyudanKankaku_LostFocus(sender As Object, e As System.EventArgs) Handles TxtJyudanKankaku.LostFocus
+        Dim oldImg As Image = Me.Pic杭寸法.BackgroundImage
         If frmMain.Radio1列.Checked = True Then
             Dim img As Image = System.Drawing.Image.FromFile(Hensu.Kyo_PATH + "/Material/mng寸法列1.png")
             Me.Pic杭寸法.BackgroundImage = img
@@ -112,6 +115,7 @@ Partial Public Class frmTab杭条件
             Me.Pic杭寸法.BackgroundImage = img
             Me.Pic杭寸法.BackgroundImageLayout = ImageLayout.Center
         End If
+        If oldImg IsNot Nothing AndAlso oldImg IsNot Me.Pic杭寸法.BackgroundImage Then oldImg.Dispose()
     End Sub
 
     ''' <summary>
