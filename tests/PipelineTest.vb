@@ -164,4 +164,66 @@ Public Class PipelineTest
         Assert.AreEqual(2 * 1.621, Syousa(0, 4).BB, 0.002)                          '2b' = B - 2e、合力位置 1.621
         Assert.AreEqual(264 / (2 * 1.621), Syousa(0, 4).K2, 0.1)                     'q = ΣV / 2b'
     End Sub
+
+    ' 杭頭剛結とヒンジを比べるとき、包絡の 1/β 点(地中部 Mmax)は絶対値の大きいケースのもの
+    <Test>
+    Public Sub 杭頭結合を比較すると包絡の地中部Mmaxは大きい方のケースから()
+        杭式()
+        Kui.杭頭比較Sw = 1
+        Run("計算帳票作成ToolStripMenuItem_Click")
+        With KuiDanmenCal(0, 0, 1)
+            Dim M0 As Double = .MoSn_1m(0).MmaxMo(2), M1 As Double = .MoSn_1m(1).MmaxMo(2)
+            Assert.AreEqual(1, .MoSn_1m(2).MmaxSw(2))
+            Assert.AreEqual(If(Math.Abs(M0) < Math.Abs(M1), M1, M0), .MoSn_1m(2).MmaxMo(2), 0.000001)
+            Assert.AreEqual(.MoSn_1m(2).MmaxDL(2), .MoSn_1m(2).DL(.MoSn_1m(2).MmaxNo(2)), 0.0001)
+        End With
+    End Sub
+
+    ' 上部工用 IYK の法線平行方向：受働土圧は区間の最大値(30)、矢板式では平行方向の波圧を書かない
+    <Test>
+    Public Sub 上部工用IYKの法線平行方向は受働土圧の最大値と書いた荷重の数()
+        杭式()
+        Kui.KExportSw = 1
+        Run("計算帳票作成ToolStripMenuItem_Click")
+        KoYaExport(0).KNo = 0 : KoYaExport(1).KNo = -1
+        Kento(0).P(5) = 1
+        Kyo構造体.PZY(0, 5).ini(2) : Kyo構造体.PZY(0, 5).KN = 2
+        Kyo構造体.PZY(0, 5).LU(0) = -3.0 : Kyo構造体.PZY(0, 5).LS(0) = -5.0 : Kyo構造体.PZY(0, 5).PU(0) = 10.0 : Kyo構造体.PZY(0, 5).PS(0) = 10.0
+        Kyo構造体.PZY(0, 5).LU(1) = -5.0 : Kyo構造体.PZY(0, 5).LS(1) = -8.0 : Kyo構造体.PZY(0, 5).PU(1) = 30.0 : Kyo構造体.PZY(0, 5).PS(1) = 30.0
+        Dim S As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift-JIS")
+        Dim fn As String = System.IO.Path.Combine(Dir, "平行.IYK")
+        Write_IYK_Stream(fn)
+        Dim IYK() As String = System.IO.File.ReadAllLines(fn, S)
+        StringAssert.StartsWith("0,-30,", IYK(Array.LastIndexOf(IYK, "11,受働土圧－常時") + 2))
+
+        Jo.KisoPtn = 2 : Kento(0).P(7) = 1 : Ha(0).Siki = 0
+        Write_IYK_Stream(fn)
+        IYK = System.IO.File.ReadAllLines(fn, S)
+        Dim n As Integer = Array.IndexOf(IYK, "法線平行方向")
+        Assert.AreEqual({"0", "鉛直方向"}, {IYK(n + 3), IYK(n + 4)})
+    End Sub
+
+    ' 杭分布荷重の点がすべて同じ高さなら、その列は荷重なしとして計算が終わる
+    <Test>
+    Public Sub 杭分布荷重の点が同じ高さだけでも計算が終わる()
+        杭式()
+        Kui.CalPtn = Hensu.CalKeisanType.Haichi : Kento(0).P(22) = 1
+        PEtc杭分布(0, 0).NP = 2
+        PEtc杭分布(0, 0).L(0) = -5.0 : PEtc杭分布(0, 0).L(1) = -5.0
+        PEtc杭分布(0, 0).P(0) = 10.0 : PEtc杭分布(0, 0).P(1) = 20.0
+        Assert.AreEqual("計算結果", Run("計算帳票作成ToolStripMenuItem_Click")(0))
+        Assert.AreEqual(0, Kyo構造体.PZY_for_MSVR(0, 0).KN)
+    End Sub
+
+    ' 道示H29(中掘り)の支持力では杭頭部の A_MSVResult の周面欄に周面 Rf が出る(先端 Rp との和ではない)
+    <Test>
+    Public Sub 道示H29の支持力で杭頭部の計算ファイルの周面欄は周面Rf()
+        杭式()
+        Jo.Kento方法 = 2 : Jo.SijiSw(1) = 1 : Kui.Siji_DasetuPtn = 5 : Kui.Siji_N1(0) = 30
+        Run("計算帳票作成ToolStripMenuItem_Click")
+        Dim L() As String = System.IO.File.ReadAllLines(System.IO.Path.Combine(Kyo_PATH, "A_MSVResult100.csv"), System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Dim Rf As Double = p_ru_uckm_nkbr(0, 0).ru(6)
+        Assert.Greater(Rf, 0.0)
+        Assert.AreEqual(Format(Rf, "0.000"), L(Array.IndexOf(L, "##H29道路橋示方書諸元##") + 2).Split(","c)(5))
+    End Sub
 End Class
