@@ -20,6 +20,7 @@ Partial Module IO
         Dim FileNumber As Integer
         FileNumber = FreeFile()
         FileOpen(FileNumber, DataFileName, OpenMode.Input)
+        Try
         Dim Bunseki2 As Integer
         ' If neither marker appears, 0 is returned and the arrays are left as they were.
         Do Until EOF(FileNumber) 'End Ofファイルまで 
@@ -74,6 +75,10 @@ Partial Module IO
                 Next
             End If
         Loop
+        Catch
+            FileClose(FileNumber)
+            Throw
+        End Try
         FileClose(FileNumber)
 
         If Err_mojiretu <> "" Then

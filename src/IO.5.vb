@@ -77,6 +77,7 @@ Partial Module IO
         m = FreeFile()
 
         FileOpen(m, DataFileName, OpenMode.Input)
+        Try
 
         ' Skips the header text line. The version number follows it, and data newer than this
         ' system is rejected.
@@ -103,6 +104,10 @@ Partial Module IO
                 Next
             Next
         Next
+        Catch
+            FileClose(m)
+            Throw
+        End Try
 
         FileClose(m)
 

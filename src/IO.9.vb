@@ -85,6 +85,7 @@ Partial Module IO
 
         x = FreeFile()
         FileOpen(x, DataFileName, OpenMode.Input)
+        Try
 
         ' Sections are found by an exact whole-line match on their header. Any other line is
         ' skipped one line at a time, so sections can come in any order. Inside a section, Input
@@ -977,6 +978,10 @@ Partial Module IO
 
             End Select
         Loop
+        Catch
+            FileClose(x)
+            Throw
+        End Try
 
         FileClose(x)
 

@@ -23,12 +23,17 @@ Public Class frm部分係数H19杭
 
         Dim m As Integer = FreeFile()
         FileOpen(m, frmMain.OpenFileDialog1.FileName, OpenMode.Input)
+        Try
         LineInput(m)
         For i = 0 To Wrk.GetLength(0) - 1
             For j = 0 To 2
                 Input(m, Wrk(i, j))
             Next
         Next
+        Catch
+            FileClose(m)
+            Throw
+        End Try
         FileClose(m)
         Set_Grid_係数(Grid部分係数, Wrk)
     End Sub
