@@ -855,8 +855,8 @@ NXTKno:
             Next
         End If
 
-        Dim CultureIdx As Integer
-        CultureIdx = 0
+        Dim WKetugo As Integer
+        WKetugo = 0
 
         Dim KuStr(1) As String
         KuStr(0) = "腐食前"
@@ -948,18 +948,18 @@ NXTKno:
                             PrintLine(FNumPdt, "02  " & Format(Pc_, "0.000"))
                             PrintLine(FNumPdt, "03  " & Format(Mmaxm, "0.000000"))
                             PrintLine(FNumPdt, "04  " & Format(Mmaxlm, "0.000"))
-                            N_.MoSn_1m(CultureIdx).MmaxSw(0) = 1
+                            N_.MoSn_1m(WKetugo).MmaxSw(0) = 1
                             ' Mmaxm is a depth below the ground, so the Mmax level is the ground
                             ' level minus it. Example: ground 3.000 and Mmaxm 1.250 give 1.750.
-                            N_.MoSn_1m(CultureIdx).MmaxDL(0) = N_.地表面DL - Mmaxm
-                            N_.MoSn_1m(CultureIdx).MmaxMo(0) = Mmaxlm
+                            N_.MoSn_1m(WKetugo).MmaxDL(0) = N_.地表面DL - Mmaxm
+                            N_.MoSn_1m(WKetugo).MmaxMo(0) = Mmaxlm
 
                             ' Slot 1 is switched off and slot 2 mirrors slot 0. Only slot 0 is
                             ' inserted into the moment table and pointed at below.
-                            N_.MoSn_1m(CultureIdx).MmaxSw(1) = 0
-                            N_.MoSn_1m(CultureIdx).MmaxSw(2) = N_.MoSn_1m(CultureIdx).MmaxSw(0)
-                            N_.MoSn_1m(CultureIdx).MmaxDL(2) = N_.MoSn_1m(CultureIdx).MmaxDL(0)
-                            N_.MoSn_1m(CultureIdx).MmaxMo(2) = N_.MoSn_1m(CultureIdx).MmaxMo(0)
+                            N_.MoSn_1m(WKetugo).MmaxSw(1) = 0
+                            N_.MoSn_1m(WKetugo).MmaxSw(2) = N_.MoSn_1m(WKetugo).MmaxSw(0)
+                            N_.MoSn_1m(WKetugo).MmaxDL(2) = N_.MoSn_1m(WKetugo).MmaxDL(0)
+                            N_.MoSn_1m(WKetugo).MmaxMo(2) = N_.MoSn_1m(WKetugo).MmaxMo(0)
 
                             ' Edits to N_ reach KuiDanmenCal only through this Copy. The next loop
                             ' re-reads the after-corrosion entry and relies on the Mmax level and
@@ -1150,15 +1150,15 @@ NXTKno:
                         Dim hh_ As Integer
                         For hh_ = 0 To 2
                             If hh_ = 0 Then
-                                If N_.MoSn_1m(CultureIdx).MmaxSw(hh_) = 1 Then
+                                If N_.MoSn_1m(WKetugo).MmaxSw(hh_) = 1 Then
                                     AR = 0
                                     For JiPt2 As Integer = 0 To N - 1
-                                        If Math.Abs(N_.MoSn_1m(CultureIdx).MmaxDL(hh_) - DL(JiPt2)) < 0.0001 Then
+                                        If Math.Abs(N_.MoSn_1m(WKetugo).MmaxDL(hh_) - DL(JiPt2)) < 0.0001 Then
                                             AR = 1
                                             ar1 = JiPt2
                                             Exit For
                                         End If
-                                        If N_.MoSn_1m(CultureIdx).MmaxDL(hh_) > DL(JiPt2) Then
+                                        If N_.MoSn_1m(WKetugo).MmaxDL(hh_) > DL(JiPt2) Then
                                             ar1 = JiPt2
                                             Exit For
                                         End If
@@ -1170,7 +1170,7 @@ NXTKno:
                                             DL(JiPt_) = DL(JiPt_ - 1)
                                             KL(JiPt_) = KL(JiPt_ - 1)
                                         Next
-                                        DL(ar1) = N_.MoSn_1m(CultureIdx).MmaxDL(hh_)
+                                        DL(ar1) = N_.MoSn_1m(WKetugo).MmaxDL(hh_)
                                         KL(ar1) = Marume.funMarume(Math.Abs(DL(ar1) - DL(0)) / Math.Cos(Radians(Kui.fnlKeisyakaku(R))), 0.001, 0)
                                     End If
                                 End If
@@ -1184,24 +1184,24 @@ NXTKno:
                         Dim JiPt3 As Integer
                         For JiPt3 = 0 To N - 1
                             If Math.Abs(N_.地表面DL - DL(JiPt3)) < 0.0001 Then
-                                N_.MoSn_1m(CultureIdx).GNo = JiPt3
+                                N_.MoSn_1m(WKetugo).GNo = JiPt3
                             End If
                             If Math.Abs(jl_ - DL(JiPt3)) < 0.0001 Then
-                                N_.MoSn_1m(CultureIdx).PNo = JiPt3
+                                N_.MoSn_1m(WKetugo).PNo = JiPt3
                             End If
                             If Math.Abs(TeimenLv - DL(JiPt3)) < 0.0001 Then
-                                N_.MoSn_1m(CultureIdx).SNo = JiPt3
+                                N_.MoSn_1m(WKetugo).SNo = JiPt3
                             End If
                             '継手位置にポインタを設定
                             If (N_.継手位置DL < 999.0) AndAlso (Math.Abs(N_.継手位置DL - DL(JiPt3)) < 0.0001) Then
-                                N_.MoSn_1m(CultureIdx).TNo = JiPt3
+                                N_.MoSn_1m(WKetugo).TNo = JiPt3
                             End If
 
                             For hh_ = 0 To 2
                                 If hh_ = 0 Then
-                                    If N_.MoSn_1m(CultureIdx).MmaxSw(hh_) = 1 Then
-                                        If Math.Abs(N_.MoSn_1m(CultureIdx).MmaxDL(hh_) - DL(JiPt3)) < 0.0001 Then
-                                            N_.MoSn_1m(CultureIdx).MmaxNo(hh_) = JiPt3
+                                    If N_.MoSn_1m(WKetugo).MmaxSw(hh_) = 1 Then
+                                        If Math.Abs(N_.MoSn_1m(WKetugo).MmaxDL(hh_) - DL(JiPt3)) < 0.0001 Then
+                                            N_.MoSn_1m(WKetugo).MmaxNo(hh_) = JiPt3
                                         End If
                                     End If
                                 End If
@@ -1209,8 +1209,8 @@ NXTKno:
                         Next JiPt3
                         ' MmaxNo(0) is valid because the Mmax level was inserted above whenever
                         ' MmaxSw(0) = 1, and the first loop always sets it to 1.
-                        N_.MoSn_1m(CultureIdx).MmaxKL(0) = KL(N_.MoSn_1m(CultureIdx).MmaxNo(0))
-                        N_.MoSn_1m(CultureIdx).MmaxKL(2) = N_.MoSn_1m(CultureIdx).MmaxKL(0)
+                        N_.MoSn_1m(WKetugo).MmaxKL(0) = KL(N_.MoSn_1m(WKetugo).MmaxNo(0))
+                        N_.MoSn_1m(WKetugo).MmaxKL(2) = N_.MoSn_1m(WKetugo).MmaxKL(0)
                         Dim FNo_kari As Integer
                         ' Segments are tried in ascending order and a later match overwrites an
                         ' earlier one. Each point therefore gets the last segment whose Length is
@@ -1229,34 +1229,34 @@ NXTKno:
                         ' ground pass a zero or negative distance (KL − KL(GNo)) to Cal_Mx地上.
                         ' Points below it pass a positive distance to Cal_Mx地中.
                         For JiPt3 = 0 To N - 1
-                            If JiPt3 = N_.MoSn_1m(CultureIdx).MmaxNo(0) Then
-                                Mo_dummy(JiPt3) = N_.MoSn_1m(CultureIdx).MmaxMo(0)
-                            ElseIf JiPt3 <= N_.MoSn_1m(CultureIdx).GNo Then
+                            If JiPt3 = N_.MoSn_1m(WKetugo).MmaxNo(0) Then
+                                Mo_dummy(JiPt3) = N_.MoSn_1m(WKetugo).MmaxMo(0)
+                            ElseIf JiPt3 <= N_.MoSn_1m(WKetugo).GNo Then
                                 ' Above the ground the distance is zero or negative, measured
                                 ' upward from the ground point.
-                                Mo_dummy(JiPt3) = チャン計算from鋼管式C__.Cal_Mx地上(KL(JiPt3) - KL(N_.MoSn_1m(CultureIdx).GNo), H_, Pc_)
+                                Mo_dummy(JiPt3) = チャン計算from鋼管式C__.Cal_Mx地上(KL(JiPt3) - KL(N_.MoSn_1m(WKetugo).GNo), H_, Pc_)
                             Else
-                                Mo_dummy(JiPt3) = チャン計算from鋼管式C__.Cal_Mx地中(KL(JiPt3) - KL(N_.MoSn_1m(CultureIdx).GNo), Bkc_, H_, Pc_)
+                                Mo_dummy(JiPt3) = チャン計算from鋼管式C__.Cal_Mx地中(KL(JiPt3) - KL(N_.MoSn_1m(WKetugo).GNo), Bkc_, H_, Pc_)
                             End If
                         Next
 
                         ' These fields carry the table to the moment drawing and to the stress
                         ' loop below.
-                        N_.MoSn_1m(CultureIdx).FCnt = Cnt
-                        N_.MoSn_1m(CultureIdx).N = N
+                        N_.MoSn_1m(WKetugo).FCnt = Cnt
+                        N_.MoSn_1m(WKetugo).N = N
                         For JiPt3 = 0 To N - 1
-                            N_.MoSn_1m(CultureIdx).FNo(JiPt3) = bubun(JiPt3)
-                            N_.MoSn_1m(CultureIdx).Mo(JiPt3) = Mo_dummy(JiPt3)
-                            N_.MoSn_1m(CultureIdx).KL(JiPt3) = KL(JiPt3)
-                            N_.MoSn_1m(CultureIdx).DL(JiPt3) = DL(JiPt3)
-                            N_.MoSn_1m(CultureIdx).XX(JiPt3) = 0
+                            N_.MoSn_1m(WKetugo).FNo(JiPt3) = bubun(JiPt3)
+                            N_.MoSn_1m(WKetugo).Mo(JiPt3) = Mo_dummy(JiPt3)
+                            N_.MoSn_1m(WKetugo).KL(JiPt3) = KL(JiPt3)
+                            N_.MoSn_1m(WKetugo).DL(JiPt3) = DL(JiPt3)
+                            N_.MoSn_1m(WKetugo).XX(JiPt3) = 0
                         Next
                         ' A joint level of 999 or more means there is no joint. TugiFNo is then
                         ' −1, and the segment count below stays at FCnt.
                         If (N_.継手位置DL < 999.0) Then
-                            N_.MoSn_1m(CultureIdx).TugiFNo = N_.MoSn_1m(CultureIdx).FNo(N_.MoSn_1m(CultureIdx).TNo)
+                            N_.MoSn_1m(WKetugo).TugiFNo = N_.MoSn_1m(WKetugo).FNo(N_.MoSn_1m(WKetugo).TNo)
                         Else
-                            N_.MoSn_1m(CultureIdx).TugiFNo = -1
+                            N_.MoSn_1m(WKetugo).TugiFNo = -1
                         End If
 
                         ' The moment drawing called below reads this row's table from
@@ -1278,7 +1278,7 @@ NXTKno:
                             PrintLine(FNumPdt, "02  " & Format(Mo_dummy(JiPt4), "0.000"))                     'Mo
                             ' Several labels can fall on the same point, for example the top and
                             ' the H level. Each prints its own "03" line.
-                            If N_.継手位置DL < 999.0 AndAlso JiPt4 = N_.MoSn_1m(CultureIdx).TNo Then
+                            If N_.継手位置DL < 999.0 AndAlso JiPt4 = N_.MoSn_1m(WKetugo).TNo Then
                                 PrintLine(FNumPdt, "03  " & "継手位置")
                             End If
                             If JiPt4 = 0 Then
@@ -1287,16 +1287,16 @@ NXTKno:
                             If JiPt4 = N - 1 Then
                                 PrintLine(FNumPdt, "03  " & "杭先端")
                             End If
-                            If JiPt4 = N_.MoSn_1m(CultureIdx).SNo Then
+                            If JiPt4 = N_.MoSn_1m(WKetugo).SNo Then
                                 PrintLine(FNumPdt, "03  " & "設置高")
                             End If
-                            If JiPt4 = N_.MoSn_1m(CultureIdx).GNo Then
+                            If JiPt4 = N_.MoSn_1m(WKetugo).GNo Then
                                 PrintLine(FNumPdt, "03  " & "地表面")
                             End If
-                            If JiPt4 = N_.MoSn_1m(CultureIdx).PNo Then
+                            If JiPt4 = N_.MoSn_1m(WKetugo).PNo Then
                                 PrintLine(FNumPdt, "03  " & "H作用位置")
                             End If
-                            If JiPt4 = N_.MoSn_1m(CultureIdx).MmaxNo(0) Then
+                            If JiPt4 = N_.MoSn_1m(WKetugo).MmaxNo(0) Then
                                 PrintLine(FNumPdt, "03  " & "Mmax")
                             End If
                             ' Segment numbers are printed 1-based; bubun holds them 0-based.
@@ -1323,10 +1323,10 @@ NXTKno:
 
                         ' The whole-pile check spans the full table, from DL(0) at the top to the
                         ' last point at the tip, and uses the magnitude of the overall Mmax.
-                        N_.ORyokuAll.LvUp = N_.MoSn_1m(CultureIdx).DL(0)
-                        N_.ORyokuAll.LvDn = N_.MoSn_1m(CultureIdx).DL(N_.MoSn_1m(CultureIdx).N - 1)
+                        N_.ORyokuAll.LvUp = N_.MoSn_1m(WKetugo).DL(0)
+                        N_.ORyokuAll.LvDn = N_.MoSn_1m(WKetugo).DL(N_.MoSn_1m(WKetugo).N - 1)
                         N_.ORyokuAll.jik1 = Kento(KNo).KuiV(Rno)
-                        N_.ORyokuAll.MmaxAL1 = Math.Abs(N_.MoSn_1m(CultureIdx).MmaxMo(0))
+                        N_.ORyokuAll.MmaxAL1 = Math.Abs(N_.MoSn_1m(WKetugo).MmaxMo(0))
                         If Kui.ZakutuPtn = 0 Then
                             N_.ORyokuAll.zktl = Marume.funMarume(N_.sh, 0.001, 0)
                         Else
@@ -1386,34 +1386,34 @@ NXTKno:
                         ' or lower. In that case only the segments above the joint segment are
                         ' checked. Example: FCnt 3 with the joint in segment 2 gives ORyoku1Num 2,
                         ' so segments 0 and 1 are checked. TugiFNo 0 and −1 both keep FCnt.
-                        N_.ORyoku1Num = N_.MoSn_1m(CultureIdx).FCnt
-                        If N_.MoSn_1m(CultureIdx).TugiFNo > 0 Then
-                            N_.ORyoku1Num = N_.MoSn_1m(CultureIdx).TugiFNo
+                        N_.ORyoku1Num = N_.MoSn_1m(WKetugo).FCnt
+                        If N_.MoSn_1m(WKetugo).TugiFNo > 0 Then
+                            N_.ORyoku1Num = N_.MoSn_1m(WKetugo).TugiFNo
                         End If
 
 
                         Dim u2 As Integer
                         For u2 = 0 To N_.ORyoku1Num - 1
                             Dim u3 As Integer
-                            For u3 = 0 To N_.MoSn_1m(CultureIdx).N - 1              '危険断面の算定
+                            For u3 = 0 To N_.MoSn_1m(WKetugo).N - 1              '危険断面の算定
                                 ' LvUp is the first table point of segment u2. LvDn is the first
                                 ' point of segment u2 + 1, so the boundary point is shared with
                                 ' the next segment. For the last segment, LvDn is the last table
                                 ' point, which is the tip.
-                                If N_.MoSn_1m(CultureIdx).FNo(u3) = u2 Then
-                                    N_.ORyoku1(u2).LvUp = N_.MoSn_1m(CultureIdx).DL(u3)
+                                If N_.MoSn_1m(WKetugo).FNo(u3) = u2 Then
+                                    N_.ORyoku1(u2).LvUp = N_.MoSn_1m(WKetugo).DL(u3)
                                     Exit For
                                 End If
                             Next u3
 
-                            For u3 = 0 To N_.MoSn_1m(CultureIdx).N - 1
+                            For u3 = 0 To N_.MoSn_1m(WKetugo).N - 1
                                 ' The first point of the next segment closes this one. When there
                                 ' is none, the loop falls through to the last point.
-                                If N_.MoSn_1m(CultureIdx).FNo(u3) = u2 + 1 Then  '1個先を取得
-                                    N_.ORyoku1(u2).LvDn = N_.MoSn_1m(CultureIdx).DL(u3)
+                                If N_.MoSn_1m(WKetugo).FNo(u3) = u2 + 1 Then  '1個先を取得
+                                    N_.ORyoku1(u2).LvDn = N_.MoSn_1m(WKetugo).DL(u3)
                                     Exit For
-                                ElseIf u3 = N_.MoSn_1m(CultureIdx).N - 1 Then
-                                    N_.ORyoku1(u2).LvDn = N_.MoSn_1m(CultureIdx).DL(u3)
+                                ElseIf u3 = N_.MoSn_1m(WKetugo).N - 1 Then
+                                    N_.ORyoku1(u2).LvDn = N_.MoSn_1m(WKetugo).DL(u3)
                                 End If
                             Next u3
 
@@ -1422,14 +1422,14 @@ NXTKno:
                             M = 0
 
                             '区間内の最大曲げモーメントを算定
-                            For u3 = 0 To N_.MoSn_1m(CultureIdx).N - 1
+                            For u3 = 0 To N_.MoSn_1m(WKetugo).N - 1
                                 ' The range includes both ends within 0.0001, so a boundary moment
                                 ' counts for both adjacent segments. MmaxAL1 is only assigned when
                                 ' some point falls in the range; otherwise it keeps the value
                                 ' copied in with N_.
-                                If (N_.MoSn_1m(CultureIdx).DL(u3) <= N_.ORyoku1(u2).LvUp + 0.0001) And (N_.ORyoku1(u2).LvDn - 0.0001 <= N_.MoSn_1m(CultureIdx).DL(u3)) Then
+                                If (N_.MoSn_1m(WKetugo).DL(u3) <= N_.ORyoku1(u2).LvUp + 0.0001) And (N_.ORyoku1(u2).LvDn - 0.0001 <= N_.MoSn_1m(WKetugo).DL(u3)) Then
 
-                                    If M < Math.Abs(N_.MoSn_1m(CultureIdx).Mo(u3)) Then M = Math.Abs(N_.MoSn_1m(CultureIdx).Mo(u3))
+                                    If M < Math.Abs(N_.MoSn_1m(WKetugo).Mo(u3)) Then M = Math.Abs(N_.MoSn_1m(WKetugo).Mo(u3))
 
                                     ' Assigned inside the range test, so it tracks the running
                                     ' maximum up to the last in-range point.
@@ -1503,11 +1503,11 @@ NXTKno:
                         If PrnKui.TugiteUmu1(R) = 1 Then
                             N_.OryokuTugi.jik1 = Kento(KNo).KuiV(Rno)
                             Dim u3 As Integer
-                            For u3 = 0 To N_.MoSn_1m(CultureIdx).N - 1              '危険断面の算定
-                                If u3 = N_.MoSn_1m(CultureIdx).TNo Then
-                                    N_.OryokuTugi.LvUp = N_.MoSn_1m(CultureIdx).DL(u3)
-                                    N_.OryokuTugi.LvDn = N_.MoSn_1m(CultureIdx).DL(u3)
-                                    N_.OryokuTugi.MmaxAL1 = Math.Abs(N_.MoSn_1m(CultureIdx).Mo(u3))
+                            For u3 = 0 To N_.MoSn_1m(WKetugo).N - 1              '危険断面の算定
+                                If u3 = N_.MoSn_1m(WKetugo).TNo Then
+                                    N_.OryokuTugi.LvUp = N_.MoSn_1m(WKetugo).DL(u3)
+                                    N_.OryokuTugi.LvDn = N_.MoSn_1m(WKetugo).DL(u3)
+                                    N_.OryokuTugi.MmaxAL1 = Math.Abs(N_.MoSn_1m(WKetugo).Mo(u3))
                                     Exit For
                                 End If
                             Next u3
@@ -1955,8 +1955,8 @@ NXTKno:
             Next
         End If
 
-        Dim CultureIdx As Integer
-        CultureIdx = 0
+        Dim WKetugo As Integer
+        WKetugo = 0
 
         Dim KuStr(1) As String
         KuStr(0) = "腐食前"
@@ -2043,14 +2043,14 @@ NXTKno:
                             PrintLine(FNumPdt, "02  " & Format(Pc_, "0.000"))
                             PrintLine(FNumPdt, "03  " & Format(Mmaxm, "0.000000"))
                             PrintLine(FNumPdt, "04  " & Format(Mmaxlm, "0.000"))
-                            N_.MoSn_1m(CultureIdx).MmaxSw(0) = 1
-                            N_.MoSn_1m(CultureIdx).MmaxDL(0) = N_.地表面DL - Mmaxm
-                            N_.MoSn_1m(CultureIdx).MmaxMo(0) = Mmaxlm
+                            N_.MoSn_1m(WKetugo).MmaxSw(0) = 1
+                            N_.MoSn_1m(WKetugo).MmaxDL(0) = N_.地表面DL - Mmaxm
+                            N_.MoSn_1m(WKetugo).MmaxMo(0) = Mmaxlm
 
-                            N_.MoSn_1m(CultureIdx).MmaxSw(1) = 0
-                            N_.MoSn_1m(CultureIdx).MmaxSw(2) = N_.MoSn_1m(CultureIdx).MmaxSw(0)
-                            N_.MoSn_1m(CultureIdx).MmaxDL(2) = N_.MoSn_1m(CultureIdx).MmaxDL(0)
-                            N_.MoSn_1m(CultureIdx).MmaxMo(2) = N_.MoSn_1m(CultureIdx).MmaxMo(0)
+                            N_.MoSn_1m(WKetugo).MmaxSw(1) = 0
+                            N_.MoSn_1m(WKetugo).MmaxSw(2) = N_.MoSn_1m(WKetugo).MmaxSw(0)
+                            N_.MoSn_1m(WKetugo).MmaxDL(2) = N_.MoSn_1m(WKetugo).MmaxDL(0)
+                            N_.MoSn_1m(WKetugo).MmaxMo(2) = N_.MoSn_1m(WKetugo).MmaxMo(0)
 
                             KuiDanmenCal(KNo, R, C).Copy(N_)
                         Next
@@ -2202,15 +2202,15 @@ NXTKno:
                         Dim hh_ As Integer
                         For hh_ = 0 To 2
                             If hh_ = 0 Then
-                                If N_.MoSn_1m(CultureIdx).MmaxSw(hh_) = 1 Then
+                                If N_.MoSn_1m(WKetugo).MmaxSw(hh_) = 1 Then
                                     AR = 0
                                     For JiPt2 As Integer = 0 To N - 1
-                                        If Math.Abs(N_.MoSn_1m(CultureIdx).MmaxDL(hh_) - DL(JiPt2)) < 0.0001 Then
+                                        If Math.Abs(N_.MoSn_1m(WKetugo).MmaxDL(hh_) - DL(JiPt2)) < 0.0001 Then
                                             AR = 1
                                             ar1 = JiPt2
                                             Exit For
                                         End If
-                                        If N_.MoSn_1m(CultureIdx).MmaxDL(hh_) > DL(JiPt2) Then
+                                        If N_.MoSn_1m(WKetugo).MmaxDL(hh_) > DL(JiPt2) Then
                                             ar1 = JiPt2
                                             Exit For
                                         End If
@@ -2222,7 +2222,7 @@ NXTKno:
                                             DL(JiPt_) = DL(JiPt_ - 1)
                                             KL(JiPt_) = KL(JiPt_ - 1)
                                         Next
-                                        DL(ar1) = N_.MoSn_1m(CultureIdx).MmaxDL(hh_)
+                                        DL(ar1) = N_.MoSn_1m(WKetugo).MmaxDL(hh_)
                                         KL(ar1) = Marume.funMarume(Math.Abs(DL(ar1) - DL(0)) / Math.Cos(Radians(Kui.fnlKeisyakaku(R))), 0.001, 0)
                                     End If
                                 End If
@@ -2232,31 +2232,31 @@ NXTKno:
                         Dim JiPt3 As Integer
                         For JiPt3 = 0 To N - 1
                             If Math.Abs(N_.地表面DL - DL(JiPt3)) < 0.0001 Then
-                                N_.MoSn_1m(CultureIdx).GNo = JiPt3
+                                N_.MoSn_1m(WKetugo).GNo = JiPt3
                             End If
                             If Math.Abs(jl_ - DL(JiPt3)) < 0.0001 Then
-                                N_.MoSn_1m(CultureIdx).PNo = JiPt3
+                                N_.MoSn_1m(WKetugo).PNo = JiPt3
                             End If
                             If Math.Abs(TeimenLv - DL(JiPt3)) < 0.0001 Then
-                                N_.MoSn_1m(CultureIdx).SNo = JiPt3
+                                N_.MoSn_1m(WKetugo).SNo = JiPt3
                             End If
                             '継手位置にポインタを設定
                             If (N_.継手位置DL < 999.0) AndAlso (Math.Abs(N_.継手位置DL - DL(JiPt3)) < 0.0001) Then
-                                N_.MoSn_1m(CultureIdx).TNo = JiPt3
+                                N_.MoSn_1m(WKetugo).TNo = JiPt3
                             End If
 
                             For hh_ = 0 To 2
                                 If hh_ = 0 Then
-                                    If N_.MoSn_1m(CultureIdx).MmaxSw(hh_) = 1 Then
-                                        If Math.Abs(N_.MoSn_1m(CultureIdx).MmaxDL(hh_) - DL(JiPt3)) < 0.0001 Then
-                                            N_.MoSn_1m(CultureIdx).MmaxNo(hh_) = JiPt3
+                                    If N_.MoSn_1m(WKetugo).MmaxSw(hh_) = 1 Then
+                                        If Math.Abs(N_.MoSn_1m(WKetugo).MmaxDL(hh_) - DL(JiPt3)) < 0.0001 Then
+                                            N_.MoSn_1m(WKetugo).MmaxNo(hh_) = JiPt3
                                         End If
                                     End If
                                 End If
                             Next hh_
                         Next JiPt3
-                        N_.MoSn_1m(CultureIdx).MmaxKL(0) = KL(N_.MoSn_1m(CultureIdx).MmaxNo(0))
-                        N_.MoSn_1m(CultureIdx).MmaxKL(2) = N_.MoSn_1m(CultureIdx).MmaxKL(0)
+                        N_.MoSn_1m(WKetugo).MmaxKL(0) = KL(N_.MoSn_1m(WKetugo).MmaxNo(0))
+                        N_.MoSn_1m(WKetugo).MmaxKL(2) = N_.MoSn_1m(WKetugo).MmaxKL(0)
                         Dim FNo_kari As Integer
                         For FNo_kari = 0 To Cnt - 1
                             For JiPt3 = 0 To N - 1
@@ -2266,28 +2266,28 @@ NXTKno:
                             Next
                         Next
                         For JiPt3 = 0 To N - 1
-                            If JiPt3 = N_.MoSn_1m(CultureIdx).MmaxNo(0) Then
-                                Mo_dummy(JiPt3) = N_.MoSn_1m(CultureIdx).MmaxMo(0)
-                            ElseIf JiPt3 <= N_.MoSn_1m(CultureIdx).GNo Then
-                                Mo_dummy(JiPt3) = チャン計算from鋼管式C__.Cal_Mx地上(KL(JiPt3) - KL(N_.MoSn_1m(CultureIdx).GNo), H_, Pc_)
+                            If JiPt3 = N_.MoSn_1m(WKetugo).MmaxNo(0) Then
+                                Mo_dummy(JiPt3) = N_.MoSn_1m(WKetugo).MmaxMo(0)
+                            ElseIf JiPt3 <= N_.MoSn_1m(WKetugo).GNo Then
+                                Mo_dummy(JiPt3) = チャン計算from鋼管式C__.Cal_Mx地上(KL(JiPt3) - KL(N_.MoSn_1m(WKetugo).GNo), H_, Pc_)
                             Else
-                                Mo_dummy(JiPt3) = チャン計算from鋼管式C__.Cal_Mx地中(KL(JiPt3) - KL(N_.MoSn_1m(CultureIdx).GNo), Bkc_, H_, Pc_)
+                                Mo_dummy(JiPt3) = チャン計算from鋼管式C__.Cal_Mx地中(KL(JiPt3) - KL(N_.MoSn_1m(WKetugo).GNo), Bkc_, H_, Pc_)
                             End If
                         Next
 
-                        N_.MoSn_1m(CultureIdx).FCnt = Cnt
-                        N_.MoSn_1m(CultureIdx).N = N
+                        N_.MoSn_1m(WKetugo).FCnt = Cnt
+                        N_.MoSn_1m(WKetugo).N = N
                         For JiPt3 = 0 To N - 1
-                            N_.MoSn_1m(CultureIdx).FNo(JiPt3) = bubun(JiPt3)
-                            N_.MoSn_1m(CultureIdx).Mo(JiPt3) = Mo_dummy(JiPt3)
-                            N_.MoSn_1m(CultureIdx).KL(JiPt3) = KL(JiPt3)
-                            N_.MoSn_1m(CultureIdx).DL(JiPt3) = DL(JiPt3)
-                            N_.MoSn_1m(CultureIdx).XX(JiPt3) = 0
+                            N_.MoSn_1m(WKetugo).FNo(JiPt3) = bubun(JiPt3)
+                            N_.MoSn_1m(WKetugo).Mo(JiPt3) = Mo_dummy(JiPt3)
+                            N_.MoSn_1m(WKetugo).KL(JiPt3) = KL(JiPt3)
+                            N_.MoSn_1m(WKetugo).DL(JiPt3) = DL(JiPt3)
+                            N_.MoSn_1m(WKetugo).XX(JiPt3) = 0
                         Next
                         If (N_.継手位置DL < 999.0) Then
-                            N_.MoSn_1m(CultureIdx).TugiFNo = N_.MoSn_1m(CultureIdx).FNo(N_.MoSn_1m(CultureIdx).TNo)
+                            N_.MoSn_1m(WKetugo).TugiFNo = N_.MoSn_1m(WKetugo).FNo(N_.MoSn_1m(WKetugo).TNo)
                         Else
-                            N_.MoSn_1m(CultureIdx).TugiFNo = -1
+                            N_.MoSn_1m(WKetugo).TugiFNo = -1
                         End If
 
                         KuiDanmenCal(KNo, R, Cno_).Copy(N_)
@@ -2303,7 +2303,7 @@ NXTKno:
                             PrintLine(FNumPdt, "00  " & Format(DL(JiPt4), "0.000"))                           'DL
                             PrintLine(FNumPdt, "01  " & Format(KL(JiPt4), "0.000"))                           'KL
                             PrintLine(FNumPdt, "02  " & Format(Mo_dummy(JiPt4), "0.000"))                     'Mo
-                            If N_.継手位置DL < 999.0 AndAlso JiPt4 = N_.MoSn_1m(CultureIdx).TNo Then
+                            If N_.継手位置DL < 999.0 AndAlso JiPt4 = N_.MoSn_1m(WKetugo).TNo Then
                                 PrintLine(FNumPdt, "03  " & "継手位置")
                             End If
                             If JiPt4 = 0 Then
@@ -2312,16 +2312,16 @@ NXTKno:
                             If JiPt4 = N - 1 Then
                                 PrintLine(FNumPdt, "03  " & "杭先端")
                             End If
-                            If JiPt4 = N_.MoSn_1m(CultureIdx).SNo Then
+                            If JiPt4 = N_.MoSn_1m(WKetugo).SNo Then
                                 PrintLine(FNumPdt, "03  " & "設置高")
                             End If
-                            If JiPt4 = N_.MoSn_1m(CultureIdx).GNo Then
+                            If JiPt4 = N_.MoSn_1m(WKetugo).GNo Then
                                 PrintLine(FNumPdt, "03  " & "地表面")
                             End If
-                            If JiPt4 = N_.MoSn_1m(CultureIdx).PNo Then
+                            If JiPt4 = N_.MoSn_1m(WKetugo).PNo Then
                                 PrintLine(FNumPdt, "03  " & "H作用位置")
                             End If
-                            If JiPt4 = N_.MoSn_1m(CultureIdx).MmaxNo(0) Then
+                            If JiPt4 = N_.MoSn_1m(WKetugo).MmaxNo(0) Then
                                 PrintLine(FNumPdt, "03  " & "Mmax")
                             End If
                             PrintLine(FNumPdt, "04  " & Format(bubun(JiPt4) + 1, "0"))
@@ -2341,10 +2341,10 @@ NXTKno:
                         N_.ini(KuiDanmenCal(KNo, R, Cno__).SouN)
                         N_.Copy(KuiDanmenCal(KNo, R, Cno__)) 'データコピー
 
-                        N_.ORyokuAll.LvUp = N_.MoSn_1m(CultureIdx).DL(0)
-                        N_.ORyokuAll.LvDn = N_.MoSn_1m(CultureIdx).DL(N_.MoSn_1m(CultureIdx).N - 1)
+                        N_.ORyokuAll.LvUp = N_.MoSn_1m(WKetugo).DL(0)
+                        N_.ORyokuAll.LvDn = N_.MoSn_1m(WKetugo).DL(N_.MoSn_1m(WKetugo).N - 1)
                         N_.ORyokuAll.jik1 = Kento(KNo).KuiV(Rno)
-                        N_.ORyokuAll.MmaxAL1 = Math.Abs(N_.MoSn_1m(CultureIdx).MmaxMo(0))
+                        N_.ORyokuAll.MmaxAL1 = Math.Abs(N_.MoSn_1m(WKetugo).MmaxMo(0))
                         If Kui.ZakutuPtn = 0 Then
                             N_.ORyokuAll.zktl = Marume.funMarume(N_.sh, 0.001, 0)
                         Else
@@ -2385,28 +2385,28 @@ NXTKno:
 
                         ' Same segment-count rule as the pile version: only segments above the
                         ' joint segment when TugiFNo > 0.
-                        N_.ORyoku1Num = N_.MoSn_1m(CultureIdx).FCnt
-                        If N_.MoSn_1m(CultureIdx).TugiFNo > 0 Then
-                            N_.ORyoku1Num = N_.MoSn_1m(CultureIdx).TugiFNo
+                        N_.ORyoku1Num = N_.MoSn_1m(WKetugo).FCnt
+                        If N_.MoSn_1m(WKetugo).TugiFNo > 0 Then
+                            N_.ORyoku1Num = N_.MoSn_1m(WKetugo).TugiFNo
                         End If
 
 
                         Dim u2 As Integer
                         For u2 = 0 To N_.ORyoku1Num - 1
                             Dim u3 As Integer
-                            For u3 = 0 To N_.MoSn_1m(CultureIdx).N - 1              '危険断面の算定
-                                If N_.MoSn_1m(CultureIdx).FNo(u3) = u2 Then
-                                    N_.ORyoku1(u2).LvUp = N_.MoSn_1m(CultureIdx).DL(u3)
+                            For u3 = 0 To N_.MoSn_1m(WKetugo).N - 1              '危険断面の算定
+                                If N_.MoSn_1m(WKetugo).FNo(u3) = u2 Then
+                                    N_.ORyoku1(u2).LvUp = N_.MoSn_1m(WKetugo).DL(u3)
                                     Exit For
                                 End If
                             Next u3
 
-                            For u3 = 0 To N_.MoSn_1m(CultureIdx).N - 1
-                                If N_.MoSn_1m(CultureIdx).FNo(u3) = u2 + 1 Then  '1個先を取得
-                                    N_.ORyoku1(u2).LvDn = N_.MoSn_1m(CultureIdx).DL(u3)
+                            For u3 = 0 To N_.MoSn_1m(WKetugo).N - 1
+                                If N_.MoSn_1m(WKetugo).FNo(u3) = u2 + 1 Then  '1個先を取得
+                                    N_.ORyoku1(u2).LvDn = N_.MoSn_1m(WKetugo).DL(u3)
                                     Exit For
-                                ElseIf u3 = N_.MoSn_1m(CultureIdx).N - 1 Then
-                                    N_.ORyoku1(u2).LvDn = N_.MoSn_1m(CultureIdx).DL(u3)
+                                ElseIf u3 = N_.MoSn_1m(WKetugo).N - 1 Then
+                                    N_.ORyoku1(u2).LvDn = N_.MoSn_1m(WKetugo).DL(u3)
                                 End If
                             Next u3
 
@@ -2415,10 +2415,10 @@ NXTKno:
                             M = 0
 
                             '区間内の最大曲げモーメントを算定
-                            For u3 = 0 To N_.MoSn_1m(CultureIdx).N - 1
-                                If (N_.MoSn_1m(CultureIdx).DL(u3) <= N_.ORyoku1(u2).LvUp + 0.0001) And (N_.ORyoku1(u2).LvDn - 0.0001 <= N_.MoSn_1m(CultureIdx).DL(u3)) Then
+                            For u3 = 0 To N_.MoSn_1m(WKetugo).N - 1
+                                If (N_.MoSn_1m(WKetugo).DL(u3) <= N_.ORyoku1(u2).LvUp + 0.0001) And (N_.ORyoku1(u2).LvDn - 0.0001 <= N_.MoSn_1m(WKetugo).DL(u3)) Then
 
-                                    If M < Math.Abs(N_.MoSn_1m(CultureIdx).Mo(u3)) Then M = Math.Abs(N_.MoSn_1m(CultureIdx).Mo(u3))
+                                    If M < Math.Abs(N_.MoSn_1m(WKetugo).Mo(u3)) Then M = Math.Abs(N_.MoSn_1m(WKetugo).Mo(u3))
 
                                     N_.ORyoku1(u2).MmaxAL1 = M
 
