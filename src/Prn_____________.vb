@@ -2553,19 +2553,19 @@ Module Prn杭頭部の結合計算
         ' Ta is interpolated linearly over Fck 18, 24, 30 and 40, giving 0.8, 0.9, 1.0 and 1.1,
         ' with no increase for the state. Fck = 27 gives 0.9 + (3/6) × 0.1 = 0.95. Outside 18 to
         ' 40, Ta stays 0.
-        Dim Tags(4 - 1) As Double
+        Dim Tas(4 - 1) As Double
         Fcks(0) = 18 : Fcks(1) = 24 : Fcks(2) = 30 : Fcks(3) = 40
-        Tags(0) = 0.8 : Tags(1) = 0.9 : Tags(2) = 1.0 : Tags(3) = 1.1
+        Tas(0) = 0.8 : Tas(1) = 0.9 : Tas(2) = 1.0 : Tas(3) = 1.1
         Ta = 0
         If Fck >= Fcks(0) Then
             If Fck < Fcks(1) Then
-                Ta = Tags(0) + ((Fck - Fcks(0)) / (Fcks(1) - Fcks(0))) * (Tags(1) - Tags(0))
+                Ta = Tas(0) + ((Fck - Fcks(0)) / (Fcks(1) - Fcks(0))) * (Tas(1) - Tas(0))
             ElseIf Fck < Fcks(2) Then
-                Ta = Tags(1) + ((Fck - Fcks(1)) / (Fcks(2) - Fcks(1))) * (Tags(2) - Tags(1))
+                Ta = Tas(1) + ((Fck - Fcks(1)) / (Fcks(2) - Fcks(1))) * (Tas(2) - Tas(1))
             ElseIf Fck < Fcks(3) Then
-                Ta = Tags(2) + ((Fck - Fcks(2)) / (Fcks(3) - Fcks(2))) * (Tags(3) - Tags(2))
+                Ta = Tas(2) + ((Fck - Fcks(2)) / (Fcks(3) - Fcks(2))) * (Tas(3) - Tas(2))
             ElseIf Fck = Fcks(3) Then
-                Ta = Tags(3)
+                Ta = Tas(3)
             End If
         End If
 
