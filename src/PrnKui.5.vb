@@ -6,7 +6,7 @@ Partial Module PrnKui
     ''' </summary>
     Public Function Prn支持力() As Integer
         '支持力の検討
-        Dim Link() As String = {"常時", "地震時", "異常時"}
+        Dim JouStr() As String = {"常時", "地震時", "異常時"}
         ' There is one label per pile column and six slots. Kui.RetuN above 6 would index past
         ' this array and past KuiKind in the check table.
         Dim KuidanNo(5) As String
@@ -334,9 +334,9 @@ Partial Module PrnKui
         S = "---"
         Dim Ikenti_Kui As Integer = 0
         Do
-            ' Get_Jou maps the case index to a data row. A negative result means the case is
-            ' absent and nothing is printed for it. From here on the row I, not the case index, is
-            ' the first index of p_ru_uckm_nkbr.
+            ' Get_Jou maps the state index to the first active case of that state. A negative
+            ' result means no case has it, and nothing is printed for it. From here on the case I,
+            ' not the state index, is the first index of p_ru_uckm_nkbr.
             I = KyoComFunc.Get_Jou(Ikenti_Kui)
             If I >= 0 Then
                 ' The first printed case uses the $0 form because the $1 form was already written
@@ -347,9 +347,9 @@ Partial Module PrnKui
                 Else
                     PrintLine(FileNo, "$1  L1.pfm")
                 End If
-                ' The label is looked up by case index, so Link must keep the 0 to 2 order that
+                ' The label is looked up by state index, so JouStr must keep the 0 to 2 order that
                 ' Get_Jou and the loop bound use.
-                PrintLine(FileNo, "00  " & Link(Ikenti_Kui))
+                PrintLine(FileNo, "00  " & JouStr(Ikenti_Kui))
                 ' KuidanNo and the second index of p_ru_uckm_nkbr share this 0-based column index.
                 For K = 0 To Kui.RetuN - 1
                     ' The $R line carries a row count for this column's block: five fixed rows,
@@ -976,7 +976,7 @@ Partial Module PrnKui
                     End If
                 Next K
             End If
-            ' The loop covers case indices 0, 1 and 2, the three entries of Link.
+            ' The loop covers state indices 0, 1 and 2, the three entries of JouStr.
             Ikenti_Kui += 1
         Loop Until Ikenti_Kui > 2
         ' The weight derivation is printed only when Siji_KuiWInputSw is 0. The check table still
