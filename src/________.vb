@@ -296,7 +296,7 @@ Tuti:
                 i_M += 1
             End If
         Next
-        Dim Hensu As Integer = i_M
+        Dim PntN As Integer = i_M
 
         For h As Integer = 0 To HeFlg
             Ou0 = 0
@@ -337,7 +337,7 @@ Tuti:
                 ' step. When x lands exactly on a node no kk matches, and the segment from the
                 ' previous step is reused.
                 Dim i_no As Integer
-                For kk As Integer = 0 To Hensu - 1 - 1
+                For kk As Integer = 0 To PntN - 1 - 1
                     If a_X(kk) < x And x < a_X(kk + 1) Then
                         i_no = kk
                         Exit For
@@ -346,11 +346,11 @@ Tuti:
 
                 ' The window starts one point before the bracketing segment. At the first segment
                 ' it starts there, and at the last segment two points back, so with 4 points it
-                ' stays within 0 to Hensu - 1. For example, x in segment 4 uses points 3 to 6.
+                ' stays within 0 to PntN - 1. For example, x in segment 4 uses points 3 to 6.
                 Dim idx As Integer
                 If i_no = 0 Then
                     idx = i_no
-                ElseIf i_no = Hensu - 1 - 1 Then
+                ElseIf i_no = PntN - 1 - 1 Then
                     idx = i_no - 2
                 Else
                     idx = i_no - 1
@@ -360,24 +360,24 @@ Tuti:
                 ' to 0.
                 If idx < 0 Then idx = 0
 
-                Dim Hensu2 As Integer
-                If Hensu - 1 >= 3 Then
-                    Hensu2 = 4
-                ElseIf Hensu - 1 = 2 Then
-                    Hensu2 = 3
+                Dim kaisu As Integer
+                If PntN - 1 >= 3 Then
+                    kaisu = 4
+                ElseIf PntN - 1 = 2 Then
+                    kaisu = 3
                 Else
-                    Hensu2 = Hensu - 1
+                    kaisu = PntN - 1
                 End If
 
                 ' With 2 valid points the window becomes straight-line interpolation between them.
-                If Hensu2 = 1 Then
+                If kaisu = 1 Then
                     idx = 0
-                    Hensu2 = 2
+                    kaisu = 2
                 End If
 
                 Dim xx(3) As Double
                 Dim yy0(3) As Double
-                For k As Integer = 0 To Hensu2 - 1
+                For k As Integer = 0 To kaisu - 1
                     xx(k) = a_X(idx + k)
 
                     If h = 0 Then
@@ -387,7 +387,7 @@ Tuti:
                     End If
                 Next
 
-                jcal_Ragranju(Hensu2, xx, yy0, x, yy)
+                jcal_Ragranju(kaisu, xx, yy0, x, yy)
 
                 ' An infinite or NaN interpolation is plotted as 0. The message appears only once
                 ' per curve because Du0 is reset for each h.
