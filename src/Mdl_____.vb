@@ -323,10 +323,7 @@ Module Mdl矢板グラフ
         Next
         '断面力データ
 
-        Dim SSsw As Integer
-        SSsw = fsw
-
-        If SSsw = 0 Then
+        If fsw = 0 Then
 
             Dim yyty As Double
 
