@@ -194,7 +194,7 @@ Module Mdl矢板グラフ
         MojiYY = Len(cal)
         ' Centres the title, taking each character as half its 80-unit height wide. A 10-character
         ' title shifts left by 200.
-        BfX = ((FXP1 + FXP2) * 0.5) - (CDbl(MojiXX2) * CDbl(MojiYY) * 0.25)
+        BfX = ((FXP1 + FXP2) * 0.5) - (MojiXX2 * MojiYY * 0.25)
         BfY = FYP2 - MojiXX2
 
         PrintLine(wf, String.Format("K {0,4} {1,4} {2,4} {3,4} 0 2", CInt(BfX), CInt(BfY), CInt(MojiXX2), CInt(MojiXX2)))
