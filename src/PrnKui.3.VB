@@ -142,7 +142,7 @@ Partial Module PrnKui
             PrintLine(FNumPdt, "02  " & Format(WORyoku(JudanCnt).zzz * 1000000.0#, "0"))
             PrintLine(FNumPdt, "03  " & Format(WORyoku(JudanCnt).sigmag / 1000.0#, "0.000"))
             PrintLine(FNumPdt, "04  " & Format(WORyoku(JudanCnt).sigba / 1000.0#, "0.0"))
-            PrintLine(FNumPdt, "05  " & Str_Hnt(CInt(WORyoku(JudanCnt).Hnt)))
+            PrintLine(FNumPdt, "05  " & Str_Hnt(WORyoku(JudanCnt).Hnt))
         Else
             PrintLine(FNumPdt, "$0  Y_ORYK2_H30.PFM")
             PrintLine(FNumPdt, "$0  Y_ORYK3_H30.PFM")
@@ -152,7 +152,7 @@ Partial Module PrnKui
             PrintLine(FNumPdt, "03  " & Format(WORyoku(JudanCnt).Sk / 1000.0#, "0.000"))
             PrintLine(FNumPdt, "04  " & Format(WORyoku(JudanCnt).Rk / 1000.0#, "0.0"))
             PrintLine(FNumPdt, "05  " & Format(WORyoku(JudanCnt).mS_R, "0.000"))
-            PrintLine(FNumPdt, "06  " & Str_Hnt(CInt(WORyoku(JudanCnt).Hnt)))
+            PrintLine(FNumPdt, "06  " & Str_Hnt(WORyoku(JudanCnt).Hnt))
         End If
 
         Return 0
