@@ -390,12 +390,12 @@ Partial Public Class frm結果表示重力式
     ''' </summary>
     Friend Shared Sub Draw_BlkNoAll(ByRef graph As System.Drawing.Graphics, ByVal Xmin As Double, ByVal Ymax As Double, ByVal Zscl As Double, ByVal Blk() As HensuC.Block_Para)
         Dim i As Integer
-        For i = 0 To 19
+        For i = 0 To BLKMAX - 1
             If Blk(i).Selected = 0 And Blk(i).UseFlg = 1 Then
                 Call Blk操作.DrawBlkNo(i, graph, Xmin, Ymax, Zscl, 0, 0.0)
             End If
         Next
-        For i = 0 To 19
+        For i = 0 To BLKMAX - 1
             If Blk(i).Selected = 1 And Blk(i).UseFlg = 1 Then
                 Call Blk操作.DrawBlkNo(i, graph, Xmin, Ymax, Zscl, 0, 0.0)
             End If
@@ -425,7 +425,7 @@ Partial Public Class frm結果表示重力式
         BlkXmax = -999.9
         BlkYmin = 999.9
         BlkYmax = -999.9
-        For k = 0 To 19
+        For k = 0 To BLKMAX - 1
             If Blk(k).UseFlg = 0 Then Continue For
             For i = 0 To Blk(k).NP - 1
                 If Blk(k).P(i).X + Blk(k).GX < BlkXmin Then BlkXmin = Blk(k).P(i).X + Blk(k).GX
@@ -562,7 +562,7 @@ Partial Public Class frm結果表示重力式
                 Else
                     xPixMin = -999.9
                 End If
-                For k = 0 To 19
+                For k = 0 To BLKMAX - 1
                     If Blk(k).UseFlg = 0 Then Continue For
                     For i = 0 To Blk(k).NP - 1
                         If Math.Abs(Blk(k).P(i).Y + Blk(k).GY - BlkYmin) > 0.0001 Then Continue For
