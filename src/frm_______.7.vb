@@ -256,7 +256,7 @@ Partial Public Class frm結果表示統一版
         Dim Brush_Chocolate As New SolidBrush(Color.Chocolate)
         Dim Moji1 As String = ""
         Dim Moji2 As String = ""
-        Dim Kyoto As SizeF
+        Dim Moji1F As SizeF
         Dim Moji2F As SizeF
 
         Dim CaseNo As Integer = Kento(CaseNoG).Jou
@@ -278,7 +278,7 @@ Partial Public Class frm結果表示統一版
                 End If
 
             End If
-            Kyoto = graph.MeasureString(Moji1, Font)
+            Moji1F = graph.MeasureString(Moji1, Font)
             Moji2F = graph.MeasureString(Moji2, Font)
             ' With four or more columns, each layer line is placed using the points funCal_ktn
             ' returns for the line from pile head to toe midpoint in screen coordinates. A
@@ -319,7 +319,7 @@ Partial Public Class frm結果表示統一版
                     Dim Ym As Integer = Yt
 
                     Dim Xtm As Integer = Xt
-                    Dim Ytm As Integer = CInt(Yt - Kyoto.Height)
+                    Dim Ytm As Integer = CInt(Yt - Moji1F.Height)
 
                     Dim X2m As Integer = Xt
                     Dim Y2m As Integer = Yt
@@ -334,8 +334,8 @@ Partial Public Class frm結果表示統一版
                     Dim Xm As Integer = Me.PicKekka.Width - 1
                     Dim Ym As Integer = Yt
 
-                    Dim Xtm As Integer = CInt(Xm - Kyoto.Width)
-                    Dim Ytm As Integer = CInt(Yt - Kyoto.Height)
+                    Dim Xtm As Integer = CInt(Xm - Moji1F.Width)
+                    Dim Ytm As Integer = CInt(Yt - Moji1F.Height)
 
                     Dim X2m As Integer = CInt(Xm - Moji2F.Width)
                     Dim Y2m As Integer = Yt
@@ -350,8 +350,8 @@ Partial Public Class frm結果表示統一版
                     Dim Xm As Integer = CInt((X(r) + X(r + 1)) / 2)
                     Dim Ym As Integer = Yt
 
-                    Dim Xtm As Integer = CInt(X(r) - Kyoto.Width / 2)
-                    Dim Ytm As Integer = CInt(Y(r) - Kyoto.Height)
+                    Dim Xtm As Integer = CInt(X(r) - Moji1F.Width / 2)
+                    Dim Ytm As Integer = CInt(Y(r) - Moji1F.Height)
 
                     Dim X2m As Integer = CInt(X(r) - Moji2F.Width / 2)
                     Dim Y2m As Integer = Y(r)
@@ -368,7 +368,7 @@ Partial Public Class frm結果表示統一版
                 Dim Ym As Integer = Yt
 
                 Dim Xtm As Integer = Xt
-                Dim Ytm As Integer = CInt(Yt - Kyoto.Height)
+                Dim Ytm As Integer = CInt(Yt - Moji1F.Height)
 
                 Dim X2m As Integer = Xt
                 Dim Y2m As Integer = Yt
@@ -384,7 +384,7 @@ Partial Public Class frm結果表示統一版
                 Dim Ym As Integer = Yt
 
                 Dim Xtm As Integer = Xt
-                Dim Ytm As Integer = CInt(Yt - Kyoto.Height)
+                Dim Ytm As Integer = CInt(Yt - Moji1F.Height)
 
                 Dim X2m As Integer = Xt
                 Dim Y2m As Integer = Yt
@@ -402,7 +402,7 @@ Partial Public Class frm結果表示統一版
                 Dim Ym As Integer = Yt
 
                 Dim Xtm As Integer = Xt
-                Dim Ytm As Integer = CInt(Yt - Kyoto.Height)
+                Dim Ytm As Integer = CInt(Yt - Moji1F.Height)
 
                 Dim X2m As Integer = Xt
                 Dim Y2m As Integer = Yt
@@ -417,8 +417,8 @@ Partial Public Class frm結果表示統一版
                 Dim Xm As Integer = Me.PicKekka.Width - 1
                 Dim Ym As Integer = Yt
 
-                Dim Xtm As Integer = CInt(Xm - Kyoto.Width)
-                Dim Ytm As Integer = CInt(Yt - Kyoto.Height)
+                Dim Xtm As Integer = CInt(Xm - Moji1F.Width)
+                Dim Ytm As Integer = CInt(Yt - Moji1F.Height)
 
                 Dim X2m As Integer = CInt(Xm - Moji2F.Width)
                 Dim Y2m As Integer = Yt
@@ -433,8 +433,8 @@ Partial Public Class frm結果表示統一版
                 Dim Xm As Integer = Me.PicKekka.Width - 1
                 Dim Ym As Integer = Yt
 
-                Dim Xtm As Integer = CInt(Xm - Kyoto.Width)
-                Dim Ytm As Integer = CInt(Yt - Kyoto.Height)
+                Dim Xtm As Integer = CInt(Xm - Moji1F.Width)
+                Dim Ytm As Integer = CInt(Yt - Moji1F.Height)
 
                 Dim X2m As Integer = CInt(Xm - Moji2F.Width)
                 Dim Y2m As Integer = Yt
@@ -450,7 +450,7 @@ Partial Public Class frm結果表示統一版
                 Dim Ym As Integer = Yt
 
                 Dim Xtm As Integer = Xt
-                Dim Ytm As Integer = CInt(Yt - Kyoto.Height)
+                Dim Ytm As Integer = CInt(Yt - Moji1F.Height)
 
                 Dim X2m As Integer = Xt
                 Dim Y2m As Integer = Yt
