@@ -417,10 +417,10 @@ NextK1020:
         If Hensu.Kento(CNo).P(k) = 1 Then
             For kk = k To k + Hensu.Kui.RetuN - 1
                 Qxx = 0.0#
-                ' Otoko picks the side, 1 for left and 0 for right, and keeps the value from the
+                ' LeftSw picks the side, 1 for left and 0 for right, and keeps the value from the
                 ' row's last segment. A row with no segments stays at 1, so it still moves ZV left
                 ' by RMX.
-                Dim Otoko As Integer = 1
+                Dim LeftSw As Integer = 1
                 For ijj = 0 To Kyo構造体.PZY(CNo, kk).KN - 1
                     For ikk = 0 To Kyo構造体.Plk(CNo, kk, ijj).NP - 1
                         If Math.Abs(Kyo構造体.Plk(CNo, kk, ijj).P(ikk).X) > Qxx Then Qxx = Math.Abs(Kyo構造体.Plk(CNo, kk, ijj).P(ikk).X)
@@ -429,31 +429,31 @@ NextK1020:
                     If Hensu.Kui.RetuN = 1 Then
                         If Hensu.Kento(CNo).Hou = 0 Then
                             Kyo構造体.Plk(CNo, kk, ijj).GX = ZV
-                            Otoko = 1
+                            LeftSw = 1
                         Else
                             Kyo構造体.Plk(CNo, kk, ijj).GX = ZH
-                            Otoko = 0
+                            LeftSw = 0
                         End If
                     ElseIf Hensu.Kui.RetuN = 2 Then
                         If (kk - k) = 0 Then
                             Kyo構造体.Plk(CNo, kk, ijj).GX = ZV
-                            Otoko = 1
+                            LeftSw = 1
                         Else
                             Kyo構造体.Plk(CNo, kk, ijj).GX = ZH
-                            Otoko = 0
+                            LeftSw = 0
                         End If
                     ElseIf Hensu.Kui.RetuN >= 3 Then
                         If (kk - k) < 3 Then
                             Kyo構造体.Plk(CNo, kk, ijj).GX = ZV
-                            Otoko = 1
+                            LeftSw = 1
                         Else
                             Kyo構造体.Plk(CNo, kk, ijj).GX = ZH
-                            Otoko = 0
+                            LeftSw = 0
                         End If
                     End If
 
                 Next
-                If Otoko = 1 Then ZV = ZV - (Qxx + RMX) Else ZH = ZH + (Qxx + RMX)
+                If LeftSw = 1 Then ZV = ZV - (Qxx + RMX) Else ZH = ZH + (Qxx + RMX)
             Next
         End If
     End Sub
