@@ -18,7 +18,7 @@ Partial Public Class frm結果表示重力式
 
         Dim YY As Double
         ' Half the wall width, used as the gap between neighbouring diagrams.
-        Dim dummyB As Double = (BlkXmax - BlkXmin) / 2
+        Dim HalfB As Double = (BlkXmax - BlkXmin) / 2
 
         '高さ方向の最大点を求める
         AXmax = 0
@@ -184,12 +184,12 @@ Partial Public Class frm結果表示重力式
                 Plk(CNo, enm外力.Elt踏面載荷, 0).P(3).Y = Plk(CNo, enm外力.Elt踏面載荷, 0).P(1).Y + PZY(CNo, enm外力.Elt踏面載荷).PS(0) * AKx
             End If
             ' Shifted down by a quarter of the wall width.
-            Plk(CNo, enm外力.Elt踏面載荷, 0).GY = -dummyB / 2
+            Plk(CNo, enm外力.Elt踏面載荷, 0).GY = -HalfB / 2
         End If
 
         '--- X座標を設定 ---
-        Dim DDmax As Double = BlkXmax + dummyB
-        Dim DDmin As Double = BlkXmin - dummyB
+        Dim DDmax As Double = BlkXmax + HalfB
+        Dim DDmin As Double = BlkXmin - HalfB
         Dim ZMAXW As Double
         Dim egg As Integer
 
@@ -209,9 +209,9 @@ Partial Public Class frm結果表示重力式
                 Next
             Next
             If Kento(CNo).Hou = 0 Then
-                DDmin -= ZMAXW + dummyB
+                DDmin -= ZMAXW + HalfB
             Else
-                DDmax += ZMAXW + dummyB
+                DDmax += ZMAXW + HalfB
             End If
         End If
 
@@ -229,9 +229,9 @@ Partial Public Class frm結果表示重力式
                 Next
             Next
             If Kento(CNo).Hou = 1 Then
-                DDmin -= ZMAXW + dummyB
+                DDmin -= ZMAXW + HalfB
             Else
-                DDmax += ZMAXW + dummyB
+                DDmax += ZMAXW + HalfB
             End If
         End If
 
@@ -249,9 +249,9 @@ Partial Public Class frm結果表示重力式
                 Next
             Next
             If Kento(CNo).Hou = 0 Then
-                DDmin -= ZMAXW + dummyB
+                DDmin -= ZMAXW + HalfB
             Else
-                DDmax += ZMAXW + dummyB
+                DDmax += ZMAXW + HalfB
             End If
         End If
 
@@ -265,7 +265,7 @@ Partial Public Class frm結果表示重力式
                     If Math.Abs(Plk(CNo, egg, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, egg, i).P(j).X)
                 Next
             Next
-            DDmin -= ZMAXW + dummyB
+            DDmin -= ZMAXW + HalfB
         End If
 
         egg = enm外力.Elt津波  '[5] 津波
@@ -277,7 +277,7 @@ Partial Public Class frm結果表示重力式
                     If Math.Abs(Plk(CNo, egg, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, egg, i).P(j).X)
                 Next
             Next
-            DDmin -= ZMAXW + dummyB
+            DDmin -= ZMAXW + HalfB
         End If
 
         egg = 39 ' 水位
@@ -291,7 +291,7 @@ Partial Public Class frm結果表示重力式
 
                 Next
             Next
-            DDmax += ZMAXW + dummyB
+            DDmax += ZMAXW + HalfB
         End If
 
         For egg = 16 To 18
@@ -303,15 +303,15 @@ Partial Public Class frm結果表示重力式
                         If Math.Abs(Plk(CNo, egg, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, egg, i).P(j).X)
                     Next
                 Next
-                DDmin -= ZMAXW + dummyB
+                DDmin -= ZMAXW + HalfB
             End If
         Next
 
         '=========　 SY配置 ==========
         '振動時Ｘ座標共通部   地震時ＳＹを設定
-        YY = dummyB / 2
-        ' Stacked upward starting from dummyB/2. Each step adds the taller end plus a quarter wall
-        ' width. With dummyB = 2 the first GY is 1, and ends of 3 and 5 put the next one at 1 + 5
+        YY = HalfB / 2
+        ' Stacked upward starting from HalfB/2. Each step adds the taller end plus a quarter wall
+        ' width. With HalfB = 2 the first GY is 1, and ends of 3 and 5 put the next one at 1 + 5
         ' + 1 = 7. Here LU/LS give X positions and PU/PS give heights, unlike the pressure
         ' diagrams above.
         For egg = enm外力.Elt分担力1 To enm外力.Elt分担力3
@@ -326,7 +326,7 @@ Partial Public Class frm結果表示重力式
                 Plk(CNo, egg, 0).P(3).X = PZY(CNo, egg).LS(0)
                 Plk(CNo, egg, 0).P(3).Y = Plk(CNo, egg, 0).P(0).Y + Math.Abs(PZY(CNo, egg).PS(0) * AKx)
                 Plk(CNo, egg, 0).GY = YY
-                YY = YY + Math.Max(Math.Abs(PZY(CNo, egg).PU(0) * AKx), Math.Abs(PZY(CNo, egg).PS(0) * AKx)) + dummyB / 2
+                YY = YY + Math.Max(Math.Abs(PZY(CNo, egg).PU(0) * AKx), Math.Abs(PZY(CNo, egg).PS(0) * AKx)) + HalfB / 2
             End If
         Next
 
