@@ -191,21 +191,21 @@ Partial Public Class frm結果表示重力式
         Dim DDmax As Double = BlkXmax + HalfB
         Dim DDmin As Double = BlkXmin - HalfB
         Dim ZMAXW As Double
-        Dim egg As Integer
+        Dim k As Integer
 
         ' Back-side earth pressure goes on the left when Hou = 0; front-side earth pressure below
         ' goes on the opposite side.
-        egg = enm外力.Elt主働側土圧  '[5] 背面側土圧
-        If Kento(CNo).P(egg) = 1 And PZY(CNo, egg).KN > 0 Then
+        k = enm外力.Elt主働側土圧  '[5] 背面側土圧
+        If Kento(CNo).P(k) = 1 And PZY(CNo, k).KN > 0 Then
             ZMAXW = 0
-            For i As Integer = 0 To PZY(CNo, egg).KN - 1
+            For i As Integer = 0 To PZY(CNo, k).KN - 1
                 If Kento(CNo).Hou = 0 Then
-                    Plk(CNo, egg, i).GX = DDmin
+                    Plk(CNo, k, i).GX = DDmin
                 Else
-                    Plk(CNo, egg, i).GX = DDmax
+                    Plk(CNo, k, i).GX = DDmax
                 End If
-                For j = 0 To Plk(CNo, egg, i).NP - 1
-                    If Math.Abs(Plk(CNo, egg, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, egg, i).P(j).X)
+                For j = 0 To Plk(CNo, k, i).NP - 1
+                    If Math.Abs(Plk(CNo, k, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, k, i).P(j).X)
                 Next
             Next
             If Kento(CNo).Hou = 0 Then
@@ -215,17 +215,17 @@ Partial Public Class frm結果表示重力式
             End If
         End If
 
-        egg = enm外力.Elt受働側土圧  '[5] 前面側土圧
-        If Kento(CNo).P(egg) = 1 And PZY(CNo, egg).KN > 0 Then
+        k = enm外力.Elt受働側土圧  '[5] 前面側土圧
+        If Kento(CNo).P(k) = 1 And PZY(CNo, k).KN > 0 Then
             ZMAXW = 0
-            For i As Integer = 0 To PZY(CNo, egg).KN - 1
+            For i As Integer = 0 To PZY(CNo, k).KN - 1
                 If Kento(CNo).Hou = 1 Then
-                    Plk(CNo, egg, i).GX = DDmin
+                    Plk(CNo, k, i).GX = DDmin
                 Else
-                    Plk(CNo, egg, i).GX = DDmax
+                    Plk(CNo, k, i).GX = DDmax
                 End If
-                For j = 0 To Plk(CNo, egg, i).NP - 1
-                    If Math.Abs(Plk(CNo, egg, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, egg, i).P(j).X)
+                For j = 0 To Plk(CNo, k, i).NP - 1
+                    If Math.Abs(Plk(CNo, k, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, k, i).P(j).X)
                 Next
             Next
             If Kento(CNo).Hou = 1 Then
@@ -235,17 +235,17 @@ Partial Public Class frm結果表示重力式
             End If
         End If
 
-        egg = enm外力.Elt鉛直力例  '[5] 鉛直力
-        If Kento(CNo).P(egg) = 1 And PZY(CNo, egg).KN > 0 Then
+        k = enm外力.Elt鉛直力例  '[5] 鉛直力
+        If Kento(CNo).P(k) = 1 And PZY(CNo, k).KN > 0 Then
             ZMAXW = 0
-            For i As Integer = 0 To PZY(CNo, egg).KN - 1
+            For i As Integer = 0 To PZY(CNo, k).KN - 1
                 If Kento(CNo).Hou = 0 Then
-                    Plk(CNo, egg, i).GX = DDmin
+                    Plk(CNo, k, i).GX = DDmin
                 Else
-                    Plk(CNo, egg, i).GX = DDmax
+                    Plk(CNo, k, i).GX = DDmax
                 End If
-                For j = 0 To Plk(CNo, egg, i).NP - 1
-                    If Math.Abs(Plk(CNo, egg, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, egg, i).P(j).X)
+                For j = 0 To Plk(CNo, k, i).NP - 1
+                    If Math.Abs(Plk(CNo, k, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, k, i).P(j).X)
                 Next
             Next
             If Kento(CNo).Hou = 0 Then
@@ -256,51 +256,51 @@ Partial Public Class frm結果表示重力式
         End If
 
         ' Placed on the left regardless of Hou.
-        egg = enm外力.Elt常時の浮き  '[5] 長時の浮き 
-        If Kento(CNo).P(egg) = 1 And PZY(CNo, egg).KN > 0 Then
+        k = enm外力.Elt常時の浮き  '[5] 長時の浮き 
+        If Kento(CNo).P(k) = 1 And PZY(CNo, k).KN > 0 Then
             ZMAXW = 0
-            For i As Integer = 0 To PZY(CNo, egg).KN - 1
-                Plk(CNo, egg, i).GX = DDmin
-                For j = 0 To Plk(CNo, egg, i).NP - 1
-                    If Math.Abs(Plk(CNo, egg, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, egg, i).P(j).X)
+            For i As Integer = 0 To PZY(CNo, k).KN - 1
+                Plk(CNo, k, i).GX = DDmin
+                For j = 0 To Plk(CNo, k, i).NP - 1
+                    If Math.Abs(Plk(CNo, k, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, k, i).P(j).X)
                 Next
             Next
             DDmin -= ZMAXW + HalfB
         End If
 
-        egg = enm外力.Elt津波  '[5] 津波
-        If Kento(CNo).P(egg) = 1 And PZY(CNo, egg).KN > 0 Then
+        k = enm外力.Elt津波  '[5] 津波
+        If Kento(CNo).P(k) = 1 And PZY(CNo, k).KN > 0 Then
             ZMAXW = 0
-            For i As Integer = 0 To PZY(CNo, egg).KN - 1
-                Plk(CNo, egg, i).GX = DDmin
-                For j = 0 To Plk(CNo, egg, i).NP - 1
-                    If Math.Abs(Plk(CNo, egg, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, egg, i).P(j).X)
+            For i As Integer = 0 To PZY(CNo, k).KN - 1
+                Plk(CNo, k, i).GX = DDmin
+                For j = 0 To Plk(CNo, k, i).NP - 1
+                    If Math.Abs(Plk(CNo, k, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, k, i).P(j).X)
                 Next
             Next
             DDmin -= ZMAXW + HalfB
         End If
 
-        egg = 39 ' 水位
+        k = 39 ' 水位
         ' Drawn only when the tsunami load is active, and always on the right.
-        If Kento(CNo).P(enm外力.Elt津波) = 1 And PZY(CNo, egg).KN > 0 Then
+        If Kento(CNo).P(enm外力.Elt津波) = 1 And PZY(CNo, k).KN > 0 Then
             ZMAXW = 0
-            For i As Integer = 0 To PZY(CNo, egg).KN - 1
-                Plk(CNo, egg, i).GX = DDmax
-                For j = 0 To Plk(CNo, egg, i).NP - 1
-                    If Math.Abs(Plk(CNo, egg, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, egg, i).P(j).X)
+            For i As Integer = 0 To PZY(CNo, k).KN - 1
+                Plk(CNo, k, i).GX = DDmax
+                For j = 0 To Plk(CNo, k, i).NP - 1
+                    If Math.Abs(Plk(CNo, k, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, k, i).P(j).X)
 
                 Next
             Next
             DDmax += ZMAXW + HalfB
         End If
 
-        For egg = 16 To 18
-            If Kento(CNo).P(egg) = 1 And PZY(CNo, egg).KN > 0 Then
+        For k = 16 To 18
+            If Kento(CNo).P(k) = 1 And PZY(CNo, k).KN > 0 Then
                 ZMAXW = 0
-                For i As Integer = 0 To PZY(CNo, egg).KN - 1
-                    Plk(CNo, egg, i).GX = DDmin
-                    For j = 0 To Plk(CNo, egg, i).NP - 1
-                        If Math.Abs(Plk(CNo, egg, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, egg, i).P(j).X)
+                For i As Integer = 0 To PZY(CNo, k).KN - 1
+                    Plk(CNo, k, i).GX = DDmin
+                    For j = 0 To Plk(CNo, k, i).NP - 1
+                        If Math.Abs(Plk(CNo, k, i).P(j).X) > ZMAXW Then ZMAXW = Math.Abs(Plk(CNo, k, i).P(j).X)
                     Next
                 Next
                 DDmin -= ZMAXW + HalfB
@@ -314,19 +314,19 @@ Partial Public Class frm結果表示重力式
         ' width. With HalfB = 2 the first GY is 1, and ends of 3 and 5 put the next one at 1 + 5
         ' + 1 = 7. Here LU/LS give X positions and PU/PS give heights, unlike the pressure
         ' diagrams above.
-        For egg = enm外力.Elt分担力1 To enm外力.Elt分担力3
-            If (Kento(CNo).P(egg) = 1) Then
+        For k = enm外力.Elt分担力1 To enm外力.Elt分担力3
+            If (Kento(CNo).P(k) = 1) Then
                 ZMAXW = 0
-                Plk(CNo, egg, 0).P(0).X = PZY(CNo, egg).LU(0)
-                Plk(CNo, egg, 0).P(0).Y = TenbaLv
-                Plk(CNo, egg, 0).P(1).X = PZY(CNo, egg).LS(0)
-                Plk(CNo, egg, 0).P(1).Y = TenbaLv
-                Plk(CNo, egg, 0).P(2).X = PZY(CNo, egg).LU(0)
-                Plk(CNo, egg, 0).P(2).Y = Plk(CNo, egg, 0).P(0).Y + Math.Abs(PZY(CNo, egg).PU(0) * AKx)
-                Plk(CNo, egg, 0).P(3).X = PZY(CNo, egg).LS(0)
-                Plk(CNo, egg, 0).P(3).Y = Plk(CNo, egg, 0).P(0).Y + Math.Abs(PZY(CNo, egg).PS(0) * AKx)
-                Plk(CNo, egg, 0).GY = YY
-                YY = YY + Math.Max(Math.Abs(PZY(CNo, egg).PU(0) * AKx), Math.Abs(PZY(CNo, egg).PS(0) * AKx)) + HalfB / 2
+                Plk(CNo, k, 0).P(0).X = PZY(CNo, k).LU(0)
+                Plk(CNo, k, 0).P(0).Y = TenbaLv
+                Plk(CNo, k, 0).P(1).X = PZY(CNo, k).LS(0)
+                Plk(CNo, k, 0).P(1).Y = TenbaLv
+                Plk(CNo, k, 0).P(2).X = PZY(CNo, k).LU(0)
+                Plk(CNo, k, 0).P(2).Y = Plk(CNo, k, 0).P(0).Y + Math.Abs(PZY(CNo, k).PU(0) * AKx)
+                Plk(CNo, k, 0).P(3).X = PZY(CNo, k).LS(0)
+                Plk(CNo, k, 0).P(3).Y = Plk(CNo, k, 0).P(0).Y + Math.Abs(PZY(CNo, k).PS(0) * AKx)
+                Plk(CNo, k, 0).GY = YY
+                YY = YY + Math.Max(Math.Abs(PZY(CNo, k).PU(0) * AKx), Math.Abs(PZY(CNo, k).PS(0) * AKx)) + HalfB / 2
             End If
         Next
 
