@@ -673,7 +673,7 @@ Partial Public Class frm結果表示統一版
 
         ' There are four pile-head check items (rows 0 to 3) for each pile column. They fill grid
         ' cells 1 to 4 of that column's row.
-        Dim HKDampers(3, Kui.RetuN - 1) As Integer
+        Dim KTHnt(3, Kui.RetuN - 1) As Integer
 
         Hant(0) = "OUT"
         Hant(1) = "OK"
@@ -689,39 +689,39 @@ Partial Public Class frm結果表示統一版
             ' A1b = 0 give OUT, while A1a = 2 and A1b = 1 give OK.
             If Jo.Kento方法 = 0 Then
                 If KT_Cal.HntA1a(CNo, Col_Cnt) = 0 Or KT_Cal.HntA1b(CNo, Col_Cnt) = 0 Then
-                    HKDampers(0, Col_Cnt) = 0
+                    KTHnt(0, Col_Cnt) = 0
                 ElseIf KT_Cal.HntA1a(CNo, Col_Cnt) = 1 Or KT_Cal.HntA1b(CNo, Col_Cnt) = 1 Then
-                    HKDampers(0, Col_Cnt) = 1
+                    KTHnt(0, Col_Cnt) = 1
                 Else
-                    HKDampers(0, Col_Cnt) = 2
+                    KTHnt(0, Col_Cnt) = 2
                 End If
-                HKDampers(1, Col_Cnt) = KT_Cal.HntA2f(CNo, Col_Cnt)
-                HKDampers(2, Col_Cnt) = KT_Cal.HntA3(CNo, Col_Cnt)
+                KTHnt(1, Col_Cnt) = KT_Cal.HntA2f(CNo, Col_Cnt)
+                KTHnt(2, Col_Cnt) = KT_Cal.HntA3(CNo, Col_Cnt)
                 ' Item 3 merges four sub-checks using the same OUT-first rule.
                 If KT_Cal.HntA4a(CNo, Col_Cnt) = 0 Or KT_Cal.HntA4b(CNo, Col_Cnt) = 0 Or KT_Cal.HntA4c1(CNo, Col_Cnt) = 0 Or KT_Cal.HntA4c2(CNo, Col_Cnt) = 0 Then
-                    HKDampers(3, Col_Cnt) = 0
+                    KTHnt(3, Col_Cnt) = 0
                 ElseIf KT_Cal.HntA4a(CNo, Col_Cnt) = 1 Or KT_Cal.HntA4b(CNo, Col_Cnt) = 1 Or KT_Cal.HntA4c1(CNo, Col_Cnt) = 1 Or KT_Cal.HntA4c2(CNo, Col_Cnt) = 1 Then
-                    HKDampers(3, Col_Cnt) = 1
+                    KTHnt(3, Col_Cnt) = 1
                 Else
-                    HKDampers(3, Col_Cnt) = 2
+                    KTHnt(3, Col_Cnt) = 2
                 End If
             Else
                 ' Other check methods supply one verdict per item directly. These values must also
                 ' be 0 to 2 because they index Hant below.
-                HKDampers(0, Col_Cnt) = KT_Cal.HntK1(CNo, Col_Cnt)
-                HKDampers(1, Col_Cnt) = KT_Cal.HntK2(CNo, Col_Cnt)
-                HKDampers(2, Col_Cnt) = KT_Cal.HntK3(CNo, Col_Cnt)
-                HKDampers(3, Col_Cnt) = KT_Cal.HntK4(CNo, Col_Cnt)
+                KTHnt(0, Col_Cnt) = KT_Cal.HntK1(CNo, Col_Cnt)
+                KTHnt(1, Col_Cnt) = KT_Cal.HntK2(CNo, Col_Cnt)
+                KTHnt(2, Col_Cnt) = KT_Cal.HntK3(CNo, Col_Cnt)
+                KTHnt(3, Col_Cnt) = KT_Cal.HntK4(CNo, Col_Cnt)
             End If
         Next
 
         For Col_Cnt = 0 To Kui.RetuN - 1
             Grid.Rows(Col_Cnt).Cells(0).Value = Col_Cnt + 1 & "列目"
             For i = 0 To 3
-                Grid.Rows(Col_Cnt).Cells(i + 1).Value = Hant(HKDampers(i, Col_Cnt))
-                If HKDampers(i, Col_Cnt) = 0 Then
+                Grid.Rows(Col_Cnt).Cells(i + 1).Value = Hant(KTHnt(i, Col_Cnt))
+                If KTHnt(i, Col_Cnt) = 0 Then
                     Grid.Rows(Col_Cnt).Cells(i + 1).Style.ForeColor = Color.Red
-                ElseIf HKDampers(i, Col_Cnt) = 1 Then
+                ElseIf KTHnt(i, Col_Cnt) = 1 Then
                     Grid.Rows(Col_Cnt).Cells(i + 1).Style.ForeColor = Color.Blue
                 Else
                     Grid.Rows(Col_Cnt).Cells(i + 1).Style.ForeColor = Color.Black
