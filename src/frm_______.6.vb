@@ -13,7 +13,7 @@ Partial Public Class frm結果表示統一版
     Sub Set_Grid_一覧(ByVal Grid As GARDENIA_GRID)
         Dim C_Hou(1) As String
         Dim Hant(2) As String
-        Dim SuryokuRose(2) As String
+        Dim Fugou(2) As String
 
         C_Hou(0) = "海→"
         C_Hou(1) = "←陸"
@@ -22,9 +22,9 @@ Partial Public Class frm結果表示統一版
         Hant(1) = "OK"
         Hant(2) = "--"
 
-        SuryokuRose(0) = "＞"
-        SuryokuRose(1) = "≦"
-        SuryokuRose(2) = "--"
+        Fugou(0) = "＞"
+        Fugou(1) = "≦"
+        Fugou(2) = "--"
 
         ' Positions 0 to 9 are fixed, so the grid must already hold at least ten rows. Rows whose
         ' Kento(Cnt).Sw is 0 are skipped and keep whatever they showed before.
@@ -78,7 +78,7 @@ Partial Public Class frm結果表示統一版
                 Retu = 6
                 ' For stress, the sign sits between the calculated and allowable values. OUT shows
                 ' "＞" because the calculated value exceeds the allowable one, and OK shows "≦".
-                Grid.Rows(Cnt).Cells(Retu).Value = SuryokuRose(Kui結果一覧(Cnt).HeAll.Hnt)
+                Grid.Rows(Cnt).Cells(Retu).Value = Fugou(Kui結果一覧(Cnt).HeAll.Hnt)
                 Retu = 7
                 Grid.Rows(Cnt).Cells(Retu).Value = Format(Kui結果一覧(Cnt).HeAll.VKyo, "0.000")
                 Retu = 8
@@ -215,15 +215,15 @@ Partial Public Class frm結果表示統一版
     ''-------------------------------------------------------------------------------------
     Sub Set_Grid_応力度(ByVal Grid As GARDENIA_GRID, ByVal CNo As Integer)
         Dim Hant(2) As String
-        Dim SuryokuRose(2) As String
+        Dim Fugou(2) As String
 
         Hant(0) = "OUT"
         Hant(1) = "OK"
         Hant(2) = "--"
 
-        SuryokuRose(0) = "＞"
-        SuryokuRose(1) = "≦"
-        SuryokuRose(2) = "--"
+        Fugou(0) = "＞"
+        Fugou(1) = "≦"
+        Fugou(2) = "--"
 
         Dim Gyou As Integer = 0
         For ColCnt = 0 To Kui.RetuN - 1
@@ -242,7 +242,7 @@ Partial Public Class frm結果表示統一版
                     End If
                 End If
                 ' Hnt = -1 marks a section with no result. It must be caught here because Hant(-1)
-                ' and SuryokuRose(-1) would throw.
+                ' and Fugou(-1) would throw.
                 If Kui結果一覧(CNo).Ou1(ColCnt, Cnt).Hnt = -1 Then
                     Grid.Rows(Gyou).Cells(2).Value = "----"
                     Grid.Rows(Gyou).Cells(3).Value = "----"
@@ -260,7 +260,7 @@ Partial Public Class frm結果表示統一版
                         Grid.Rows(Gyou).Cells(2).Value = "----"
                     End If
                     Grid.Rows(Gyou).Cells(3).Value = Format(Kui結果一覧(CNo).Ou1(ColCnt, Cnt).VCal, "0.000")
-                    Grid.Rows(Gyou).Cells(4).Value = SuryokuRose(Kui結果一覧(CNo).Ou1(ColCnt, Cnt).Hnt)
+                    Grid.Rows(Gyou).Cells(4).Value = Fugou(Kui結果一覧(CNo).Ou1(ColCnt, Cnt).Hnt)
                     Grid.Rows(Gyou).Cells(5).Value = Format(Kui結果一覧(CNo).Ou1(ColCnt, Cnt).VKyo, "0.000")
                     Grid.Rows(Gyou).Cells(6).Value = Hant(Kui結果一覧(CNo).Ou1(ColCnt, Cnt).Hnt)
                     If Kui結果一覧(CNo).Ou1(ColCnt, Cnt).Hnt = 0 Then
@@ -350,7 +350,7 @@ Partial Public Class frm結果表示統一版
     ''-------------------------------------------------------------------------------------
     Sub Set_Grid_根入れ(ByVal Grid As GARDENIA_GRID, ByVal CNo As Integer)
         Dim Hant(2) As String
-        Dim SuryokuRose(2) As String
+        Dim Fugou(2) As String
 
         Hant(0) = "OUT"
         Hant(1) = "OK"
@@ -358,9 +358,9 @@ Partial Public Class frm結果表示統一版
 
         ' For embedment the sign is reversed. OUT shows "＜" because the calculated value falls
         ' short of the required one, and OK shows "≧".
-        SuryokuRose(0) = "＜"
-        SuryokuRose(1) = "≧"
-        SuryokuRose(2) = "--"
+        Fugou(0) = "＜"
+        Fugou(1) = "≧"
+        Fugou(2) = "--"
 
         Dim Gyou As Integer = 0
         For Col_Cnt = 0 To Kui.RetuN - 1
@@ -382,7 +382,7 @@ Partial Public Class frm結果表示統一版
                 End If
 
                 Grid.Rows(Gyou).Cells(2).Value = Format(Kui結果一覧(CNo).Ne1(Col_Cnt, Cnt).VCal, "0.000")
-                Grid.Rows(Gyou).Cells(3).Value = SuryokuRose(Kui結果一覧(CNo).Ne1(Col_Cnt, Cnt).Hnt)
+                Grid.Rows(Gyou).Cells(3).Value = Fugou(Kui結果一覧(CNo).Ne1(Col_Cnt, Cnt).Hnt)
 
                 ' With NeirePtn 1 or patterns 3 and 4, only the first allowable value is shown and
                 ' the second pair is dashed. Otherwise the second calculated/allowable pair is
@@ -472,15 +472,15 @@ Partial Public Class frm結果表示統一版
     ''-------------------------------------------------------------------------------------
     Sub Set_Grid_Mmax1_2(ByVal Grid As GARDENIA_GRID, ByVal CNo As Integer)
         Dim Hant(2) As String
-        Dim SuryokuRose(2) As String
+        Dim Fugou(2) As String
 
         Hant(0) = "OUT"
         Hant(1) = "OK"
         Hant(2) = "--"
 
-        SuryokuRose(0) = "＜"
-        SuryokuRose(1) = "≧"
-        SuryokuRose(2) = "--"
+        Fugou(0) = "＜"
+        Fugou(1) = "≧"
+        Fugou(2) = "--"
 
         For Col_Cnt = 0 To Kui.RetuN - 1
             Grid.Rows(Col_Cnt).Cells(0).Value = Col_Cnt + 1 & "列目"
@@ -488,7 +488,7 @@ Partial Public Class frm結果表示統一版
             ' dashes in every cell.
             If TugiteUmu1(Col_Cnt) = 1 Then
                 Grid.Rows(Col_Cnt).Cells(1).Value = Format(Kui結果一覧(CNo).Mmax1_21(Col_Cnt).VCal, "0.000")
-                Grid.Rows(Col_Cnt).Cells(2).Value = SuryokuRose(Kui結果一覧(CNo).Mmax1_21(Col_Cnt).Hnt)
+                Grid.Rows(Col_Cnt).Cells(2).Value = Fugou(Kui結果一覧(CNo).Mmax1_21(Col_Cnt).Hnt)
                 ' A negative VKyo means no extremum was found, so a text marker is shown instead
                 ' of a number.
                 If Kui結果一覧(CNo).Mmax1_21(Col_Cnt).VKyo < 0 Then
@@ -572,21 +572,21 @@ Partial Public Class frm結果表示統一版
     ''-------------------------------------------------------------------------------------
     Sub Set_Grid_支持力(ByVal Grid As GARDENIA_GRID, ByVal CNo As Integer)
         Dim Hant(2) As String
-        Dim SuryokuRose(2) As String
+        Dim Fugou(2) As String
 
         Hant(0) = "OUT"
         Hant(1) = "OK"
         Hant(2) = "--"
 
-        SuryokuRose(0) = "＜"
-        SuryokuRose(1) = "≧"
-        SuryokuRose(2) = "--"
+        Fugou(0) = "＜"
+        Fugou(1) = "≧"
+        Fugou(2) = "--"
 
         ' For piles checked with Kento方法 2, the comparison is against an upper limit. The signs
         ' therefore flip to "＞" for OUT and "≦" for OK.
         If Jo.KisoPtn = 1 And Jo.Kento方法 = 2 Then '杭
-            SuryokuRose(0) = "＞"
-            SuryokuRose(1) = "≦"
+            Fugou(0) = "＞"
+            Fugou(1) = "≦"
         End If
 
         For Col_Cnt = 0 To Kui.RetuN - 1
@@ -598,7 +598,7 @@ Partial Public Class frm結果表示統一版
                 Grid.Rows(Col_Cnt).Cells(1).Value = "引抜"
             End If
             Grid.Rows(Col_Cnt).Cells(2).Value = Format(Kui結果一覧(CNo).Si1(Col_Cnt).VCal, "0.000")
-            Grid.Rows(Col_Cnt).Cells(3).Value = SuryokuRose(Kui結果一覧(CNo).Si1(Col_Cnt).Hnt)
+            Grid.Rows(Col_Cnt).Cells(3).Value = Fugou(Kui結果一覧(CNo).Si1(Col_Cnt).Hnt)
             ' The allowable value is shown as an absolute value, so its sign is not displayed even
             ' when the stored value is negative.
             Grid.Rows(Col_Cnt).Cells(4).Value = Format(Math.Abs(Kui結果一覧(CNo).Si1(Col_Cnt).VKyo), "0.000")
@@ -669,7 +669,7 @@ Partial Public Class frm結果表示統一版
     ''-------------------------------------------------------------------------------------
     Sub Set_Grid_杭頭部(ByVal Grid As GARDENIA_GRID, ByVal CNo As Integer)
         Dim Hant(2) As String
-        Dim SuryokuRose(2) As String
+        Dim Fugou(2) As String
 
         ' There are four pile-head check items (rows 0 to 3) for each pile column. They fill grid
         ' cells 1 to 4 of that column's row.
@@ -679,9 +679,9 @@ Partial Public Class frm結果表示統一版
         Hant(1) = "OK"
         Hant(2) = "--"
 
-        SuryokuRose(0) = "＜"
-        SuryokuRose(1) = "≧"
-        SuryokuRose(2) = "--"
+        Fugou(0) = "＜"
+        Fugou(1) = "≧"
+        Fugou(2) = "--"
 
         For Col_Cnt = 0 To Kui.RetuN - 1
             ' With Kento方法 0, several sub-checks are merged into one item, and OUT takes priority.
