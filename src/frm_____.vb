@@ -529,23 +529,23 @@ Partial Public Class frm結果表示杭式
         Dim RCNT As Integer = 0
         For i As Integer = 0 To Kui.RetuN - 1
 
-            Dim ZasS As Integer = 0
+            Dim MaxCnt As Integer = 0
             If PrnKui.TugiteUmu1(i) = 1 Then
-                ZasS = 1
+                MaxCnt = 1
             End If
 
             ' For CalPtn 3 or 4, and when NeireX(1) is below 0.001, only the main row is written.
             ' This drops the joint row.
             If Kui.CalPtn = 3 Or Kui.CalPtn = 4 Then
-                ZasS = 0
+                MaxCnt = 0
             Else
                 If Kui.NeireX(1) < 0.001 Then
-                    ZasS = 0
+                    MaxCnt = 0
                 End If
             End If
 
             ' j = 0 is the main row and j = 1 is the joint row.
-            For j As Integer = 0 To ZasS
+            For j As Integer = 0 To MaxCnt
                 Grid.Rows(RCNT).Cells(0).Value = i + 1 & "列目"
                 If j = 0 Then
                     Grid.Rows(RCNT).Cells(1).Value = "---"
