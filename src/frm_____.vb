@@ -174,8 +174,8 @@ Partial Public Class frm結果表示杭式
         Grid.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
 
-        Dim w1 As Single = 1
-        Dim w2 As Single = 1
+        Dim gridHigh As Single = 1
+        Dim gridWide As Single = 1
 
         Grid.Columns(0).Width = 132
         Grid.Columns(1).Width = 44
@@ -194,7 +194,7 @@ Partial Public Class frm結果表示杭式
 
         ' Width starts at 1 and adds every column. Here 1 + 784 = 785.
         For i As Integer = 0 To Grid.ColumnCount - 1
-            w2 = w2 + Grid.Columns(i).Width
+            gridWide = gridWide + Grid.Columns(i).Width
         Next
 
         ' The last row is 20 high and the others 19. For 10 rows the height is 1 + 9×19 + 20 =
@@ -205,11 +205,11 @@ Partial Public Class frm結果表示杭式
             Else
                 Grid.Rows(i).Height = 19
             End If
-            w1 = w1 + Grid.Rows(i).Height
+            gridHigh = gridHigh + Grid.Rows(i).Height
         Next
 
-        Grid.Width = CInt(w2)
-        Grid.Height = CInt(w1)
+        Grid.Width = CInt(gridWide)
+        Grid.Height = CInt(gridHigh)
 
         Grid.StandardTab = True
         ' Needs at least one row and one column. The selection is cleared afterwards so that no
@@ -368,8 +368,8 @@ Partial Public Class frm結果表示杭式
 
         Grid.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-        Dim w1 As Single = 1
-        Dim w2 As Single = 1
+        Dim gridHigh As Single = 1
+        Dim gridWide As Single = 1
 
         Grid.Columns(0).Width = 48
         Grid.Columns(1).Width = 49
@@ -380,7 +380,7 @@ Partial Public Class frm結果表示杭式
         Grid.Columns(6).Width = 34
 
         For i As Integer = 0 To Grid.ColumnCount - 1
-            w2 = w2 + Grid.Columns(i).Width
+            gridWide = gridWide + Grid.Columns(i).Width
         Next
 
         For i As Integer = 0 To Grid.Rows.Count - 1
@@ -389,11 +389,11 @@ Partial Public Class frm結果表示杭式
             Else
                 Grid.Rows(i).Height = 19
             End If
-            w1 = w1 + Grid.Rows(i).Height
+            gridHigh = gridHigh + Grid.Rows(i).Height
         Next
 
-        Grid.Width = CInt(w2)
-        Grid.Height = CInt(w1)
+        Grid.Width = CInt(gridWide)
+        Grid.Height = CInt(gridHigh)
 
         Grid.StandardTab = True
         Grid.CurrentCell = Grid(0, 0)
@@ -484,8 +484,8 @@ Partial Public Class frm結果表示杭式
         Grid.Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
 
-        Dim w1 As Single = 1
-        Dim w2 As Single = 1
+        Dim gridHigh As Single = 1
+        Dim gridWide As Single = 1
 
         Grid.Columns(0).Width = 48
         Grid.Columns(1).Width = 49
@@ -497,7 +497,7 @@ Partial Public Class frm結果表示杭式
         Grid.Columns(7).Width = 34
 
         For i As Integer = 0 To Grid.ColumnCount - 1
-            w2 = w2 + Grid.Columns(i).Width
+            gridWide = gridWide + Grid.Columns(i).Width
         Next
 
         For i As Integer = 0 To Grid.Rows.Count - 1
@@ -506,11 +506,11 @@ Partial Public Class frm結果表示杭式
             Else
                 Grid.Rows(i).Height = 19
             End If
-            w1 = w1 + Grid.Rows(i).Height
+            gridHigh = gridHigh + Grid.Rows(i).Height
         Next
 
-        Grid.Width = CInt(w2)
-        Grid.Height = CInt(w1)
+        Grid.Width = CInt(gridWide)
+        Grid.Height = CInt(gridHigh)
 
         Grid.StandardTab = True
         Grid.CurrentCell = Grid(0, 0)
@@ -607,8 +607,8 @@ Partial Public Class frm結果表示杭式
 
         Grid.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-        Dim w1 As Single = 1
-        Dim w2 As Single = 1
+        Dim gridHigh As Single = 1
+        Dim gridWide As Single = 1
 
         Grid.Columns(0).Width = 48
         Grid.Columns(1).Width = 99
@@ -618,7 +618,7 @@ Partial Public Class frm結果表示杭式
 
         ' Width is 1 + 48 + 99 + 33 + 99 + 34 = 314.
         For i As Integer = 0 To Grid.ColumnCount - 1
-            w2 = w2 + Grid.Columns(i).Width
+            gridWide = gridWide + Grid.Columns(i).Width
         Next
 
         For i As Integer = 0 To Grid.Rows.Count - 1
@@ -628,11 +628,11 @@ Partial Public Class frm結果表示杭式
                 Grid.Rows(i).Height = 19
             End If
 
-            w1 = w1 + Grid.Rows(i).Height
+            gridHigh = gridHigh + Grid.Rows(i).Height
         Next
 
-        Grid.Width = CInt(w2)
-        Grid.Height = CInt(w1)
+        Grid.Width = CInt(gridWide)
+        Grid.Height = CInt(gridHigh)
 
         Grid.StandardTab = True
         Grid.CurrentCell = Grid(0, 0)
@@ -699,8 +699,8 @@ Partial Public Class frm結果表示杭式
 
         Grid.Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-        Dim w1 As Single = 1
-        Dim w2 As Single = 1
+        Dim gridHigh As Single = 1
+        Dim gridWide As Single = 1
 
         Grid.Columns(0).Width = 48
         Grid.Columns(1).Width = 49
@@ -711,7 +711,7 @@ Partial Public Class frm結果表示杭式
 
         ' Width is 1 + 48 + 49 + 59 + 33 + 59 + 34 = 283.
         For i As Integer = 0 To Grid.ColumnCount - 1
-            w2 = w2 + Grid.Columns(i).Width
+            gridWide = gridWide + Grid.Columns(i).Width
         Next
 
         For i As Integer = 0 To Grid.Rows.Count - 1
@@ -720,11 +720,11 @@ Partial Public Class frm結果表示杭式
             Else
                 Grid.Rows(i).Height = 19
             End If
-            w1 = w1 + Grid.Rows(i).Height
+            gridHigh = gridHigh + Grid.Rows(i).Height
         Next
 
-        Grid.Width = CInt(w2)
-        Grid.Height = CInt(w1)
+        Grid.Width = CInt(gridWide)
+        Grid.Height = CInt(gridHigh)
 
         Grid.StandardTab = True
         Grid.CurrentCell = Grid(0, 0)
