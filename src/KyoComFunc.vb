@@ -100,7 +100,7 @@ Module KyoComFunc
     ''' Returns the first active case (Sw not 0) among 0 to 9 whose Jou matches, or -1 if none does.
     ''' </summary>
     Function Get_Jou(JouNo As Integer) As Integer
-        For KNo = 0 To 10 - 1
+        For KNo = 0 To KNTMAX - 1
             If Kento(KNo).Sw <> 0 AndAlso Kento(KNo).Jou = JouNo Then
                 Return KNo
             End If
