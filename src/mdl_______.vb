@@ -887,9 +887,7 @@ Module mdl設計震度グラフ
             Dim w_x11, w_x12, w_y11, w_y12 As Double
 
             w_x11 = Log10(j)
-            ' This 0.01 must stay equal to mdTS, or neighbouring strips will overlap or leave
-            ' gaps.
-            w_x12 = Log10(j + 0.01)
+            w_x12 = Log10(j + mdTS)
             w_y11 = Log10(minGal)
             w_y12 = Log10(minGal2)
 
