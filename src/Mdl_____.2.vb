@@ -147,7 +147,6 @@ sLabel:
 
         For i = 0 To Kui.RetuN - 1
             ' Only the first row gets the section title lines and the larger row count.
-            wBaneTani = 1
             If i = 0 Then
                 wBaneTani = 1
             Else

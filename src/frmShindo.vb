@@ -99,10 +99,9 @@ Public Class frmShindo
             MsgBox("固有周期の算定を行ってください", MsgBoxStyle.Critical, "確認")
             Exit Sub
         End If
-        Dim k As Integer = Cmb_gm.SelectedIndex
         ' The report always follows Cmb_Fpc, the case with the largest response acceleration found
         ' in Btn_gm01_Click, whatever the combo currently shows.
-        k = Hensu.SindoSansyutu.Cmb_Fpc
+        Dim k As Integer = Hensu.SindoSansyutu.Cmb_Fpc
 
 
         GetFrmData()
