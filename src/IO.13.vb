@@ -34,8 +34,7 @@ Partial Module IO
         strName(21) = "他外力分布H①"
 
 
-        ' Overwrites rather than appends. The file is Shift-JIS, which is also the encoding File比較
-        ' reads it back with.
+        ' Overwrites rather than appends. The file is Shift-JIS.
         Using writer As New StreamWriter(IYKFileName, False, Encoding.GetEncoding("Shift-JIS"))
             For si = 0 To 1
                 Dim ANo = KoYaExport(si).KNo
