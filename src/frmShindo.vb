@@ -385,7 +385,7 @@ Public Class frmShindo
         '
         '
         Dim sw As Integer = 0                           'バネ考慮false
-        Dim KhSW(1) As String                           '派生(1:入力2:開放3:計算)Kvの場合
+        Dim FaceName(1) As String                       '面の名称(0:底面 1:側面)
         ' This finds out whether any active face uses a computed coefficient (KhSw not 1), because
         ' n is needed only then. The base row is skipped for pile types, and the side row counts
         ' only when side springs are on.
@@ -406,7 +406,7 @@ Public Class frmShindo
             MsgBox("堤体土被り厚Lが0以下です！", MsgBoxStyle.Critical, "データエラー")
             Exit Sub
         End If
-        KhSW(0) = "底面" : KhSW(1) = "側面"
+        FaceName(0) = "底面" : FaceName(1) = "側面"
         ' Only the gravity type checks the soil inputs. KhSw 1 needs K, 4 needs N, and any other
         ' method needs E0.
         For ib As Integer = 0 To 1
@@ -415,17 +415,17 @@ Public Class frmShindo
                 If SindoSansyutu.SBaneSw = 0 And ib = 1 Then Exit For
                 If SindoSansyutu.KhSw(ib) = 1 Then
                     If SindoSansyutu.KhValue(ib) < 0.0001 Then
-                        MsgBox(KhSW(ib) & "の地盤反力係数Kvが0以下です！", MsgBoxStyle.Critical, "データエラー")
+                        MsgBox(FaceName(ib) & "の地盤反力係数Kvが0以下です！", MsgBoxStyle.Critical, "データエラー")
                         Exit Sub
                     End If
                 ElseIf SindoSansyutu.KhSw(ib) = 4 Then
                     If SindoSansyutu.NValue(ib) < 0.0001 Then
-                        MsgBox(KhSW(ib) & "のN値が0以下です！", MsgBoxStyle.Critical, "データエラー")
+                        MsgBox(FaceName(ib) & "のN値が0以下です！", MsgBoxStyle.Critical, "データエラー")
                         Exit Sub
                     End If
                 Else
                     If SindoSansyutu.E0Value(ib) < 0.0001 Then
-                        MsgBox(KhSW(ib) & "のE0値が0以下です！", MsgBoxStyle.Critical, "データエラー")
+                        MsgBox(FaceName(ib) & "のE0値が0以下です！", MsgBoxStyle.Critical, "データエラー")
                         Exit Sub
                     End If
                 End If
