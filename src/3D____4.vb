@@ -225,9 +225,9 @@ Partial Public Class frm3D形状入力
     Dim TabColorDisabled As Boolean = False
 
     ''' <summary>
-    ''' Holds 20 entries, indices 0 to 19; DummyBlkNum counts how many are in use.
+    ''' Holds BLKMAX entries; DummyBlkNum counts how many are in use.
     ''' </summary>
-    Dim DummyBlk(19) As Block_Para
+    Dim DummyBlk(BLKMAX - 1) As Block_Para
     Dim DummyBlkNum As Integer = 0
 
     Dim CloseFlag As Boolean = False

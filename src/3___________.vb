@@ -395,8 +395,8 @@ Partial Public Class frm3D形状入力
         ' This local BNo hides the form field; the field is not changed here.
         Dim BNo As Integer
         DummyBlkNum = 0
-        ' Only slots 0 to 19 are reset, so at most 20 shapes in all may pass the checks below.
-        For BNo = 0 To 19
+        ' Only the BLKMAX slots are reset, so at most BLKMAX shapes in all may pass the checks below.
+        For BNo = 0 To BLKMAX - 1
             DummyBlk(BNo).ini()
         Next BNo
         KazeiEnchoM = 0

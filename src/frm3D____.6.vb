@@ -44,7 +44,7 @@ Partial Public Class frm3D形状入力
             ' The four fixed blocks (戸当り右, 戸当り左, 底版開口部, 底版格納部) count toward the 20-block limit, so
             ' at most 16 free blocks are allowed here. Exceeding the limit stops the check at once
             ' with an OK-only dialog.
-            If blknum + 4 > 20 Then
+            If blknum + 4 > BLKMAX Then
                 errmes = "ブロック数が最大数に達しています。最大20個まで登録できます。"
                 MessageBox.Show(errmes, "入力エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 result = False
@@ -166,7 +166,7 @@ Partial Public Class frm3D形状入力
                 result = False
             End If
         Else
-            If blknum > 20 Then
+            If blknum > BLKMAX Then
                 errmes = "ブロック数が最大数に達しています。最大20個まで登録できます。"
                 result = False
                 MessageBox.Show(errmes, "入力エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -260,7 +260,7 @@ Partial Public Class frm3D形状入力
             blknum += 4
         End If
         ' For example, 1 free block with 形状入力方法 = 1 shows "05/20".
-        Label1_3.Text = blknum.ToString("00") + "/" + 20.ToString("00")
+        Label1_3.Text = blknum.ToString("00") + "/" + BLKMAX.ToString("00")
     End Sub
 
     Private Function IsSameBlk(ByVal blk1() As HensuC.Block_Para, ByVal blk2() As HensuC.Block_Para) As Boolean
@@ -343,9 +343,8 @@ Partial Public Class frm3D形状入力
 
     Private Sub CopyBlk()
         Hensu.BlkNum = DummyBlkNum
-        ' Indices 0 to 19 of the current Hensu.Blk are reset before the array is replaced, so it
-        ' must hold at least 20 entries.
-        For cnt As Integer = 0 To 19
+        ' Every entry of the current Hensu.Blk (BLKMAX of them) is reset before the array is replaced.
+        For cnt As Integer = 0 To BLKMAX - 1
             Hensu.Blk(cnt).ini()
         Next
         Hensu.Blk = DummyBlk
@@ -673,11 +672,11 @@ Partial Public Class frm3D形状入力
         If ModelGlobalVariables.modelData.形状入力方法 = 1 Then
             ' The check uses >= because this click would add one more block. With 形状入力方法 = 1 the
             ' four fixed blocks count toward the limit.
-            If ModelGlobalVariables.modelData.任意ブロック形状情報.Length + 4 >= 20 Then
+            If ModelGlobalVariables.modelData.任意ブロック形状情報.Length + 4 >= BLKMAX Then
                 MessageBox.Show("ブロック数が最大数に達しています。最大20個まで登録できます。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return
             End If
-        ElseIf ModelGlobalVariables.modelData.任意ブロック形状情報.Length >= 20 Then
+        ElseIf ModelGlobalVariables.modelData.任意ブロック形状情報.Length >= BLKMAX Then
             MessageBox.Show("ブロック数が最大数に達しています。最大20個まで登録できます。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If
