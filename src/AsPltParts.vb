@@ -293,7 +293,7 @@ Public Class AsPltParts
         nd.BMin = bMinAll - New Vector3d(ContactTol, ContactTol, ContactTol)
         nd.BMax = bMaxAll + New Vector3d(ContactTol, ContactTol, ContactTol)
 
-        If count <= 4 Then Return nd
+        If count <= BvhLeafSize Then Return nd
 
         Dim ext As Vector3d = cMax - cMin
         ' Split on the axis where triangle centroids spread widest. Ties fall to X before Y and to
