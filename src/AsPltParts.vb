@@ -76,9 +76,9 @@ Public Class AsPltParts
 
             ' The float channels are refreshed for every item, not only those given a layer
             ' colour, so 192 becomes about 0.753. cA is copied without scaling.
-            Item(i).cRf = CType(Item(i).cR / 255.0F, Single)
-            Item(i).cGf = CType(Item(i).cG / 255.0F, Single)
-            Item(i).cBf = CType(Item(i).cB / 255.0F, Single)
+            Item(i).cRf = Item(i).cR / 255.0F
+            Item(i).cGf = Item(i).cG / 255.0F
+            Item(i).cBf = Item(i).cB / 255.0F
 
         Next
     End Sub
