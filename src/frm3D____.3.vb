@@ -232,8 +232,7 @@ Partial Public Class frm3D形状入力
         GL.Enable(EnableCap.Texture2D)
 
         ' TextureID is only read here, never changed.
-        Dim tId As Integer = TextureID
-        GL.BindTexture(TextureTarget.Texture2D, tId)
+        GL.BindTexture(TextureTarget.Texture2D, TextureID)
 
         ' Bgra matches the Pbgra32 byte order; the Rgb internal format drops alpha.
         GL.TexImage2D(TextureTarget.Texture2D, 0, PixelInternalFormat.Rgb, wBmap, hBmap,

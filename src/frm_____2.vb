@@ -353,10 +353,7 @@ Partial Public Class frm3D形状入力
                     '重複行は抽出しない
                 Else
                     ' 一意なデータとしてリストに追加
-                    Dim task3d As New 三次元形状任意ブロック形状設定_構成点()
-                    task3d.X = pt.X
-                    task3d.Y = pt.Y
-                    uniqueBlocks.Add(task3d)
+                    uniqueBlocks.Add(pt)
                 End If
             Next
 
