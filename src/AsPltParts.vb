@@ -193,7 +193,7 @@ Public Class AsPltParts
     End Sub
 
     Public Function CheckInterferenceBVH() As List(Of Tuple(Of Integer, Integer))
-        Dim retputlist As New List(Of Tuple(Of Integer, Integer))
+        Dim res As New List(Of Tuple(Of Integer, Integer))
         Dim seen As New HashSet(Of Tuple(Of Integer, Integer))
         Dim trA(Item.Count - 1) As BvhTree
 
@@ -216,12 +216,12 @@ Public Class AsPltParts
 
                 If IsInterferedBVH(trA(i), trA(j), Item(i).LayerNo, Item(j).LayerNo) Then
                     seen.Add(key)
-                    retputlist.Add(key)
+                    res.Add(key)
                 End If
             Next
         Next
 
-        Return retputlist
+        Return res
     End Function
 
     Private Function IsInterferedBVH(ta As BvhTree, tb As BvhTree, layerA As Integer, layerB As Integer) As Boolean

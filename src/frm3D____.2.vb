@@ -358,7 +358,7 @@ Partial Public Class frm3D形状入力
     Private Sub SetProjectionTransform(ByVal selectsw As Integer)
         'Select the current matrix (in this case the projection matrix)
 
-        Dim cmerra As Vector3d
+        Dim cameraVec As Vector3d
         Dim targ As Vector3d
 
         GlControl1.MakeCurrent()
@@ -370,23 +370,23 @@ Partial Public Class frm3D形状入力
             GL.MatrixMode(MatrixMode.Projection)
             GL.LoadIdentity()
         End If
-        cmerra = Vector3d.Subtract(cameraPos, targetPos)
+        cameraVec = Vector3d.Subtract(cameraPos, targetPos)
         targ = Vector3d.Subtract(targetPos, targetPosZero)
         ' The planes enclose the model even after panning: camera distance, minus or plus the pan
         ' offset from the centre, minus or plus ObjectLength.
-        Dim zNear As Double = cmerra.Length - targ.Length - ObjectLength
+        Dim zNear As Double = cameraVec.Length - targ.Length - ObjectLength
         ' Perspective needs a positive near plane, so values below 0.0001 are clamped to 0.1.
         If cameraType = 0 And zNear < 0.0001 Then
             zNear = 0.1
         End If
-        Dim zFar As Double = cmerra.Length + targ.Length + ObjectLength
+        Dim zFar As Double = cameraVec.Length + targ.Length + ObjectLength
         If cameraType = 0 Then
             Dim matrix As Matrix4d = Matrix4d.CreatePerspectiveFieldOfView(Fovy * Math.PI / 180, CDbl(GlControl1.Width) / GlControl1.Height, zNear, zFar)
             GL.MultMatrix(matrix)
         Else
             ' The orthographic view height equals the camera distance, so changing drawScale zooms
             ' this view too.
-            Dim m4dx As Double = cmerra.Length
+            Dim m4dx As Double = cameraVec.Length
             Dim matrix22 As Matrix4d = Matrix4d.CreateOrthographic(m4dx * GlControl1.AspectRatio, m4dx, zNear, zFar)
             GL.MultMatrix(matrix22)
         End If

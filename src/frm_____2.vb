@@ -340,7 +340,7 @@ Partial Public Class frm3D形状入力
 
             'データ抽出しリストに追加
             Dim rowcount = GardeNia_GRIDXY.AEC_RowCount - 1
-            Dim uniqueBlocks = New List(Of 三次元形状任意ブロック形状設定_構成点)()
+            Dim uniquePoints = New List(Of 三次元形状任意ブロック形状設定_構成点)()
 
             For k = 0 To rowcount
                 Dim pt As New 三次元形状任意ブロック形状設定_構成点
@@ -349,44 +349,44 @@ Partial Public Class frm3D形状入力
 
                 ' Points are compared exactly and the first occurrence is kept. For example,
                 ' (0,0),(1,0),(0,0) gives two points.
-                If uniqueBlocks.Any(Function(p) p.X = pt.X AndAlso p.Y = pt.Y) Then
+                If uniquePoints.Any(Function(p) p.X = pt.X AndAlso p.Y = pt.Y) Then
                     '重複行は抽出しない
                 Else
                     ' 一意なデータとしてリストに追加
-                    uniqueBlocks.Add(pt)
+                    uniquePoints.Add(pt)
                 End If
             Next
 
             '2025.4.9  点の個数チェック（構成点が3点以上の場合のみ向きを判定）
-            If uniqueBlocks.Count >= 3 Then
+            If uniquePoints.Count >= 3 Then
                 ' 面積を計算
                 Dim area As Double = 0
-                For i = 0 To uniqueBlocks.Count - 1
-                    Dim p1 = uniqueBlocks(i)
-                    Dim p2 = uniqueBlocks(((i + 1) Mod uniqueBlocks.Count))
+                For i = 0 To uniquePoints.Count - 1
+                    Dim p1 = uniquePoints(i)
+                    Dim p2 = uniquePoints(((i + 1) Mod uniquePoints.Count))
                     ' This sum is twice the signed area with the sign flipped. For the square
                     ' (0,0),(1,0),(1,1),(0,1) it is -2.
                     area += (p2.X - p1.X) * (p2.Y + p1.Y)
                 Next
 
                 ' 面積が負（反時計回り）なら逆転
-                If area < 0 AndAlso uniqueBlocks.Count > 1 Then
+                If area < 0 AndAlso uniquePoints.Count > 1 Then
                     ' The first point stays first and the rest are reversed. The square above
                     ' becomes (0,0),(0,1),(1,1),(1,0), which gives a positive sum.
-                    Dim list = New 三次元形状任意ブロック形状設定_構成点(uniqueBlocks.Count - 1) {}
-                    list(0) = uniqueBlocks(0)
-                    For i = 1 To uniqueBlocks.Count - 1
-                        list(i) = uniqueBlocks(uniqueBlocks.Count - i)
+                    Dim list = New 三次元形状任意ブロック形状設定_構成点(uniquePoints.Count - 1) {}
+                    list(0) = uniquePoints(0)
+                    For i = 1 To uniquePoints.Count - 1
+                        list(i) = uniquePoints(uniquePoints.Count - i)
                     Next
-                    uniqueBlocks = list.ToList()
+                    uniquePoints = list.ToList()
                 End If
             End If
 
             ''最後に取得したXY座標をブロックデータに追加
-            data.任意ブロック形状情報(BNo).形状設定_構成点 = uniqueBlocks.ToArray()
+            data.任意ブロック形状情報(BNo).形状設定_構成点 = uniquePoints.ToArray()
             data.任意ブロック形状情報(BNo).色設定 = System.Drawing.ColorTranslator.ToHtml(Panel6_1.BackColor)
 
-            data.任意ブロック形状情報(BNo).形状設定_構成点 = uniqueBlocks.ToArray()
+            data.任意ブロック形状情報(BNo).形状設定_構成点 = uniquePoints.ToArray()
             data.任意ブロック形状情報(BNo).色設定 = System.Drawing.ColorTranslator.ToHtml(Panel6_1.BackColor)
         End If
 
