@@ -1,7 +1,7 @@
 ' Stand-in for Pil_Create.exe, the pile analysis: Pil_Create <A_MSVResult*.csv>
 ' <A_PilResult*.csv>. It reads the file that IO.6.vb Write_MSVFile_Stream writes and answers in
 ' the format that Read_PilResult (IO.9.vb), Read_PilResultfor杭頭部 (IO.10.vb) and
-' Read_PilResultfor設計震度 (Mdl_____.2.vb) read. It is not the maker's engine. Each pile row is an
+' Read_PilResultfor設計震度 (Mdl設計震度.2.vb) read. It is not the maker's engine. Each pile row is an
 ' elastic beam along its axis on the Winkler springs of its layers (Kh·D, Kh by the layer's
 ' method, see KhOf), solved by the finite element method; its head springs K1–K4 (rotation held /
 ' displacement held) come from unit head displacements, its axial spring from Kv = a·Ap·E/l1 (a by
