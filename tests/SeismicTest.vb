@@ -25,6 +25,25 @@ Public Class SeismicTest
         Return GetType(frmShindo).GetMethod(Name, System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(F, Args)
     End Function
 
+    ' 重力式ケーソン 10m×10m(γ=24)、奥行 B=10m、底面 kv を入力、側面バネなし。プログラムのフォルダを返す
+    Private Function GravityWall(ByVal kv As Double) As String
+        Dim Prog As String = TestContext.CurrentContext.TestDirectory.TrimEnd("/"c, "\"c)
+        Hensu.Kyo_PATH = Prog : ChDir(Prog)
+        Dim Frm As frmMain = WindowsApplication1.My.MyProject.Forms.frmMain     'frmMain は作られるとき Syokika するので先に
+        Hensu.Syokika()
+        Open_検討ケースFile(0, Prog & "\組合せ.ini")
+        Blk(0).ini() : Blk(0).TJ(0) = 24 : Blk(0).TJ(1) = 24 : Blk(0).GY = -8 : Blk(0).NP = 4 : Blk(0).UseFlg = 1 : BlkNum = 1
+        Blk(0).P(1) = New Drawing.PointF(10, 0) : Blk(0).P(2) = New Drawing.PointF(10, 10) : Blk(0).P(3) = New Drawing.PointF(0, 10)
+        MakeDXY(0)
+        Ds_p(0).Clear() : Ds_p(0).AddRange({New Drawing.PointF(0, 2), New Drawing.PointF(0, -8)})
+        Ds_p(1).Clear() : Ds_p(1).AddRange({New Drawing.PointF(10, 2), New Drawing.PointF(10, -8)})
+        WindowsApplication1.My.MyProject.Forms.frmTab壁体構成.Mk_Dan_xyminmax(0)
+        With Hensu.SindoSansyutu
+            .DD = 10 : .BB = 10 : .nn = 1 : .KhNbai = 1 : .SBaneSw = 0 : .KhSw(0) = 1 : .KhValue(0) = kv
+        End With
+        Return Prog
+    End Function
+
     <Test>
     Public Sub WaveformOfTheOtherFormIsRefusedAndTheRightOneBecomesWaveDat()
         Dim Plain As String = Put("plain.txt", "照査用震度算出 出力波形", "12.5", "-30.25", "8.0")
@@ -60,20 +79,7 @@ Public Class SeismicTest
     ' 固有周期は kyohcal の自重と Pil_Create のバネ Kr=λkvDB から Ts=2π√(W/gKr)、震度はその Ts のスペクトル値から
     <Test>
     Public Sub NaturalPeriodAndSeismicCoefficientOfAGravityWall()
-        Dim Prog As String = TestContext.CurrentContext.TestDirectory.TrimEnd("/"c, "\"c)
-        Hensu.Kyo_PATH = Prog : ChDir(Prog)
-        Dim Frm As frmMain = WindowsApplication1.My.MyProject.Forms.frmMain     'frmMain は作られるとき Syokika するので先に
-        Hensu.Syokika()
-        Open_検討ケースFile(0, Prog & "\組合せ.ini")
-        Blk(0).ini() : Blk(0).TJ(0) = 24 : Blk(0).TJ(1) = 24 : Blk(0).GY = -8 : Blk(0).NP = 4 : Blk(0).UseFlg = 1 : BlkNum = 1
-        Blk(0).P(1) = New Drawing.PointF(10, 0) : Blk(0).P(2) = New Drawing.PointF(10, 10) : Blk(0).P(3) = New Drawing.PointF(0, 10)
-        MakeDXY(0)
-        Ds_p(0).Clear() : Ds_p(0).AddRange({New Drawing.PointF(0, 2), New Drawing.PointF(0, -8)})
-        Ds_p(1).Clear() : Ds_p(1).AddRange({New Drawing.PointF(10, 2), New Drawing.PointF(10, -8)})
-        WindowsApplication1.My.MyProject.Forms.frmTab壁体構成.Mk_Dan_xyminmax(0)
-        With Hensu.SindoSansyutu
-            .DD = 10 : .BB = 10 : .nn = 1 : .KhNbai = 1 : .SBaneSw = 0 : .KhSw(0) = 1 : .KhValue(0) = 50000
-        End With
+        Dim Prog As String = GravityWall(50000)
         Dim spc As String = Put("spc.dat", "          3", "      0.100    100.000", "      1.000   1000.000", "      2.000    500.000")
         Using F As New frmShindo
             F.Show()
@@ -116,20 +122,7 @@ Public Class SeismicTest
     ' 底面の硬い重力式(kv=1000000)は固有周期が 0.1s 未満：横軸は 0.01s から始まり、応答値の引出線は左の軸(x=800)まで届く
     <Test>
     Public Sub GalLeaderOfAShortPeriodReachesTheLeftAxis()
-        Dim Prog As String = TestContext.CurrentContext.TestDirectory.TrimEnd("/"c, "\"c)
-        Hensu.Kyo_PATH = Prog : ChDir(Prog)
-        Dim Frm As frmMain = WindowsApplication1.My.MyProject.Forms.frmMain
-        Hensu.Syokika()
-        Open_検討ケースFile(0, Prog & "\組合せ.ini")
-        Blk(0).ini() : Blk(0).TJ(0) = 24 : Blk(0).TJ(1) = 24 : Blk(0).GY = -8 : Blk(0).NP = 4 : Blk(0).UseFlg = 1 : BlkNum = 1
-        Blk(0).P(1) = New Drawing.PointF(10, 0) : Blk(0).P(2) = New Drawing.PointF(10, 10) : Blk(0).P(3) = New Drawing.PointF(0, 10)
-        MakeDXY(0)
-        Ds_p(0).Clear() : Ds_p(0).AddRange({New Drawing.PointF(0, 2), New Drawing.PointF(0, -8)})
-        Ds_p(1).Clear() : Ds_p(1).AddRange({New Drawing.PointF(10, 2), New Drawing.PointF(10, -8)})
-        WindowsApplication1.My.MyProject.Forms.frmTab壁体構成.Mk_Dan_xyminmax(0)
-        With Hensu.SindoSansyutu
-            .DD = 10 : .BB = 10 : .nn = 1 : .KhNbai = 1 : .SBaneSw = 0 : .KhSw(0) = 1 : .KhValue(0) = 1000000
-        End With
+        Dim Prog As String = GravityWall(1000000)
         Dim spc As String = Put("spc.dat", "          3", "      0.010     10.000", "      0.100    100.000", "      1.000   1000.000")
         Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler tm.Tick, Sub()
