@@ -158,10 +158,10 @@ Partial Module IO
     Public Function File_Save() As Integer
         Dim DatFile As String
 
-        ' An untitled document is passed to SaveAs_DFile, and File_Save then returns its default
-        ' 0.
+        ' An untitled document is passed to SaveAs_DFile, and File_Save returns -1 only when it
+        ' saved.
         If frmMain.Text = My.Application.Info.Title & " Ver." & SystemVer & " - 無題" Then
-            SaveAs_DFile()
+            If SaveAs_DFile() Then File_Save = -1
             Exit Function
         End If
         DatFile = Kyo_FILE
@@ -170,7 +170,7 @@ Partial Module IO
             ' Kyo_DATA_PATH is joined without a separator, so it must already end with one.
             DatFile = Kyo_DATA_PATH & DatFile
             If Write_DFile_Stream(DatFile, 0) <> 0 Then Exit Function
-            XmlTool.WriteXML(DatFile, modelData)
+            If XmlTool.WriteXML(DatFile, modelData) <> 0 Then Exit Function
             File_Save = -1
             GetFilePath(DatFile, Kyo_DATA_PATH, Kyo_FILE)
             ' File.Copy without overwrite throws if the target exists, so the old baseline is
@@ -188,7 +188,7 @@ Partial Module IO
     '　機能：　　ファイル形式(.Kyo)にデータを出力する
     '　備考：　　
     '　戻り値：　True  ：　出力に成功した
-    '　　　　　　False：　出力を取り消した
+    '　　　　　　False：　出力を取り消した、又は出力に失敗した
     '--------------------------------------------------------------------------------
     Public Function SaveAs_DFile()
         Dim FileBuff As String
@@ -225,7 +225,7 @@ Partial Module IO
 
             frmMain.GetValue()
             If Write_DFile_Stream(FileBuff, 0) <> 0 Then SaveAs_DFile = False : Exit Function
-            XmlTool.WriteXML(FileBuff, modelData)
+            If XmlTool.WriteXML(FileBuff, modelData) <> 0 Then SaveAs_DFile = False : Exit Function
             SaveAs_DFile = True
             UpdateFileMenu(FileBuff)
             GetFilePath(FileBuff, Kyo_DATA_PATH, Kyo_FILE)
@@ -241,7 +241,7 @@ Partial Module IO
     '　機能：　　保存形式(.Knt)にデータを出力する
     '　備考：　　
     '　戻り値：　True  ：　出力に成功した
-    '　　　　　　False：　出力を取り消した
+    '　　　　　　False：　出力を取り消した、又は出力に失敗した
     '--------------------------------------------------------------------------------
     Public Function SaveAs_検討ケースFile()
         Dim FileBuff As String
@@ -276,7 +276,7 @@ Partial Module IO
             frmMain.GetValue()
             ' Mode 1 writes only the case data. No XML is written, and the DataFileA.kyo baseline
             ' is not refreshed.
-            Call Write_DFile_Stream(FileBuff, 1)
+            If Write_DFile_Stream(FileBuff, 1) <> 0 Then SaveAs_検討ケースFile = False : Exit Function
             SaveAs_検討ケースFile = True
             DataFlg = 0
         Else

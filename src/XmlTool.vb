@@ -63,8 +63,9 @@ Module XmlTool
     ''' </summary>
     ''' <param name="filePath"></param>
     ''' <param name="data"></param>
+    ''' <returns>0 when written, -1 when the write failed (as Write_DFile_Stream)</returns>
     ''' <remarks></remarks>
-    Public Sub WriteXML(ByVal filePath As String, ByRef data As WindowsApplication1.三次元形状)
+    Public Function WriteXML(ByVal filePath As String, ByRef data As WindowsApplication1.三次元形状) As Integer
         Try
             Dim serializer As New XmlSerializer(GetType(WindowsApplication1.三次元形状))
             ' Passing True appends to the file, so any text already in it stays in front of the
@@ -78,11 +79,11 @@ Module XmlTool
                 serializer.Serialize(writer, data)
             End Using
         Catch ex As Exception
-            ' The caller cannot tell that the write failed, because the error is only written to
-            ' the console. Part of the XML may already have been appended by then.
+            ' The -1 tells the caller; part of the XML may already have been appended by then.
             Console.WriteLine("XMLのシリアライズに失敗しました: " & ex.Message)
+            Return -1
         End Try
-    End Sub
+    End Function
     ''' <summary>
     ''' 三次元形状を新しいインスタンスとしてコピーする
     ''' </summary>

@@ -198,4 +198,33 @@ Public Class FileJobsTest
         Assert.AreEqual(0, IO.Read_DFile(F))
         Assert.AreEqual("保存し直し", Kento(0).Name)
     End Sub
+
+    <Test>
+    Public Sub 無題の上書き保存は名前を付けて保存し保存したと返す()
+        ハンドラ("新規作成NToolStripMenuItem_Click")
+        Kento(4).Sw = 1 : Kento(4).Name = "無題からの保存" : Frm.SetValue()
+        Dim Shown As New List(Of String)
+        Assert.AreEqual(-1, 応答(Function() IO.File_Save(), Shown, "無題から.kyo"))
+        Assert.AreEqual("名前を付けて保存", Shown.Single())
+        Assert.AreEqual(WindowsApplication1.My.MyProject.Application.Info.Title & " Ver." & SystemVer & " - 無題から", Frm.Text)
+        Syokika()
+        Assert.AreEqual(0, IO.Read_DFile(System.IO.Path.Combine(Dir, "無題から.kyo")))
+        Assert.AreEqual("無題からの保存", Kento(4).Name)
+    End Sub
+
+    <Test>
+    Public Sub 書けない場所へのXMLの書き込みは失敗を返す()
+        XmlTool.InitModelData()
+        Assert.AreEqual(-1, XmlTool.WriteXML(System.IO.Path.Combine(Dir, "無いフォルダ", "形状.kyo"), modelData))
+        Assert.AreEqual(0, XmlTool.WriteXML(System.IO.Path.Combine(Dir, "形状.kyo"), modelData))
+    End Sub
+
+    <Test>
+    Public Sub 書けない場所への組合せの保存は失敗を返し変更ありのまま()
+        DataFlg = 1
+        Dim Shown As New List(Of String)
+        Assert.AreEqual(False, 応答(Function() IO.SaveAs_検討ケースFile(), Shown, System.IO.Path.Combine(Dir, "無いフォルダ", "組合せ.knt")))
+        Assert.AreEqual(1, Shown.Count)
+        Assert.AreEqual(1, DataFlg)
+    End Sub
 End Class
