@@ -550,6 +550,8 @@ Public Class frmShindo
             Call Sleep(10)
 
             SindoCal.ini()
+            ' The period counts as computed only when every case's pile result is read below.
+            SindoSansyutu.Cal_Fp = 0
             frmCalNow.ShowDialog()
             ' EndType 0 reads the results, EndType 2 discards the result file, and EndType 1 keeps
             ' it without reading it.
@@ -631,6 +633,7 @@ Public Class frmShindo
 
                     Next
 
+                    SindoSansyutu.Cal_Fp = 1
                     For ib As Integer = 0 To SindoSansyutu.KysCnt - 1
                         If Read_PilResultfor設計震度(ib, Pil_Csv(ib)) = -1 Then
                             SindoSansyutu.Cal_Fp = 0 : SindoSansyutu.Cal_Sp = 0
@@ -646,10 +649,8 @@ Public Class frmShindo
                 If System.IO.File.Exists(Kyo_PATH & "\W_KEKKA.CAL") Then Kill(Kyo_PATH & "\W_KEKKA.CAL")
             End If
             frmCalNow.Dispose()
-            SindoSansyutu.Cal_Fp = 1
             Enabled_Frm(SindoSansyutu.Cal_Fp, SindoSansyutu.Cal_Sp)
         End If
-        SindoSansyutu.Cal_Fp = 1
         Enabled_Frm(SindoSansyutu.Cal_Fp, SindoSansyutu.Cal_Sp)
         Dim t1 As Double
         Dim ksu As Double

@@ -57,6 +57,23 @@ Public Class SeismicTest
         Assert.AreEqual({"       0.01       0.40    1.00000", "12.5", "-30.25", "8.0"}, w)
     End Sub
 
+    ' 固有周期の算定中に計算画面でキャンセルすると結果は捨てられる：算定済み(Cal_Fp=1)にはならず、OK で帳票へ進めない
+    <Test>
+    Public Sub CancelledPeriodCalculationIsNotMarkedAsComputed()
+        GravityWall(50000)
+        Dim spc As String = Put("spc.dat", "          3", "      0.100    100.000", "      1.000   1000.000", "      2.000    500.000")
+        Using F As New frmShindo
+            F.Show()
+            Call_(F, "ReadFile_spc", spc)
+            SindoSansyutu.Cal_Sp = 1 : SindoSansyutu.Cal_Fp = 0                '応答スペクトルの算定が済んだところ
+            AddHandler WindowsApplication1.My.MyProject.Forms.frmCalNow.Shown, Sub(s, e) DirectCast(s, frmCalNow).ButtonCancel.PerformClick()
+            Call_(F, "Btn_gm01_Click", F, EventArgs.Empty)
+            Assert.AreEqual(0, SindoSansyutu.Cal_Fp)
+            Assert.IsFalse(F.Cmb_gm.Enabled)
+        End Using
+        Hensu.Kyo_PATH = Dir
+    End Sub
+
     <Test>
     Public Sub SpectrumIsReadAtThePeriodOnTheLogLogCurve()
         Put("spc.dat", "          3", "      0.100    100.000", "      1.000   1000.000", "      2.000    500.000")
