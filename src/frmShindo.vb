@@ -343,6 +343,8 @@ Public Class frmShindo
             ' is looked for. It also decides where it finds wave.dat and leaves spc.dat.
             ChDrive(Kyo_PATH)
             ChDir(Kyo_PATH)
+            ' An earlier run's spc.dat is removed, so a run that writes none is not read as a result.
+            System.IO.File.Delete(Hensu.Kyo_PATH & "\spc.dat")
 
             Dim proc As System.Diagnostics.Process = System.Diagnostics.Process.Start("PirERES.exe")
 
@@ -358,7 +360,12 @@ Public Class frmShindo
             Loop
             'また、グラフ描画します
 
-            ReadFile_spc(Hensu.Kyo_PATH & "\spc.dat")
+            ' A failed read leaves no spectrum, so neither it nor the period result stays marked as
+            ' computed.
+            If ReadFile_spc(Hensu.Kyo_PATH & "\spc.dat") < 0 Then
+                SindoSansyutu.Cal_Sp = 0 : SindoSansyutu.Cal_Fp = 0
+                Enabled_Frm(SindoSansyutu.Cal_Fp, SindoSansyutu.Cal_Sp) : Pic_gm.Invalidate() : Exit Sub
+            End If
             Draw_SGraph.Draw_Graph(Pic_gm)
             Call Draw_SGraph.Draw_Graph_Line(0, Pic_gm, Pic_bm)
             Call Draw_Cmb_Point_Data()
@@ -903,7 +910,8 @@ NEXT_FUSEKI_END:
                 Next
             End Using
         Catch ex As Exception
-            i = 1
+            gzh.np = 0 : MsgBox(OpenFileName & "ファイルが正常に開けません")
+            Return -1
         End Try
         Return 0
     End Function
