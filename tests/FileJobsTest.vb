@@ -29,35 +29,6 @@ Public Class FileJobsTest
         Return GetType(frmMain).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, {Sender, EventArgs.Empty})
     End Function
 
-    ' Answers the modal windows that come up while Action runs: a file dialog gets FileName and
-    ' its OK, a message box is closed. Their titles are kept in Shown.
-    Private Function 応答(ByVal Action As Func(Of Object), ByVal Shown As List(Of String), Optional ByVal FileName As String = "") As Object
-        Dim Tm As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler Tm.Tick, Sub()
-                                Dim Fm As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                                If Fm Is Nothing Then Exit Sub
-                                Shown.Add(Fm.Text)
-                                Dim Cb As ComboBox = 全部(Fm).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
-                                If Cb Is Nothing Then
-                                    Fm.Close()
-                                Else
-                                    Cb.Text = FileName : CType(Fm.AcceptButton, Button).PerformClick()
-                                End If
-                            End Sub
-        Tm.Start()
-        Try
-            Return Action()
-        Finally
-            Tm.Stop() : Tm.Dispose()
-        End Try
-    End Function
-
-    Private Shared Function 全部(ByVal C As Control) As List(Of Control)
-        Dim L As New List(Of Control)
-        For Each X As Control In C.Controls : L.Add(X) : L.AddRange(全部(X)) : Next
-        Return L
-    End Function
-
     <Test>
     Public Sub 保存し初期化して開くと各ページと3D形状が同じ値に戻る()
         Dim F As String = System.IO.Path.Combine(Dir, "往復.kyo")

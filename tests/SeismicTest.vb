@@ -171,33 +171,15 @@ Public Class SeismicTest
     Public Sub SpectrumThatTheToolDidNotWriteIsNotMarkedComputed()
         GravityWall(50000)                                                     'PirERES.exe のあるプログラムのフォルダで
         Put("wave.txt", "照査用震度算出 出力波形", "12.5", "-30.25", "8.0", "40.0")
-        Dim Msg As Integer = 0
-        Dim All As Func(Of Control, IEnumerable(Of Control)) = Nothing
-        All = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x)))
-        Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                Dim Fm As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                                If Fm Is Nothing Then Exit Sub
-                                Dim Cb As ComboBox = All(Fm).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
-                                If Cb Is Nothing Then
-                                    Msg += 1 : Fm.Close()
-                                Else
-                                    Cb.Text = "wave.txt" : CType(Fm.AcceptButton, Button).PerformClick()      '波形ファイルの選択
-                                End If
-                            End Sub
+        Dim Shown As New List(Of String)
         Using F As New frmShindo
             F.WST_FPATH = Dir : F.Show()                                       '波形ファイルはテストのフォルダから
-            tm.Start()
-            Try
-                F.Txt_gm00.Text = "0.40"
-                Call_(F, "Btn_gm00_Click", F.Btn_gm00_1, EventArgs.Empty)
-                Assert.AreEqual({1, 200, 0}, {SindoSansyutu.Cal_Sp, Draw_SGraph.gzh.np, Msg})
-                F.Txt_gm00.Text = "1.00"
-                Call_(F, "Btn_gm00_Click", F.Btn_gm00_1, EventArgs.Empty)
-            Finally
-                tm.Stop() : tm.Dispose()
-            End Try
-            Assert.AreEqual({0, 0, 1}, {SindoSansyutu.Cal_Sp, Draw_SGraph.gzh.np, Msg})
+            F.Txt_gm00.Text = "0.40"
+            応答(Function() Call_(F, "Btn_gm00_Click", F.Btn_gm00_1, EventArgs.Empty), Shown, "wave.txt")
+            Assert.AreEqual({1, 200, 1}, {SindoSansyutu.Cal_Sp, Draw_SGraph.gzh.np, Shown.Count})    '波形ファイルの選択だけ
+            F.Txt_gm00.Text = "1.00"
+            応答(Function() Call_(F, "Btn_gm00_Click", F.Btn_gm00_1, EventArgs.Empty), Shown, "wave.txt")
+            Assert.AreEqual({0, 0, 3}, {SindoSansyutu.Cal_Sp, Draw_SGraph.gzh.np, Shown.Count})      '波形ファイルの選択とメッセージ
             Assert.IsFalse(F.Btn_gm01.Enabled)                                 '③固有周期の算定 は押せない
         End Using
         Hensu.Kyo_PATH = Dir : Hensu.SindoSansyutu.ini()                        '減衰定数を初期値に戻す
